@@ -1,0 +1,624 @@
+Imports System.Text.RegularExpressions
+Imports System.Drawing.Printing
+Imports App.Reporting
+
+''' <summary>
+''' Collection of print routines used by both Main and Advanced
+''' </summary>
+Public Class clsPrintingRoutines
+    Private _AreaMargins(8) As Single
+    Private _LabelsPerRow As Integer
+    Private _RowsPerPage As Integer
+    Private _HorzLabelPitch As Single
+    Private _VertLabelPitch As Single
+    Private _PrintedText As String
+    Private _RTBString As String
+    Private _ImageProcess As String
+    Private _LabelCount As Integer
+    Private _LabelLimit As Integer
+    Private _TotalCount As Integer
+    Private _LabelsWanted As Integer
+    Private _LabelIdx As Integer
+    Private _MergeRecs As Integer
+    Private _LabelRows As Integer
+    Private _MergeWork As Integer
+    Private _PageCount As Integer
+    Private _PrinterActions As Integer
+    Private _Background As String
+    Private _PrintBackgroundImage As String
+    Private _Rtb As New RichTextBoxEx
+    Private _MergeFile As New MergeFile
+    Private _LabelString As String
+    Private _BoolPreview As Boolean
+    Private _PrintQty As Integer
+    Private _CurrentLabel As String
+    Private _CurrentMerge As String
+
+    Public Sub New()
+        _Rtb.DetectUrls = False
+    End Sub
+
+    Public WriteOnly Property EditorBox() As RichTextBoxEx
+        Set(ByVal value As RichTextBoxEx)
+            _Rtb = value
+        End Set
+    End Property
+
+    Public WriteOnly Property CurrentLabel() As String
+        Set(ByVal value As String)
+            _CurrentLabel = value
+        End Set
+    End Property
+
+    Public WriteOnly Property MergeName() As String
+        Set(ByVal value As String)
+            _CurrentMerge = value
+        End Set
+    End Property
+
+
+    Public Sub PrintRichTextContents(ByVal iCount As Integer, ByVal ppreview As Boolean, ByRef printDoc As PrintDocument)
+        ' Wrapper routines to replicate legacy Imbedded PrintPage handler. 
+
+        Dim NewLabel As New clsCareLabel()
+        Dim NewForm As New clsCareForm
+        Dim UserOptions As New clsUserOptionsFile
+        Dim worklen(2) As Integer
+        Dim MaxRes As PrinterResolution
+        Dim pageHeight As Single
+        Dim pageBottomMargin As Single
+
+        _TotalCount = iCount
+        If ReportGridHelper.IsLoaded = False Then
+            NativeMethods.RunChecks()
+            NativeMethods.VerifyLicense(0)
+        End If
+        _BoolPreview = ppreview
+        ' cycle through Labels
+
+        If ReportGridHelper.IsPrinting = True And iCount < 1 Then
+            Try
+                If MsgBox(StringTable.GetString(160788), MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, StringTable.GetString(161256)) = MsgBoxResult.Cancel Then
+                    Exit Sub
+                End If
+            Catch ex As Exception
+                Exit Sub
+            End Try
+        End If
+
+        ' get the default value for merge row/col actions
+
+        Dim bped As Boolean
+
+        bped = UserOptions.ReadOptionsFile()
+        _PrinterActions = UserOptions.VarAction
+        _MergeFile.Name = _CurrentMerge
+
+
+        ' set default merge line
+        _LabelIdx = 0
+        ' Total labels to print; printing stops when _MergeWork reaches it, so zero gives a
+        ' single blank page.
+        _LabelsWanted = _MergeFile.CountLabels(_CurrentMerge, ReportGridHelper.SelectedItem)
+        _LabelRows = _MergeFile.LabelRowCount
+        _MergeWork = 0
+
+        'ReadTempFile form file
+        NewLabel.ReadLabel(_CurrentLabel)
+        _Background = NewLabel.Background
+        _PrintBackgroundImage = NewLabel.PrintBackground
+        _ImageProcess = NewLabel.ImageProcess
+        _LabelString = NewLabel.LabelForm
+
+        _PrintedText = NewLabel.RTF_Text
+
+        Dim DotMatrixMode As Integer = NewLabel.DotMatrix
+        If NewLabel.DotMatrix = 1 Then
+            _PrintedText = FixDotMatrixCodes(NewLabel.RTF_Text, NewLabel.FCode1, NewLabel.FCode2, NewLabel.FCode3, NewLabel.FTable1, NewLabel.FTable2, NewLabel.FTable3, NewLabel.FFLineSpacing)
+        End If
+
+        ' Picks the highest of 1200, 300 or 600 dpi the printer offers; the MaxRes.X check
+        ' only lets a higher match replace a lower one.
+        MaxRes = New PrinterResolution With {.X = 0, .Y = 0}
+        For Each Res As PrinterResolution In printDoc.PrinterSettings.PrinterResolutions
+            If Res.X = 1200 And MaxRes.X < Res.X Then
+                MaxRes.X = 1200
+                MaxRes.Y = Res.Y
+            End If
+            If Res.X = 600 And MaxRes.X < Res.X Then
+                MaxRes.X = 600
+                MaxRes.Y = Res.Y
+            End If
+            If Res.X = 300 And MaxRes.X < Res.X Then
+                MaxRes.X = 300
+                MaxRes.Y = Res.Y
+            End If
+        Next
+        ' With none of those offered, the printer's default resolution stays.
+        If MaxRes.X > 0 Then
+            printDoc.DefaultPageSettings.PrinterResolution = MaxRes
+        End If
+
+        _RTBString = String.Empty
+
+        Dim j3 As Boolean
+
+        j3 = NewForm.ReadForm(NewLabel.LabelForm)
+        _LabelsPerRow = NewForm.LabelsPerRow
+        _RowsPerPage = NewForm.RowsPerPage
+
+        ' grab non printable area of page
+        ' created for Avery 5160 pageHeight is > 11 inches 
+        'get first entry of papersize array
+        worklen(0) = printDoc.DefaultPageSettings.PaperSize.Width
+        Dim m_rowsPerPage As Integer = NewForm.RowsPerPage
+        Dim m_workRows As Integer
+        m_workRows = m_rowsPerPage
+
+        ' Uses the form's row count; raising _RowsPerPage further down does not change this
+        ' per-page limit.
+        _LabelLimit = _LabelsPerRow * _RowsPerPage
+
+        'dim to inches for label pitch array for printing 
+        _AreaMargins(0) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelLeftMargin) * 100
+        _AreaMargins(1) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelRightMargin) * 100
+        _AreaMargins(2) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelTopMargin) * 100
+        _AreaMargins(3) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelBottomMargin) * 100
+        _AreaMargins(4) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelHeight) * 100
+        _AreaMargins(5) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelWidth) * 100
+        _AreaMargins(6) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageLeftMargin) * 100
+        _AreaMargins(7) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageTopMargin) * 100
+        _HorzLabelPitch = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageGapHorz) * 100
+        _VertLabelPitch = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageGapVert) * 100
+
+        pageHeight = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelHeight)
+        pageBottomMargin = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageBottomMargin)
+
+        ' Adds rows while the rounding remainder of the total sheet height, in tenths, exceeds
+        ' one label height plus 0.05; m_workRows never drops below the form's row count.
+        While (Math.Abs((_AreaMargins(7) + pageBottomMargin + pageHeight * (m_workRows) + _VertLabelPitch * (m_workRows - 1)) * 10 - CInt((_AreaMargins(7) + pageBottomMargin + pageHeight * (m_workRows) + _VertLabelPitch * (m_workRows - 1)) * 10)) > (pageHeight + 0.05))
+            m_workRows += 1
+        End While
+
+        'convert inches to hundredths for the current page height 
+        worklen(1) = CInt(((pageHeight * m_workRows) + (_VertLabelPitch * (m_workRows - 1))) * 100 + ((_AreaMargins(7) + pageBottomMargin) * 100))
+
+        ' Stops when the computed rows exceed four times the form's rows.
+        If (m_workRows / m_rowsPerPage) > 4 Then
+            Dim result As MsgBoxResult = MsgBox(StringTable.GetString(161275), MsgBoxStyle.Critical, StringTable.GetString(161539))
+            Exit Sub
+        End If
+
+        ' The page is given the larger row count and the user is told.
+        If _RowsPerPage < m_workRows Then
+            _RowsPerPage = m_workRows
+            Dim result As MsgBoxResult = MsgBox(StringTable.GetString(161560), MsgBoxStyle.Information, StringTable.GetString(161700))
+        End If
+        ' reset label pointer to first record
+        _PageCount = 0
+
+        AddHandler printDoc.BeginPrint, New PrintEventHandler(AddressOf Me.PrintDoc_BeginPrint)
+        AddHandler printDoc.PrintPage, New PrintPageEventHandler(AddressOf Me.PrintDoc_PrintPage)
+        AddHandler printDoc.EndPrint, New PrintEventHandler(AddressOf Me.PrintDoc_EndPrint)
+
+        ' PaperSize takes hundredths of an inch; width stays that of the current paper, height
+        ' becomes the computed sheet height.
+        printDoc.DefaultPageSettings.PaperSize = New PaperSize(StringTable.GetString(151194), worklen(0), worklen(1))
+
+        _PrintQty = 0
+        If _BoolPreview = True Then
+
+            Using ppd = New PrintPreviewDialog
+                ppd.Document = printDoc
+                ppd.WindowState = FormWindowState.Maximized
+                With ppd
+
+                    ' Cast throws unless the dialog's second control is a ToolStrip.
+                    CType(ppd.Controls(1), ToolStrip).Items(0).Enabled = False
+                    CType(.Controls(1), ToolStrip).Items(0).Visible = False
+
+                    ' this is a temporary print preview dialog so we can use the ShowDialog 
+                    ' method without worrying about visibile or not. It also ensures that the preview 
+                    ' dialog is display modally to stop multiple previews from being displayed 
+                    ' by accident.'
+
+                    Dim previewResult As DialogResult = .ShowDialog()
+                    .Dispose()
+
+                End With
+            End Using
+
+        Else
+            printDoc.Print()
+        End If
+    End Sub
+    Private Sub PrintDoc_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
+    End Sub
+    Private Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
+        ' this routine keeps track of the intervals so that outer labels 
+        ' always match
+
+        Dim LabelsOnPage As Integer
+        Dim RtbLabelIdx As Integer = 0
+        Dim RtbRowIdx As Integer = 0
+        Dim RectPrintableArea As RectangleF = ev.PageSettings.PrintableArea ' non printable page area 
+        Dim LeftMargin As Single = CType(sender.PrinterSettings.DefaultPageSettings.HardMarginX, Single) 'get default page settings print margin X-Component
+        Dim TopMargin As Single = CType(sender.PrinterSettings.DefaultPageSettings.HardMarginY, Single) ' get default page settings print margin Y-Component
+        Dim wlicense As New clsSentinelKey
+        Dim arealicense As New clsSentinelKeysLicense
+        Dim BackgroundImage As New PictureBox
+        Dim marginColumnx As Integer
+        Dim marginRowx As Integer
+
+        ' Repeated at the start and end of every page, not only when printing begins.
+        If ReportGridHelper.IsLoaded = False Then
+            NativeMethods.RunChecks()
+            NativeMethods.VerifyLicense(0)
+        End If
+
+        ' Copies wanted for the current merge row; _LabelCount counts up to it.
+        _MergeRecs = _MergeFile.CountLabels(_CurrentMerge, _LabelIdx, ReportGridHelper.SelectedItem)
+
+        _RTBString = _PrintedText
+        ' replace merge codes with actual data values
+        If ReportGridHelper.IsPrinting Then
+            _Rtb.Rtf = ReplaceMergeCodesFooPrinter(_PrintedText)
+            _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _Rtb.Rtf, _LabelIdx)
+        Else
+            _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _PrintedText, _LabelIdx)
+        End If
+
+        Dim areamergin(4) As Integer
+
+        areamergin(0) = ToHundredthInch(CInt(RectPrintableArea.Top))
+        areamergin(1) = ToHundredthInch(CInt(RectPrintableArea.Bottom))
+        areamergin(2) = ToHundredthInch(CInt(RectPrintableArea.Left))
+        areamergin(3) = ToHundredthInch(CInt(RectPrintableArea.Right))
+
+        'Create Marginx array Value in inches*1440/600 = Pixels
+        'Create Matgin array Value in inches*1440/600 = Pixels
+        Dim marginx(_LabelsPerRow) As Single
+        ' Two slots past the last row keep the index in range when a column wrap or action 2
+        ' moves RtbRowIdx to _RowsPerPage or _RowsPerPage + 1.
+        Dim marginy(_RowsPerPage + 1) As Single
+        Dim plusx As Single
+        Dim plusy As Single
+        Dim checkmarginxpos As Single
+        Dim checkmarginypos As Single
+
+
+        'Calculate marginal Rows current label position in pixels
+        If TopMargin > 0 Then
+            ' When the printer reports no hard margin, the label and page top margins are not
+            ' applied at all.
+            checkmarginypos = CInt(_AreaMargins(2) + _AreaMargins(7) - TopMargin)
+        Else
+            checkmarginypos = 0
+        End If
+
+        'Calculate Marginal Columns current label position in pixels
+        If LeftMargin > 0 Then
+            ' Label left margin plus page left margin, less the hard margin, because page
+            ' drawing starts at the printer's hard margin. Example: 20 + 30 - 25 = 25.
+            checkmarginxpos = CInt(_AreaMargins(0) + _AreaMargins(6) - LeftMargin)
+
+        Else
+            checkmarginxpos = 0
+        End If
+
+        For intCount = 0 To _LabelsPerRow - 1
+            plusx = (_AreaMargins(5) + _HorzLabelPitch) * (intCount)
+            ' Column n starts n pitches right of the first. Example: width 262.5, gap 12.5, n
+            ' = 1 gives 25 + 275 = 300, then 4320 twips.
+            marginx(intCount) = ToHundredthInch(CInt(checkmarginxpos + plusx))
+        Next
+        For intCount = 0 To _RowsPerPage - 1
+            plusy = (_AreaMargins(4) + _VertLabelPitch) * (intCount)
+            marginy(intCount) = ToHundredthInch(CInt(checkmarginypos + plusy))
+        Next
+        ' The text box width excludes both label side margins; the height below excludes only
+        ' the bottom margin, since the top margin is already in checkmarginypos.
+        marginColumnx = ToHundredthInch(CInt(_AreaMargins(5) - _AreaMargins(1) - _AreaMargins(0)))
+        marginRowx = ToHundredthInch(CInt(_AreaMargins(4) - _AreaMargins(3)))
+
+        Dim areapage(4) As Integer
+        If _PrintBackgroundImage = StringTable.GetString(149791) Then
+            Try
+                Select Case _ImageProcess
+                    Case StringTable.GetString(149788)
+                        BackgroundImage.BackgroundImageLayout = ImageLayout.None
+                    Case StringTable.GetString(149791)
+                        BackgroundImage.BackgroundImageLayout = ImageLayout.None
+                    Case StringTable.GetString(150978)
+                        BackgroundImage.BackgroundImageLayout = ImageLayout.Zoom
+                    Case Else
+                        BackgroundImage.BackgroundImageLayout = ImageLayout.Stretch
+                End Select
+
+                BackgroundImage.BackgroundImage = Image.FromFile(_Background)
+
+            Catch ex As Exception
+                ' A background that fails to load is cleared, so labels print without it.
+                _Background = String.Empty
+            End Try
+        End If
+
+        ' _MergeWork and _LabelIdx are fields, so each page resumes where the previous one
+        ' stopped.
+        While LabelsOnPage < _LabelLimit And _MergeWork < _LabelsWanted And RtbRowIdx < _RowsPerPage
+
+            areapage(0) = marginy(RtbRowIdx)
+            areapage(1) = areapage(0) + marginRowx
+            areapage(2) = marginx(RtbLabelIdx)
+            areapage(3) = areapage(2) + marginColumnx
+            ' Divides by 14.4 to go back to hundredths of an inch for Graphics drawing.
+            Dim spointPicture As New Point(CInt(areapage(2) / 14.4), CInt(areapage(0) / 14.4))
+
+            If _Background <> String.Empty And _PrintBackgroundImage = 1 Then
+                ' Process print image mode 
+                Dim brush As New TextureBrush(Image.FromFile(_Background), System.Drawing.Drawing2D.WrapMode.Tile)
+                BackgroundImage.Width = _AreaMargins(5) - _AreaMargins(1) - _AreaMargins(0)
+                BackgroundImage.Height = _AreaMargins(4) - _AreaMargins(3) - _AreaMargins(2)
+                If _ImageProcess = 1 Then
+                    ev.Graphics.FillRectangle(brush, New RectangleF(spointPicture.X - checkmarginxpos, spointPicture.Y - checkmarginypos, BackgroundImage.Width, BackgroundImage.Height))
+                Else
+
+                    ev.Graphics.DrawImage(BackgroundImage.BackgroundImage, New RectangleF(spointPicture.X - 2, spointPicture.Y, BackgroundImage.Width - 2, BackgroundImage.Height - 3))
+
+                End If
+
+                brush.Dispose()
+
+            End If
+
+            ' print 
+
+            _PageCount = 0
+            ' Each label formats the whole text from position 0.
+            _PageCount = _Rtb.FormatRange(False, ev, _PageCount, _Rtb.TextLength, areamergin, areapage)
+            LabelsOnPage += 1
+            _LabelCount += 1
+            _MergeWork += 1
+
+            RtbLabelIdx += 1
+            ' All copies of the current merge row are printed; move to the next row and
+            ' re-merge its values into the text.
+            If _LabelCount = _MergeRecs AndAlso _LabelIdx < _LabelRows Then
+                _LabelIdx += 1
+                If ReportGridHelper.IsPrinting Then
+                    _Rtb.Rtf = ReplaceMergeCodesFooPrinter(_PrintedText)
+                    _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _Rtb.Rtf, _LabelIdx)
+                Else
+                    _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _PrintedText, _LabelIdx)
+                End If
+
+                _MergeRecs = _MergeFile.CountLabels(_MergeFile.Name, _LabelIdx, ReportGridHelper.SelectedItem)
+                _LabelCount = 0
+
+                ' Action 1 starts the next merge row on a new line of labels.
+                If _PrinterActions = 1 Then
+                    RtbLabelIdx = _LabelsPerRow
+                    RtbRowIdx += 1
+                End If
+                ' Action 2 ends the page, so the next merge row starts on a new sheet.
+                If _PrinterActions = 2 Then
+                    RtbLabelIdx = _LabelsPerRow
+                    RtbRowIdx = _RowsPerPage
+                    LabelsOnPage = _LabelLimit
+                End If
+
+            End If
+            ' After action 1 the row was already advanced above, so this wrap advances it
+            ' again and the next merge row starts two rows further down.
+            If RtbLabelIdx = _LabelsPerRow Then
+                RtbLabelIdx = 0
+                RtbRowIdx += 1
+                areapage(0) = marginy(RtbRowIdx)
+                areapage(1) = areapage(0) + marginRowx
+            End If
+        End While
+
+        If ReportGridHelper.IsLoaded = False Then
+            NativeMethods.RunChecks()
+            NativeMethods.VerifyLicense(0)
+        End If
+
+        ' Dont print more than we have labels for 
+        ev.HasMorePages = _MergeWork < _LabelsWanted
+
+        wlicense.Dispose()
+        BackgroundImage.Dispose()
+    End Sub
+
+    Private Shared Function FixDotMatrixCodes(ByVal rtftext As String, ByVal cd1 As String, ByVal cd2 As String, ByVal cd3 As String, ByVal mf1 As String, ByVal mf2 As String, ByVal mf3 As String, ByVal lspace As String) As String
+        Dim ctdref As Integer
+        Dim workline As String = rtftext
+
+        Dim InputString As New System.Text.StringBuilder
+        ' Keeps the text up to 8 characters past the first marker; if that marker is absent,
+        ' IndexOf gives -1 and the first 7 characters are kept.
+        Dim posit As Integer = rtftext.IndexOf(StringTable.GetString(161837)) + 8
+        Dim foundCode As String = rtftext.Substring(0, posit)
+        InputString.Append(foundCode)
+        ' If this marker is absent, Substring(-1) throws.
+        posit = rtftext.IndexOf(StringTable.GetString(161854))
+        foundCode = rtftext.Substring(posit)
+
+        ' Non-empty tables are inserted in order 1, 2, 3, between the kept head and the tail.
+        If mf1 <> String.Empty Then
+            InputString.Append(mf1)
+        End If
+
+        If mf2 <> String.Empty Then
+            Dim work As String = mf2.Replace(StringTable.GetString(161875), StringTable.GetString(161882))
+            InputString.Append(mf2)
+        End If
+
+        If mf3 <> String.Empty Then
+            Dim work As String = mf3.Replace(StringTable.GetString(161875), StringTable.GetString(161889))
+            InputString.Append(mf3)
+        End If
+
+        ' add the final image block 
+        InputString.Append(StringTable.GetString(161896))
+        InputString.Append(ControlChars.Cr)
+        InputString.Append(ControlChars.Lf)
+        InputString.Append(foundCode)
+
+        workline = InputString.ToString()
+        InputString = Nothing
+
+        ' A code not found in the text is replaced by the prefix plus its characters 3-4 plus
+        ' one. Example: "12" there gives 13. Codes shorter than 5 characters or not numeric
+        ' there throw.
+        If cd1 <> String.Empty Then
+            If InStr(workline, cd1) = 0 Then
+                ctdref = CInt(cd1.Substring(3, 2)) + 1
+                cd1 = StringTable.GetString(161899) & CStr(ctdref)
+            End If
+        End If
+
+        If cd2 <> String.Empty Then
+            If InStr(workline, cd2) = 0 Then
+                ctdref = CInt(cd2.Substring(3, 2)) + 1
+                cd2 = StringTable.GetString(161899) & CStr(ctdref)
+            End If
+        End If
+
+        If cd3 <> String.Empty Then
+            If InStr(workline, cd3) = 0 Then
+                ctdref = CInt(cd3.Substring(3, 2)) + 1
+                cd3 = StringTable.GetString(161899) & CStr(ctdref)
+            End If
+        End If
+
+        ' Line spacing text is removed before the codes are replaced.
+        If lspace <> String.Empty Then
+            workline = System.Text.RegularExpressions.Regex.Replace(workline, System.Text.RegularExpressions.Regex.Escape(lspace), "")
+        End If
+
+        ' Both the given code and the fixed alternate are mapped to the same table marker.
+        If cd1 <> String.Empty Then
+
+            workline = System.Text.RegularExpressions.Regex.Replace(workline, System.Text.RegularExpressions.Regex.Escape(cd1), StringTable.GetString(161875))
+            workline = System.Text.RegularExpressions.Regex.Replace(workline, System.Text.RegularExpressions.Regex.Escape(StringTable.GetString(161906)), StringTable.GetString(161875))
+
+        End If
+
+        If cd2 <> String.Empty Then
+            workline = System.Text.RegularExpressions.Regex.Replace(workline, System.Text.RegularExpressions.Regex.Escape(cd2), StringTable.GetString(161882))
+            workline = System.Text.RegularExpressions.Regex.Replace(workline, System.Text.RegularExpressions.Regex.Escape(StringTable.GetString(161919)), StringTable.GetString(161882))
+        End If
+        If cd3 <> String.Empty Then
+            workline = System.Text.RegularExpressions.Regex.Replace(workline, System.Text.RegularExpressions.Regex.Escape(cd3), StringTable.GetString(161889))
+            workline = System.Text.RegularExpressions.Regex.Replace(workline, System.Text.RegularExpressions.Regex.Escape(StringTable.GetString(161932)), StringTable.GetString(161889))
+        End If
+
+        Return workline
+    End Function
+
+    ''' <summary>
+    ''' Multiplies by 14.4 (1440 / 100), so hundredths of an inch become twips. Example: 100
+    ''' (one inch) gives 1440.
+    ''' </summary>
+    Private Shared Function ToHundredthInch(ByVal checkpos2 As Integer) As Integer
+        Return Convert.ToInt32(checkpos2 * 14.4)
+    End Function
+
+    Private Sub PrintDoc_EndPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
+        ' Releases the text box's formatting state once the whole document is done.
+        _Rtb.FormatRangeDone()
+    End Sub
+    ''' <summary>
+    ''' Any failure while merging returns an empty string, so the label prints blank.
+    ''' </summary>
+    Private Function ReplaceMergeCodesSub(ByVal mfile As MergeFile, ByVal rtftext As String, ByVal tok As Integer) As String
+        Dim result As String
+
+        If tok = 46 Then
+            result = String.Empty
+        End If
+        ' Loads merge row tok; Var(0) to Var(9) fill the ten placeholders in order.
+        mfile.ReadMergeFileLine(_CurrentMerge, tok, ReportGridHelper.SelectedItem)
+        result = rtftext
+
+        Try
+
+            result = Regex.Replace(result, StringTable.GetString(161945), Regex.Escape(mfile.Var(0)))
+            result = Regex.Replace(result, StringTable.GetString(161958), Regex.Escape(mfile.Var(1)))
+            result = Regex.Replace(result, StringTable.GetString(161971), Regex.Escape(mfile.Var(2)))
+            result = Regex.Replace(result, StringTable.GetString(161984), Regex.Escape(mfile.Var(3)))
+            result = Regex.Replace(result, StringTable.GetString(161997), Regex.Escape(mfile.Var(4)))
+            result = Regex.Replace(result, StringTable.GetString(162010), Regex.Escape(mfile.Var(5)))
+            result = Regex.Replace(result, StringTable.GetString(162023), Regex.Escape(mfile.Var(6)))
+            result = Regex.Replace(result, StringTable.GetString(162036), Regex.Escape(mfile.Var(7)))
+            result = Regex.Replace(result, StringTable.GetString(162049), Regex.Escape(mfile.Var(8)))
+            result = Regex.Replace(result, StringTable.GetString(162062), Regex.Escape(mfile.Var(9)))
+
+        Catch ex As Exception
+            result = String.Empty
+        End Try
+
+        Return result
+
+    End Function
+    ''' <summary>
+    ''' A tag at index 0 is treated as not found, so the tag is added in front again.
+    ''' </summary>
+    Private Shared Function ReplaceMergeCodesFooPrinter(ByVal str As String) As Object
+        ' Universal add image tag Print Module 
+        Dim workblock As New System.Text.StringBuilder
+        Dim position As Integer
+        Dim imagetag As String = StringTable.GetString(162077)
+        Dim workstr As String
+        position = str.IndexOf(imagetag)
+
+        If position > 0 Then
+            ' Keeps text up to 4 characters past the tag start, skips the next character, then
+            ' inserts the tag and its extra text.
+            workblock.Append(str.Substring(0, position + 4))
+            workstr = str.Substring(position + 5)
+            workblock.Append(imagetag)
+            workblock.Append(StringTable.GetString(162088))
+            workblock.Append(workstr)
+        Else
+            workblock.Append(imagetag)
+            workblock.Append(str)
+        End If
+
+        Return workblock.ToString()
+    End Function
+
+    ''' <summary>
+    ''' Returns left, right, top, bottom of the printable area in hundredths of an inch; the
+    ''' fifth element stays 0.
+    ''' </summary>
+    Public Function CheckPrinterMargins() As Single()
+        ' this routine returns the physical printable area 
+        ' as required to modify existing Forms due to cut field errors
+
+        Dim docNew As New Printing.PrintDocument
+        Try
+            Dim value(4) As Single
+            Dim dlg As New PrintDialog
+            dlg = ReportGridHelper.PrinterDialog
+            ' The dialog result is not checked, so its printer settings are used even on
+            ' cancel.
+            Dim result = dlg.ShowDialog()
+            docNew.PrinterSettings = dlg.PrinterSettings
+            Dim pArea As RectangleF = docNew.DefaultPageSettings.PrintableArea
+            value(0) = pArea.Left
+            value(1) = pArea.Right
+            value(2) = pArea.Top
+            value(3) = pArea.Bottom
+            dlg.Dispose()
+            Return value
+        Finally
+            If docNew IsNot Nothing Then
+                docNew.Dispose()
+            End If
+        End Try
+
+    End Function
+
+End Class

@@ -1,0 +1,804 @@
+Imports System.IO
+Imports System.Text
+Imports System.Security.Cryptography
+Imports App.Reporting
+
+Public Class clsUserOptionsFile
+    'Properties and procedures to hold and access values stored in Options File
+    '  The procedures will write a brand new file as necessary
+    Dim _FName As String
+    Dim _FPt As Single
+    Dim _FSt1 As Short
+    Dim _FSt2 As Short
+    Dim _FSt3 As Short
+    Dim _Just As Short
+    Dim _Sys As Short
+    Dim _DF As String
+    Dim _DL As String
+    Dim _FOrL As Integer
+    Dim _Cs As Integer
+    Dim _Cm As Integer
+    Dim _Cl As Integer
+    Dim _VC As Integer
+    Dim _VA As Integer
+    Dim _FC As Integer
+    Dim _PrnName As String
+    Dim _Dot As String
+    Dim _BarPts As Single
+    Dim _BarFnt As String
+    Dim _PrnFnt1 As String
+    Dim _ScrnFnt1 As String
+    Dim _FntRep1 As String
+    Dim _ScrnPts1 As Single
+    Dim _PrnFnt2 As String
+    Dim _FntRep2 As String
+    Dim _ScrnPts2 As Single
+    Dim _PrnFnt3 As String
+    Dim _FntRep3 As String
+    Dim _ScrnPts3 As Single
+    Dim _Calib As Short
+    Dim _IntEnb As Integer
+    Dim _IntAuth As Integer
+    Dim _IntUID As String
+    Dim _IntPW As String
+    Dim _IntSvr As String
+    Dim _IntDB As String
+    Dim _intExt As Integer
+    Dim _intQty As Integer
+    Dim _PrntBy As Integer
+    Dim _FRt As String
+    Dim _ToRt As String
+    Dim _DTy As Integer
+    Dim _FDt As String
+    Dim _ToDt As String
+    Dim _FrmCut As String
+    Dim _ToCut As String
+    Dim _FrmSub As String
+    Dim _ToSub As String
+    Dim _FrmSty As String
+    Dim _ToSty As String
+    Dim _Excld As Integer
+    Dim _ISel As Integer
+    Dim _lbl1 As String
+    Dim _lbl2 As String
+    Dim _lbl3 As String
+
+    Public Sub New()
+        FontName = "" : FontPoints = 0 : FontBold = 0 : FontItalic = 0 : FontUnderline = 0 : Just = 0 : Units = 0 : DefaultForm = "" : DefaultLabel = ""
+        PrinterName = "" : BarcodePoints = 0 : BarcodeFont = "" : PrinterFont1 = "" : ScreenFont1 = "" : ScreenPoints1 = 0 : PrinterFont2 = "" : ScreenPoints2 = 0 : PrinterFont3 = "" : ScreenPoints3 = 0 : CalVal = 0
+        Label1 = "No Recent Files" : Label2 = "No Recent Files" : Label3 = "No Recent Files"
+    End Sub
+    Public Function WriteNewOptionsFile() As Boolean
+        Dim doc As XDocument = New XDocument(New XDeclaration("1.0", "", Nothing))
+        doc.Add(New XElement("Options", New XElement("ReportsFile", New XElement("rFname", ""), New XElement("rFsize", "")), New XElement("Font", New XElement("Name", ""), New XElement("Points", ""), New XElement("Bold", ""), New XElement("Italic", ""), New XElement("underline", "")), New XElement("Defaults", New XElement("Justification", ""), New XElement("TheoUnits", ""), New XElement("Name", ""), New XElement("DfltLbl", ""), New XElement("FormsOrLabels", ""), New XElement("CareSmall", ""), New XElement("CareMed", ""), New XElement("CareLg", ""), New XElement("VarAction", ""), New XElement("VarCount", ""), New XElement("FormChange", "")), New XElement("Printer", New XElement("Name", ""), New XElement("DotMat", ""), New XElement("BarcodeFont", ""), New XElement("BarCodePts", ""), New XElement("PrntFnt1", ""), New XElement("FntRep", ""), New XElement("ScrnPts", ""), New XElement("ScrnFnt1", ""), New XElement("PrntFnt2", ""), New XElement("FntRep2", ""), New XElement("ScrnPts2", ""), New XElement("PrntFnt3", ""), New XElement("FntRep3", ""), New XElement("ScrnPts3", "")), New XElement("Calibration", New XElement("CalVal", "")), New XElement("Interface", New XElement("IntEnb", ""), New XElement("IntAuth", ""), New XElement("IntUID", ""), New XElement("IntPW", ""), New XElement("IntSvr", ""), New XElement("IntDB", ""), New XElement("IntExt", ""), New XElement("IntQty", ""), New XElement("PrntBy", "")), New XElement("Report", New XElement("FromRout", ""), New XElement("ToRout", ""), New XElement("DTy", ""), New XElement("FDt", ""), New XElement("ToDt", ""), New XElement("FrmCut", ""), New XElement("ToCut", ""), New XElement("FromSub", ""), New XElement("ToSub", ""), New XElement("FromStyle", ""), New XElement("ToStyle", ""), New XElement("OptionalFields", ""), New XElement("IsSelect", "")), New XElement("RecentFiles", New XElement("RFile1", ""), New XElement("RFile2", ""), New XElement("RFile3", ""))))
+        Try
+            'Overwrites the file if one exists, otherwise creates a new file.
+            My.Computer.FileSystem.WriteAllText(ReportGridHelper.ReportTitle, doc.ToString(), False)
+        Catch ex As DirectoryNotFoundException
+            My.Computer.FileSystem.CreateDirectory(CStr(ReportGridHelper.SelectedItem))
+            My.Computer.FileSystem.WriteAllText(ReportGridHelper.ReportTitle, doc.ToString(), False)
+        Catch ex As Exception
+            Dim Msg As MsgBoxResult = MsgBox("Write Failed:", MsgBoxStyle.Critical, "Options File")
+        End Try
+    End Function
+    Public Function UpdateOptionsFile() As Boolean
+        Try
+            Dim doc As XDocument = XDocument.Load(ReportGridHelper.ReportTitle)
+            Dim AllRecords = From rc In doc.Elements("Options") Select rc
+            If AllRecords Is Nothing Then
+                Return False
+            End If
+            If ReportGridHelper.FormName Is Nothing Then ReportGridHelper.FormName = String.Empty
+            If ReportGridHelper.MergeFilePath <> "" And Not String.IsNullOrEmpty(ReportGridHelper.MergeFilePath) Then
+                AllRecords.Elements("ReportsFile").Elements("rFname").Value = ReportGridHelper.MergeFilePath
+                AllRecords.Elements("ReportsFile").Elements("rFsize").Value = ReportGridHelper.FormName
+                AllRecords.Elements("Font").Elements("Name").Value = FontName
+                AllRecords.Elements("Font").Elements("Points").Value = CStr(FontPoints)
+                AllRecords.Elements("Font").Elements("Bold").Value = CStr(FontBold)
+                AllRecords.Elements("Font").Elements("Italic").Value = CStr(FontItalic)
+                AllRecords.Elements("Font").Elements("underline").Value = CStr(FontUnderline)
+                AllRecords.Elements("Defaults").Elements("Justification").Value = CStr(Just)
+                AllRecords.Elements("Defaults").Elements("TheoUnits").Value = CStr(Units)
+                AllRecords.Elements("Defaults").Elements("Name").Value = DefaultForm
+                AllRecords.Elements("Defaults").Elements("DfltLbl").Value = DefaultLabel
+                AllRecords.Elements("Defaults").Elements("FormsOrLabels").Value = CStr(FormOrLabel)
+                AllRecords.Elements("Defaults").Elements("CareSmall").Value = CStr(CareSmall)
+                AllRecords.Elements("Defaults").Elements("CareMed").Value = CStr(CareMed)
+                AllRecords.Elements("Defaults").Elements("CareLg").Value = CStr(CareLg)
+                AllRecords.Elements("Defaults").Elements("VarAction").Value = CStr(VarAction)
+                AllRecords.Elements("Defaults").Elements("VarCount").Value = CStr(VarCount)
+                AllRecords.Elements("Defaults").Elements("FormChange").Value = CStr(FormChange)
+                AllRecords.Elements("Printer").Elements("Name").Value = PrinterName
+                If DotMatrix Is Nothing Then DotMatrix = ""
+                AllRecords.Elements("Printer").Elements("DotMat").Value = DotMatrix
+                AllRecords.Elements("Printer").Elements("BarcodeFont").Value = BarcodeFont
+                AllRecords.Elements("Printer").Elements("BarCodePts").Value = CStr(BarcodePoints)
+                AllRecords.Elements("Printer").Elements("PrntFnt1").Value = PrinterFont1
+                If FontReplacement1 Is Nothing Then FontReplacement1 = ""
+                AllRecords.Elements("Printer").Elements("FntRep").Value = FontReplacement1
+                AllRecords.Elements("Printer").Elements("ScrnPts").Value = CStr(ScreenPoints1)
+                AllRecords.Elements("Printer").Elements("ScrnFnt1").Value = ScreenFont1
+                AllRecords.Elements("Printer").Elements("PrntFnt2").Value = PrinterFont2
+                If FontReplacement2 Is Nothing Then FontReplacement2 = ""
+                AllRecords.Elements("Printer").Elements("FntRep2").Value = FontReplacement2
+                AllRecords.Elements("Printer").Elements("ScrnPts2").Value = CStr(ScreenPoints2)
+                AllRecords.Elements("Printer").Elements("PrntFnt3").Value = PrinterFont3
+                If FontReplacement3 Is Nothing Then FontReplacement3 = ""
+                AllRecords.Elements("Printer").Elements("FntRep3").Value = FontReplacement3
+                AllRecords.Elements("Printer").Elements("ScrnPts3").Value = CStr(ScreenPoints3)
+                AllRecords.Elements("Printer").Elements("Name").Value = PrinterName
+                AllRecords.Elements("Calibration").Elements("CalVal").Value = CStr(CalVal)
+                AllRecords.Elements("Interface").Elements("IntEnb").Value = CStr(IntfEnabled)
+                AllRecords.Elements("Interface").Elements("IntAuth").Value = CStr(IntfAuth)
+                If IntfUid Is Nothing Then IntfUid = ""
+                AllRecords.Elements("Interface").Elements("IntUID").Value = IntfUid
+                AllRecords.Elements("Interface").Elements("IntPW").Value = HashBack(IntfPass)
+                If IntfServer Is Nothing Then IntfServer = ""
+                AllRecords.Elements("Interface").Elements("IntSvr").Value = IntfServer
+                If IntfDB Is Nothing Then IntfDB = ""
+                AllRecords.Elements("Interface").Elements("IntDB").Value = IntfDB
+                AllRecords.Elements("Interface").Elements("IntExt").Value = CStr(IntfExtra)
+                AllRecords.Elements("Interface").Elements("IntQty").Value = CStr(IntfQty)
+                AllRecords.Elements("Interface").Elements("PrntBy").Value = CStr(PrintBy)
+                AllRecords.Elements("ReportsFile").Elements("RFile1").Value = Label1
+                AllRecords.Elements("ReportsFile").Elements("RFile2").Value = Label2
+                AllRecords.Elements("ReportsFile").Elements("RFile3").Value = Label3
+                doc.Save(ReportGridHelper.ReportTitle)
+                doc = Nothing
+            End If
+        Catch ex As InvalidCastException
+            Dim Msg As MsgBoxResult = MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
+            Exit Try
+        Catch ex As FileNotFoundException
+        End Try
+        Return True
+    End Function
+    Public Function UpdateSelections() As Boolean
+        Try
+            Dim doc As XDocument = XDocument.Load(ReportGridHelper.ReportTitle)
+            Dim AllRecords = From rc In doc.Elements("Options") Select rc
+
+            If AllRecords Is Nothing Then
+                Return False
+            End If
+
+            If ReportGridHelper.MergeFilePath <> "" And ReportGridHelper.MergeFilePath <> Nothing Then
+                With AllRecords.Elements("Report")
+                    .Elements("FromRout").Value = FromRout
+                    .Elements("ToRout").Value = ToRout
+                    .Elements("DTy").Value = CStr(DateType)
+                    .Elements("FDt").Value = FromDate
+                    .Elements("ToDt").Value = ToDate
+                    .Elements("Report").Elements("FrmCut").Value = FromCut
+                    .Elements("ToCut").Value = ToCut
+                    .Elements("FromSub").Value = FromSub
+                    .Elements("ToSub").Value = ToSub
+                    .Elements("FromStyle").Value = FromStyle
+                    .Elements("ToStyle").Value = ToStyle
+                    .Elements("Report").Elements("OptionalFields").Value = CStr(OptExclude)
+                    .Elements("Report").Elements("IsSelect").Value = CStr(ISelect)
+                End With
+            End If
+            doc.Save(ReportGridHelper.ReportTitle)
+            doc = Nothing
+        Catch ex As InvalidCastException
+            Dim Msg As MsgBoxResult = MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
+            Exit Try
+        Catch ex As FileNotFoundException
+        End Try
+        Return True
+    End Function
+    Public Function UpdateRecent() As Boolean
+        Dim el As New XElement("RFile1")
+        Dim el2 As New XElement("RFile2")
+        Dim el3 As New XElement("RFile3")
+        Try
+            Dim doc As XDocument = XDocument.Load(ReportGridHelper.ReportTitle)
+            Dim AllRecords = From rc In doc.Elements("Options").Elements("ReportsFile") Select rc
+            If AllRecords Is Nothing Then
+                Return False
+            End If
+            For Each rc As XElement In AllRecords
+                AllRecords.Elements("RFile1").Value = Label1
+                If AllRecords.Elements("RFile1").Value Is Nothing Then
+                    rc.Add(el)
+                    AllRecords.Elements("RFile1").Value = Label1
+                End If
+                AllRecords.Elements("RFile2").Value = Label2
+                If AllRecords.Elements("RFile2").Value Is Nothing Then
+                    rc.Add(el2)
+                    AllRecords.Elements("RFile2").Value = Label2
+                End If
+                AllRecords.Elements("RFile3").Value = Label3
+                If AllRecords.Elements("RFile3").Value Is Nothing Then
+                    rc.Add(el3)
+                    AllRecords.Elements("RFile3").Value = Label3
+                End If
+            Next
+            doc.Save(ReportGridHelper.ReportTitle)
+            doc = Nothing
+        Catch ex As InvalidCastException
+            Dim Msg As MsgBoxResult = MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
+            Exit Try
+        Catch ex As FileNotFoundException
+        End Try
+        Return True
+    End Function
+    Public Function ReadOptionsFile() As Boolean
+        Dim RegEx As New StringBuilder
+        Try
+            Dim AllRecords = From rc In XDocument.Load(ReportGridHelper.ReportTitle).Elements("Options") Select rc
+
+            ReportGridHelper.MergeFilePath = AllRecords.Elements("ReportsFile").Elements("rFname").Value
+            ReportGridHelper.FormName = AllRecords.Elements("ReportsFile").Elements("rFsize").Value
+            FontName = AllRecords.Elements("Font").Elements("Name").Value
+            FontPoints = CSng(AllRecords.Elements("Font").Elements("Points").Value)
+            FontBold = CShort(AllRecords.Elements("Font").Elements("Bold").Value)
+            FontItalic = CShort(AllRecords.Elements("Font").Elements("Italic").Value)
+            FontUnderline = CShort(AllRecords.Elements("Font").Elements("underline").Value)
+            Just = CShort(AllRecords.Elements("Defaults").Elements("Justification").Value)
+            Units = CShort(AllRecords.Elements("Defaults").Elements("TheoUnits").Value)
+            DefaultForm = AllRecords.Elements("Defaults").Elements("Name").Value
+            DefaultLabel = AllRecords.Elements("Defaults").Elements("DfltLbl").Value
+            FormOrLabel = CInt(AllRecords.Elements("Defaults").Elements("FormsOrLabels").Value)
+            CareSmall = CInt(AllRecords.Elements("Defaults").Elements("CareSmall").Value)
+            CareMed = CInt(AllRecords.Elements("Defaults").Elements("CareMed").Value)
+            CareLg = CInt(AllRecords.Elements("Defaults").Elements("CareLg").Value)
+            VarAction = CInt(AllRecords.Elements("Defaults").Elements("VarAction").Value)
+            VarCount = CInt(AllRecords.Elements("Defaults").Elements("VarCount").Value)
+            FormChange = CInt(AllRecords.Elements("Defaults").Elements("FormChange").Value)
+            PrinterName = AllRecords.Elements("Printer").Elements("Name").Value
+            DotMatrix = AllRecords.Elements("Printer").Elements("DotMat").Value
+            BarcodeFont = AllRecords.Elements("Printer").Elements("BarcodeFont").Value
+            BarcodePoints = CSng(AllRecords.Elements("Printer").Elements("BarCodePts").Value)
+            PrinterFont1 = AllRecords.Elements("Printer").Elements("PrntFnt1").Value
+            FontReplacement1 = AllRecords.Elements("Printer").Elements("FntRep").Value
+            ScreenPoints1 = CSng(AllRecords.Elements("Printer").Elements("ScrnPts").Value)
+            ReportGridHelper.StatusText = AllRecords.Elements("Printer").Elements("ScrnFnt1").Value
+            PrinterFont2 = AllRecords.Elements("Printer").Elements("PrntFnt2").Value
+            FontReplacement2 = AllRecords.Elements("Printer").Elements("FntRep2").Value
+            ScreenPoints2 = CSng(AllRecords.Elements("Printer").Elements("ScrnPts2").Value)
+            PrinterFont3 = AllRecords.Elements("Printer").Elements("PrntFnt3").Value
+            FontReplacement3 = AllRecords.Elements("Printer").Elements("FntRep3").Value
+            ScreenPoints3 = CSng(AllRecords.Elements("Printer").Elements("ScrnPts3").Value)
+            CalVal = CShort(AllRecords.Elements("Calibration").Elements("CalVal").Value)
+            IntfEnabled = CInt(AllRecords.Elements("Interface").Elements("IntEnb").Value)
+            IntfAuth = CInt(AllRecords.Elements("Interface").Elements("IntAuth").Value)
+            IntfUid = AllRecords.Elements("Interface").Elements("IntUID").Value
+            IntfPass = Decrypt(AllRecords.Elements("Interface").Elements("IntPW").Value)
+            IntfServer = AllRecords.Elements("Interface").Elements("IntSvr").Value
+            IntfDB = AllRecords.Elements("Interface").Elements("IntDB").Value
+            IntfExtra = CInt(AllRecords.Elements("Interface").Elements("IntExt").Value)
+            PrintBy = CInt(AllRecords.Elements("Interface").Elements("PrntBy").Value)
+            FromRout = AllRecords.Elements("Report").Elements("FromRout").Value
+            ToRout = AllRecords.Elements("Report").Elements("ToRout").Value
+            DateType = CInt(AllRecords.Elements("Report").Elements("DTy").Value)
+            FromDate = AllRecords.Elements("Report").Elements("FDt").Value
+            ToDate = AllRecords.Elements("Report").Elements("ToDt").Value
+            FromCut = AllRecords.Elements("Report").Elements("FrmCut").Value
+            ToCut = AllRecords.Elements("Report").Elements("ToCut").Value
+            FromSub = AllRecords.Elements("Report").Elements("FromSub").Value
+            ToSub = AllRecords.Elements("Report").Elements("ToSub").Value
+            FromStyle = AllRecords.Elements("Report").Elements("FromStyle").Value
+            ToStyle = AllRecords.Elements("Report").Elements("ToStyle").Value
+            OptExclude = CInt(AllRecords.Elements("Report").Elements("OptionalFields").Value)
+            ISelect = CInt(AllRecords.Elements("Report").Elements("IsSelect").Value)
+            Label1 = AllRecords.Elements("ReportsFile").Elements("RFile1").Value
+            Label2 = AllRecords.Elements("ReportsFile").Elements("RFile2").Value
+            Label3 = AllRecords.Elements("ReportsFile").Elements("RFile3").Value
+            Try
+                IntfQty = CInt(AllRecords.Elements("Interface").Elements("IntQty").Value)
+            Catch ex As InvalidCastException
+                IntfQty = 0
+            End Try
+            AllRecords = Nothing
+            If ReportGridHelper.MergeFilePath <> String.Empty And ReportGridHelper.MergeFilePath <> "No Recent File" Then
+                ReadOptionsFile = True
+            End If
+        Catch ex As InvalidOperationException
+        Catch ex As FileNotFoundException
+        End Try
+    End Function
+    Private Shared Function HashBack(ByVal valuetoHash As String) As String
+        Try
+            Dim byte_valuetoHash As Byte() = Encoding.UTF8.GetBytes(valuetoHash)
+            Dim byte_HashVal As Byte() = Encoding.UTF8.GetBytes(CrpHashValue("ENCRYPTION_PASSPHRASE"))
+            Dim byte_iniVector As Byte() = {50, 199, 10, 159, 132, 55, 236, 189, 51, 243, 244, 91, 17, 136, 39, 230}
+            Using rija As New RijndaelManaged()
+                Using MStream As New MemoryStream()
+                    Dim ICT As ICryptoTransform = rija.CreateEncryptor(byte_HashVal, byte_iniVector)
+                    Dim cstream As New CryptoStream(DirectCast(MStream, Stream), ICT, CryptoStreamMode.Write)
+                    cstream.Write(byte_valuetoHash, 0, byte_valuetoHash.Length)
+                    cstream.FlushFinalBlock()
+                    Dim returnVal As String = Convert.ToBase64String(MStream.ToArray())
+                    MStream.Close()
+                    cstream.Close()
+                    Return returnVal
+                End Using
+            End Using
+        Catch
+            Return ""
+        End Try
+    End Function
+    Private Shared Function Decrypt(ByVal valueToDecrypt As String) As String
+        Try
+            Dim byte_valuetoDecrypt As Byte() = Convert.FromBase64String(valueToDecrypt)
+            Dim byte_HashVal As Byte() = Encoding.UTF8.GetBytes(CrpHashValue("ENCRYPTION_PASSPHRASE"))
+            Dim byte_iniVector As Byte() = {50, 199, 10, 159, 132, 55, 236, 189, 51, 243, 244, 91, 17, 136, 39, 230}
+            Dim byte_decval As Byte() = New Byte(byte_valuetoDecrypt.Length - 1) {}
+
+            Using rija As New RijndaelManaged()
+                Using MStream As New MemoryStream(byte_valuetoDecrypt)
+                    Dim ICT As ICryptoTransform = rija.CreateDecryptor(byte_HashVal, byte_iniVector)
+                    Dim cstream As New CryptoStream(DirectCast(MStream, Stream), ICT, CryptoStreamMode.Read)
+                    cstream.Read(byte_decval, 0, byte_decval.Length)
+                    MStream.Close()
+                    cstream.Close()
+                End Using
+            End Using
+
+            Return Encoding.UTF8.GetString(byte_decval).Replace(ChrW(0), "")
+        Catch
+            Return ""
+        End Try
+    End Function
+    Private Shared Function CrpHashValue(ByVal valuetoHash As String) As String
+        Try
+            Dim byte_ValueToHash As Byte() = Encoding.UTF8.GetBytes(valuetoHash)
+            Dim m As New MD5CryptoServiceProvider()
+            Return Replace(BitConverter.ToString(m.ComputeHash(byte_ValueToHash)), "-", "")
+        Catch
+            Return ""
+        End Try
+    End Function
+#Region "Options File Properties"
+    Public Property FontName() As String
+        Get
+            Return _FName
+        End Get
+        Set(ByVal value As String)
+            _FName = value
+        End Set
+    End Property
+    Public Property FontPoints() As Single
+        Get
+            Return _FPt
+        End Get
+        Set(ByVal value As Single)
+            _FPt = value
+        End Set
+    End Property
+    Public Property FontBold() As Short
+        Get
+            Return _FSt1
+        End Get
+        Set(ByVal value As Short)
+            _FSt1 = value
+        End Set
+    End Property
+    Public Property FontItalic() As Short
+        Get
+            Return _FSt2
+        End Get
+        Set(ByVal value As Short)
+            _FSt2 = value
+        End Set
+    End Property
+    Public Property FontUnderline() As Short
+        Get
+            Return _FSt3
+        End Get
+        Set(ByVal value As Short)
+            _FSt3 = value
+        End Set
+    End Property
+    Public Property Just() As Short
+        Get
+            Return _Just
+        End Get
+        Set(ByVal value As Short)
+            _Just = value
+        End Set
+    End Property
+    Public Property Units() As Short
+        Get
+            Return _Sys
+        End Get
+        Set(ByVal value As Short)
+            _Sys = value
+        End Set
+    End Property
+    Public Property DefaultForm() As String
+        Get
+            Return _DF
+        End Get
+        Set(ByVal value As String)
+            _DF = value
+        End Set
+    End Property
+    Public Property DefaultLabel() As String
+        Get
+            Return _DL
+        End Get
+        Set(ByVal value As String)
+            _DL = value
+        End Set
+    End Property
+    Public Property FormOrLabel() As Integer
+        Get
+            Return _FOrL
+        End Get
+        Set(ByVal value As Integer)
+            _FOrL = value
+        End Set
+    End Property
+    Public Property CareSmall() As Integer
+        Get
+            Return _Cs
+        End Get
+        Set(ByVal value As Integer)
+            _Cs = value
+        End Set
+    End Property
+    Public Property CareMed() As Integer
+        Get
+            Return _Cm
+        End Get
+        Set(ByVal value As Integer)
+            _Cm = value
+        End Set
+    End Property
+    Public Property CareLg() As Integer
+        Get
+            Return _Cl
+        End Get
+        Set(ByVal value As Integer)
+            _Cl = value
+        End Set
+    End Property
+    Public Property VarCount() As Integer
+        Get
+            Return _VC
+        End Get
+        Set(ByVal value As Integer)
+            _VC = value
+        End Set
+    End Property
+    Public Property VarAction() As Integer
+        Get
+            Return _VA
+        End Get
+        Set(ByVal value As Integer)
+            _VA = value
+        End Set
+    End Property
+    Public Property FormChange() As Integer
+        Get
+            Return _FC
+        End Get
+        Set(ByVal value As Integer)
+            _FC = value
+        End Set
+    End Property
+    Public Property PrinterName() As String
+        Get
+            Return _PrnName
+        End Get
+        Set(ByVal value As String)
+            _PrnName = value
+        End Set
+    End Property
+    Public Property DotMatrix() As String
+        Get
+            Return _Dot
+        End Get
+        Set(ByVal value As String)
+            _Dot = value
+        End Set
+    End Property
+    Public Property BarcodePoints() As Single
+        Get
+            Return _BarPts
+        End Get
+        Set(ByVal value As Single)
+            _BarPts = value
+        End Set
+    End Property
+    Public Property BarcodeFont() As String
+        Get
+            Return _BarFnt
+        End Get
+        Set(ByVal value As String)
+            _BarFnt = value
+        End Set
+    End Property
+    Public Property PrinterFont1() As String
+        Get
+            Return _PrnFnt1
+        End Get
+        Set(ByVal value As String)
+            _PrnFnt1 = value
+        End Set
+    End Property
+    Public Property ScreenFont1() As String
+        Get
+            Return _ScrnFnt1
+        End Get
+        Set(ByVal value As String)
+            _ScrnFnt1 = value
+        End Set
+    End Property
+    Public Property FontReplacement1() As String
+        Get
+            Return _FntRep1
+        End Get
+        Set(ByVal value As String)
+            _FntRep1 = value
+        End Set
+    End Property
+    Public Property ScreenPoints1() As Single
+        Get
+            Return _ScrnPts1
+        End Get
+        Set(ByVal value As Single)
+            _ScrnPts1 = value
+        End Set
+    End Property
+    Public Property PrinterFont2() As String
+        Get
+            Return _PrnFnt2
+        End Get
+        Set(ByVal value As String)
+            _PrnFnt2 = value
+        End Set
+    End Property
+    Public Property FontReplacement2() As String
+        Get
+            Return _FntRep2
+        End Get
+        Set(ByVal value As String)
+            _FntRep2 = value
+        End Set
+    End Property
+    Public Property ScreenPoints2() As Single
+        Get
+            Return _ScrnPts2
+        End Get
+        Set(ByVal value As Single)
+            _ScrnPts2 = value
+        End Set
+    End Property
+    Public Property PrinterFont3() As String
+        Get
+            Return _PrnFnt3
+        End Get
+        Set(ByVal value As String)
+            _PrnFnt3 = value
+        End Set
+    End Property
+    Public Property FontReplacement3() As String
+        Get
+            Return _FntRep3
+        End Get
+        Set(ByVal value As String)
+            _FntRep3 = value
+        End Set
+    End Property
+    Public Property ScreenPoints3() As Single
+        Get
+            Return _ScrnPts3
+        End Get
+        Set(ByVal value As Single)
+            _ScrnPts3 = value
+        End Set
+    End Property
+    Public Property CalVal() As Short
+        Get
+            Return _Calib
+        End Get
+        Set(ByVal value As Short)
+            _Calib = value
+        End Set
+    End Property
+    Public Property IntfEnabled() As Integer
+        Get
+            Return _IntEnb
+        End Get
+        Set(ByVal value As Integer)
+            _IntEnb = value
+        End Set
+    End Property
+    Public Property IntfAuth() As Integer
+        Get
+            Return _IntAuth
+        End Get
+        Set(ByVal value As Integer)
+            _IntAuth = value
+        End Set
+    End Property
+    Public Property IntfUid() As String
+        Get
+            Return _IntUID
+        End Get
+        Set(ByVal value As String)
+            _IntUID = value
+        End Set
+    End Property
+    Public Property IntfPass() As String
+        Get
+            Return _IntPW
+        End Get
+        Set(ByVal value As String)
+            _IntPW = value
+        End Set
+    End Property
+    Public Property IntfServer() As String
+        Get
+            Return _IntSvr
+        End Get
+        Set(ByVal value As String)
+            _IntSvr = value
+        End Set
+    End Property
+    Public Property IntfDB() As String
+        Get
+            Return _IntDB
+        End Get
+        Set(ByVal value As String)
+            _IntDB = value
+        End Set
+    End Property
+    Public Property IntfExtra() As Integer
+        Get
+            Return _intExt
+        End Get
+        Set(ByVal value As Integer)
+            _intExt = value
+        End Set
+    End Property
+    Public Property IntfQty() As Integer
+        Get
+            Return _intQty
+        End Get
+        Set(ByVal value As Integer)
+            _intQty = value
+        End Set
+    End Property
+    Public Property PrintBy() As Integer
+        Get
+            Return _PrntBy
+        End Get
+        Set(ByVal value As Integer)
+            _PrntBy = value
+        End Set
+    End Property
+    Public Property FromRout() As String
+        Get
+            Return _FRt
+        End Get
+        Set(ByVal value As String)
+            _FRt = value
+        End Set
+    End Property
+    Public Property ToRout() As String
+        Get
+            Return _ToRt
+        End Get
+        Set(ByVal value As String)
+            _ToRt = value
+        End Set
+    End Property
+    Public Property DateType() As Integer
+        Get
+            Return _DTy
+        End Get
+        Set(ByVal value As Integer)
+            _DTy = value
+        End Set
+    End Property
+    Public Property FromDate() As String
+        Get
+            Return _FDt
+        End Get
+        Set(ByVal value As String)
+            _FDt = value
+        End Set
+    End Property
+    Public Property ToDate() As String
+        Get
+            Return _ToDt
+        End Get
+        Set(ByVal value As String)
+            _ToDt = value
+        End Set
+    End Property
+    Public Property FromCut() As String
+        Get
+            Return _FrmCut
+        End Get
+        Set(ByVal value As String)
+            _FrmCut = value
+        End Set
+    End Property
+    Public Property ToCut() As String
+        Get
+            Return _ToCut
+        End Get
+        Set(ByVal value As String)
+            _ToCut = value
+        End Set
+    End Property
+    Public Property FromSub() As String
+        Get
+            Return _FrmSub
+        End Get
+        Set(ByVal value As String)
+            _FrmSub = value
+        End Set
+    End Property
+    Public Property ToSub() As String
+        Get
+            Return _ToSub
+        End Get
+        Set(ByVal value As String)
+            _ToSub = value
+        End Set
+    End Property
+    Public Property FromStyle() As String
+        Get
+            Return _FrmSty
+        End Get
+        Set(ByVal value As String)
+            _FrmSty = value
+        End Set
+    End Property
+    Public Property ToStyle() As String
+        Get
+            Return _ToSty
+        End Get
+        Set(ByVal value As String)
+            _ToSty = value
+        End Set
+    End Property
+    Public Property OptExclude() As Integer
+        Get
+            Return _Excld
+        End Get
+        Set(ByVal value As Integer)
+            _Excld = value
+        End Set
+    End Property
+    Public Property ISelect() As Integer
+        Get
+            Return _ISel
+        End Get
+        Set(ByVal value As Integer)
+            _ISel = value
+        End Set
+    End Property
+    Public Property Label1() As String
+        Get
+            Return _lbl1
+        End Get
+        Set(ByVal value As String)
+            _lbl1 = value
+        End Set
+    End Property
+    Public Property Label2() As String
+        Get
+            Return _lbl2
+        End Get
+        Set(ByVal value As String)
+            _lbl2 = value
+        End Set
+    End Property
+    Public Property Label3() As String
+        Get
+            Return _lbl3
+        End Get
+        Set(ByVal value As String)
+            _lbl3 = value
+        End Set
+    End Property
+#End Region
+End Class

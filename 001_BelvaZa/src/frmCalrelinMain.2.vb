@@ -1,0 +1,461 @@
+Imports System.Drawing.Text
+Imports System.IO
+Imports System.Text
+Imports App.Reporting
+
+Partial Public Class frmCalrelinMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Starts the Main Form
+    ''' </summary>
+    ''' <param name="sender"></param>
+    ''' <param name="e"></param>
+    ''' <remarks></remarks>
+    Private Sub OnMainFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        'Get the Path to My Documents
+        ReportGridHelper.LabelName = New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)).FullName
+        ReportGridHelper.SelectedItem = GetDataRootPath()
+
+        ReportGridHelper.ReportTitle = My.Computer.FileSystem.CombinePath(CStr(ReportGridHelper.SelectedItem), "Options.xml")
+
+        ' LabelName held the My Documents path until now. From here on it is the help file path
+        ' given to HelpProvider1.
+        ReportGridHelper.LabelName = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelName, "Careform Adv.chm")
+
+        Text = "Careform Advanced v1.63"
+        ' A missing Options.xml is treated as a first run: choose the path, create the default
+        ' forms, then set the options. Cancelling the path dialog ends the program.
+        If Not File.Exists(ReportGridHelper.ReportTitle) Then
+            Using fIP As New frmInitialPath
+                ' The splash screen runs on its own thread, so it is disposed through Invoke, and
+                ' this happens before the dialog opens.
+                If (My.Application.SplashScreen IsNot Nothing) Then My.Application.SplashScreen.Invoke(New DisposeAction(AddressOf My.Application.SplashScreen.Dispose))
+                ' Centres the dialog horizontally on the working area. A 1920 pixel area and a 400
+                ' pixel dialog give Left = 760.
+                fIP.Left = (My.Computer.Screen.WorkingArea.Width - fIP.Width) / 2
+                fIP.TopLevel = True
+                If fIP.ShowDialog = Windows.Forms.DialogResult.Cancel Then End
+                EnsureDefaultForms()
+                Using fOS As New frmOptionsScreen
+                    fOS.ShowDialog()
+                End Using
+            End Using
+        End If
+        _showRulers = True
+        HelpProvider1.HelpNamespace = ReportGridHelper.LabelName
+        ' LoadUserOptions as shown always returns 1, which is the value of DialogResult.OK, so
+        ' startup ends here only if that return value changes.
+        Select Case LoadUserOptions()
+            Case Windows.Forms.DialogResult.OK
+
+            Case Else
+                End
+        End Select
+
+        ' Without FONT_DB, OK recreates the folder and default forms and continues, while Cancel
+        ' ends the program.
+        If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, (FONT_DB))) Then
+            If (My.Application.SplashScreen IsNot Nothing) Then My.Application.SplashScreen.Invoke(New DisposeAction(AddressOf My.Application.SplashScreen.Dispose))
+            Dim sb As StringBuilder = New StringBuilder
+            sb.Append("Could not find " & FONT_DB & "in the Directory ")
+            sb.Append(ReportGridHelper.MergeFilePath)
+            sb.Append(vbCrLf & vbCrLf)
+            sb.Append("Copy " & FONT_DB & " into the Directory and Re-Start CareForm. Otherwise, this program will terminate")
+            Select Case MsgBox(sb.ToString, MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "CaerForm Cannot Find Data File")
+                Case MsgBoxResult.Ok
+                    EnsureDefaultForms()
+                Case Else
+                    End
+            End Select
+        End If
+        UpdateFormStatus()
+
+        If _lineText <> "" And _lineText <> cNoForm Then LoadLabelFromDB(_lineText)
+
+        'Post create set up
+        If LabelContentsRTB.Visible Then
+            LabelContentsRTB.Top = 0
+            Dim bFocussed As Boolean = LabelContentsRTB.Focus
+        End If
+    End Sub
+
+
+    Private Sub EnsureDefaultForms()
+        ' CreateDirectory also creates missing parent folders and does nothing if the folder
+        ' exists, so repeated calls are harmless.
+        System.IO.Directory.CreateDirectory(ReportGridHelper.MergeFilePath)
+        Dim lCareFormLabels As clsCareForm = New clsCareForm
+        lCareFormLabels.CreateDefaultForms()
+    End Sub
+
+    Private Sub UpdateFormStatus()
+        _currentFilePath = _clipboardText
+        ' With neither a default form nor a default label, the intro text is shown and the panel
+        ' is hidden.
+        If _clipboardText = String.Empty And _lineText = String.Empty Then
+            LabelFormPanel.Visible = False
+            LabelContentsRTB.Rtf = LocalizedResources.IntroRtf
+            ToolStripStatusLabel2.Text = cNoForm
+        Else
+            _currentFilePath = _clipboardText
+            ApplyLabelFont()
+            ToolStripStatusLabel2.Text = _clipboardText
+            LabelFormPanel.Visible = True
+        End If
+
+        'set change flags
+        _fileModified = False
+
+        ' Opacity is a fraction from 0 to 1 and larger values are clamped, so this shows the form
+        ' fully opaque.
+        Me.Opacity = 100
+
+    End Sub
+
+    ''' <summary>
+    ''' Loads things from the options file
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Function LoadUserOptions() As DialogResult
+        Dim lUserOptions As clsUserOptionsFile = New clsUserOptionsFile
+
+        Dim lOptionsPath As String
+        If lUserOptions.ReadOptionsFile Then
+            lOptionsPath = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, FONT_DB)
+        Else
+            lOptionsPath = String.Empty
+        End If
+
+        ' When the options file cannot be read the path is empty and File.Exists returns False for
+        ' it. The inner check then still creates the default forms if FONT_DB is missing.
+        If Not File.Exists(lOptionsPath) Then
+            If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, FONT_DB)) Then
+                Dim lCareFormForms As clsCareForm = New clsCareForm
+                Dim bWasEmpty As Boolean = lCareFormForms.CreateDefaultForms
+            End If
+        End If
+
+        _lineText = lUserOptions.DefaultLabel
+        _clipboardText = lUserOptions.DefaultForm
+
+        'load variables in local memory per user prefs.
+
+        ApplyUserOptions(lUserOptions)
+
+        Dim lItem As Integer = 1
+        Dim lSMDD As System.Windows.Forms.ToolStripMenuItem = FileToolStripMenuItem
+        Dim lIndex As Integer = lSMDD.DropDownItems.IndexOf(Recent)
+        Dim lDD As System.Windows.Forms.ToolStripMenuItem = lSMDD.DropDownItems.Item(lIndex)
+        lIndex = lDD.DropDownItems.IndexOf(Label1)
+        ' Recent must be in the File menu, and Label1 to Label3 must be in Recent. Otherwise
+        ' IndexOf returns -1 and the Item lookup throws. An unset entry shows cNoLabel.
+        If lUserOptions.Label1 Is Nothing Then
+            lDD.DropDownItems.Item(lIndex).Text = cNoLabel
+        Else
+            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.Label1
+        End If
+        lIndex = lDD.DropDownItems.IndexOf(Label2)
+        If lUserOptions.Label2 Is Nothing Then
+            lDD.DropDownItems.Item(lIndex).Text = cNoLabel
+        Else
+            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.Label2
+        End If
+        lIndex = lDD.DropDownItems.IndexOf(Label3)
+        If lUserOptions.Label3 Is Nothing Then
+            lDD.DropDownItems.Item(lIndex).Text = cNoLabel
+        Else
+            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.Label3
+        End If
+
+        lUserOptions = Nothing
+        Return lItem
+
+    End Function
+
+    Private Shared Function GetDataRootPath() As String
+
+        ' Keeps the text up to 24 characters past the last backslash of UserAppDataPath, then
+        ' appends CareForm. Substring throws if fewer than 23 characters follow that backslash.
+        Return Windows.Forms.Application.UserAppDataPath.Substring(0, Windows.Forms.Application.UserAppDataPath.LastIndexOf("\") + 24) & "CareForm"
+
+    End Function
+
+    Private Sub ApplyUserOptions(userOptions As clsUserOptionsFile)
+        'load variables in local memory per user prefs.
+
+        _pictureFileName = userOptions.FontName
+        ' ApplyLabelFont reads these fields as follows: _rulerScale is the point size and
+        ' _pictureFileName the font name. _marginLeft means bold, _marginRight italic and
+        ' _marginTop underline, each only when it equals 1.
+        _rulerScale = userOptions.FontPoints()
+        _marginLeft = userOptions.FontBold()
+        _marginRight = userOptions.FontItalic
+        _marginTop = userOptions.FontUnderline
+        _alignmentIndex = userOptions.Just
+        _selectedFontSize = userOptions.Units
+        ReportGridHelper.PrintUnits = _selectedFontSize
+        _clipboardText = userOptions.DefaultForm
+        _careSmallSize = userOptions.CareSmall
+        CareMed = userOptions.CareMed
+        _careLgSize = userOptions.CareLg
+        _pageCount = userOptions.VarAction
+        _printerName = userOptions.PrinterName
+        _calibrationValue = userOptions.CalVal
+
+    End Sub
+
+    Private Sub ApplyLabelFont()
+
+        ' r(0) gives the panel size, and r(1) gives the bounds of the writing area and the text
+        ' box.
+        Dim r(1) As Rectangle
+        Dim cF As clsCareForm = New clsCareForm
+        Dim lFontPtSz As Single
+        Dim lFontName As String
+        Dim lFontStyle As Short
+
+        Using lFontList As InstalledFontCollection = New InstalledFontCollection
+            Dim fontFamilies() As FontFamily = lFontList.Families
+
+            ' Visual Basic treats Nothing as an empty string in this comparison, so an empty
+            ' MergeFilePath also skips the sizing.
+            If ReportGridHelper.MergeFilePath <> Nothing And ReportGridHelper.MergeFilePath <> cNoForm Then
+                If cF.ReadForm(_clipboardText) Then
+                    r = ReportGridHelper.ComputePrintAreas(Me.CreateGraphics(), cF, _calibrationValue)
+                    ' A NullReferenceException while sizing is caught, so earlier sizes stay and
+                    ' the font setup below still runs.
+                    Try
+                        With r(0)
+                            LabelFormPanel.Width = .Width()
+                            LabelFormPanel.Height = .Height()
+                            WriteLabelPB.Left = LabelFormPanel.Left
+                            WriteLabelPB.Top = LabelFormPanel.Top + LabelFormPanel.Height - WriteLabelPB.Height
+                        End With
+
+                        With r(1)
+                            WriteLabelPB.Width = .Width()
+                            WriteLabelPB.Height = .Height()
+                            WriteLabelPB.SetBounds(.X, .Y, .Width, .Height)
+                            LabelContentsRTB.Width = .Width
+                            LabelContentsRTB.Height = .Height
+                            LabelContentsRTB.SetBounds(.X, .Y, .Width, .Height)
+                        End With
+                    Catch n As NullReferenceException
+                    End Try
+                End If
+
+                lFontPtSz = _rulerScale
+                lFontName = _pictureFileName
+                LabelFormPanel.BackColor = Color.Lime
+
+                ' If no installed family matches the saved name, the RichTextBox keeps its current
+                ' font.
+                For Each lFontFamily As FontFamily In fontFamilies
+                    If lFontFamily.Name = lFontName Then
+                        If _marginLeft = 1 And lFontFamily.IsStyleAvailable(FontStyle.Bold) Then
+                            lFontStyle = FontStyle.Bold
+                        End If
+                        If _marginTop = 1 And lFontFamily.IsStyleAvailable(FontStyle.Underline) Then
+                            ' FontStyle values are flags (Bold 1, Italic 2, Underline 4), and each
+                            ' is added at most once, so addition acts as Or. Example: bold,
+                            ' underline and italic give 1 + 4 + 2 = 7.
+                            lFontStyle += FontStyle.Underline
+                        End If
+                        If _marginRight = 1 And lFontFamily.IsStyleAvailable(FontStyle.Italic) Then
+                            lFontStyle += FontStyle.Italic
+                        End If
+                        LabelContentsRTB.Font = New Font(lFontFamily, lFontPtSz, ToFontStyle(lFontStyle))
+                    End If
+                Next
+
+                ' Alignment index 1 is centre, 2 is right and any other value is left.
+                ' SelectionAlignment acts on the current selection or paragraph.
+                Select Case _alignmentIndex
+                    Case 1
+                        LabelContentsRTB.SelectionAlignment = HorizontalAlignment.Center
+                    Case 2
+                        LabelContentsRTB.SelectionAlignment = HorizontalAlignment.Right
+                    Case Else
+                        LabelContentsRTB.SelectionAlignment = HorizontalAlignment.Left
+                End Select
+
+            End If
+        End Using
+
+    End Sub
+
+    Private Sub OnEditLabelClick(sender As Object, e As EventArgs) Handles SaveTSB.Click, SaveMI.Click
+        EditLabel()
+    End Sub
+
+    Private Sub EditLabel()
+        Dim lSelector As frmLabelSelector = New frmLabelSelector With {
+            .SaveLabel = True,
+            .CurrentForm = _currentFilePath,
+            .CurrentLabel = _currentFileName,
+            .RtfText = LabelContentsRTB.Rtf,
+            .DotMatrix = _fontSelectorMode,
+            .FTable1 = _copiedLineText,
+            .FTable2 = _cutLineText,
+            .FTable3 = _pasteBuffer,
+            .FCode1 = _variableName,
+            .FCode2 = _careSymbolName,
+            .FCode3 = _graphicFileName,
+            .Background = _barcodeText,
+            .BackgroundImageLayout = WriteLabelPB.BackgroundImageLayout,
+            .FFLineSpacing = _labelTitle,
+            .CalVal = _calibrationValue}
+        Dim lSaved As Boolean = lSelector.ShowDialog()
+        ' Saving in the selector clears the modified flag. This method never sets it.
+        If _fileModified Then
+            _fileModified = Not lSelector.ChangesSaved
+        End If
+        If lSelector.ChangesSaved Then
+            _currentFilePath = lSelector.CurrentForm
+            _currentFileName = lSelector.CurrentLabel
+        End If
+        lSelector.Dispose()
+        SaveTSB.Enabled = _fileModified
+        SaveMI.Enabled = _fileModified
+        ' Printing is allowed only when nothing is unsaved and a real form is selected.
+        If Not _fileModified Then
+            PrintTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+            PrintMI.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+        Else
+            PrintTSB.Enabled = False
+            PrintMI.Enabled = False
+        End If
+        If _currentFileName <> String.Empty And _currentFileName <> cNoForm Then
+            AddRecentFile(_currentFileName)
+        End If
+        LabelContentsRTB.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' Calls up the Label Selector Screen and possibly eventually accepts and processes returned form and label
+    ''' </summary>
+    ''' <param name="sender">Ritualistically passed</param>
+    ''' <param name="e">Ritualistically passed</param>
+    ''' <remarks></remarks>
+    Private Sub OnOpenLabelClick(sender As Object, e As EventArgs) Handles OpenTSB.Click, OpenMI.Click
+
+        Dim lAbort As Boolean = True
+        Dim lSystemPath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, THUMBDB)
+        Dim lFileExists As Boolean
+
+        _showRulers = False
+
+        ' The save caution is shown only for a visible, chosen and modified form. If it returns
+        ' False, the current form and label reset to cNoForm.
+        If LabelFormPanel.Width > 0 And _currentFilePath <> String.Empty And _currentFilePath <> cNoForm And _fileModified Then
+            lFileExists = CautionSaveIsRecommended()
+        Else
+            lFileExists = True
+        End If
+
+        Me.Cursor = Cursors.WaitCursor
+        If Not lFileExists Then
+            _currentFileName = cNoForm
+            _currentFilePath = cNoForm
+        End If
+
+        'start
+        lFileExists = My.Computer.FileSystem.FileExists(lSystemPath)
+        Me.Cursor = Cursors.Default
+
+        ' Without the THUMBDB file the new-label dialog runs instead, and lAbort becomes False so
+        ' the selector is skipped.
+        If Not lFileExists Then
+            Dim fNL As DialogNewLabel = New DialogNewLabel
+            With fNL
+                .CalVal = _calibrationValue
+                .CurrentLabel = _currentFileName
+            End With
+            fNL.ShowDialog()
+            ToolStripStatusLabel2.Text = fNL.CurrentForm
+            ToolStripStatusLabel4.Text = fNL.CurrentLabel
+            fNL.Dispose()
+            lAbort = False
+        End If
+
+        Dim p As New frmLabelSelector
+        If lAbort Then
+            p.SaveLabel = False
+            p.CalVal = _calibrationValue
+            If LabelFormPanel.Width > 0 Then
+                p.CurrentLabel = _currentFileName
+                p.CurrentForm = _currentFilePath
+                p.Background = _barcodeText
+                p.BackgroundImageLayout = WriteLabelPB.BackgroundImageLayout
+                Me.LabelFormPanel.Visible = False
+            End If
+
+            lFileExists = p.ShowDialog()
+
+            ' Returned settings are applied only when the selector sets its Tag to
+            ' FORM_UPDATE_TAG; otherwise the existing ones stay.
+            If p.Tag = FORM_UPDATE_TAG Then
+                _fontSelectorMode = p.DotMatrix()
+                _copiedLineText = p.FTable1
+                _cutLineText = p.FTable2
+                _pasteBuffer = p.FTable3
+                _variableName = p.FCode1
+                _careSymbolName = p.FCode2
+                _graphicFileName = p.FCode3
+                ' Mode 0 shows the lime background and any other mode shows royal blue.
+                If _fontSelectorMode = 0 Then
+                    LabelFormPanel.BackColor = Color.Lime
+                Else
+                    LabelFormPanel.BackColor = Color.RoyalBlue
+                End If
+                ToolStripStatusLabel2.Text = p.CurrentForm
+                ToolStripStatusLabel4.Text = p.CurrentLabel
+
+                Try
+                    Select Case ReportGridHelper.PrinterName
+                        Case BACKDRP_STRETCH_TO_FIT
+                            WriteLabelPB.BackgroundImageLayout = ImageLayout.Tile
+                        Case Else
+                            WriteLabelPB.BackgroundImageLayout = ImageLayout.Stretch
+                    End Select
+                    WriteLabelPB.BackgroundImage = Image.FromFile(p.Background)
+                    _barcodeText = p.Background
+                    ReportGridHelper.ProfileName = BACKDRP_STRETCH_TO_FIT
+                Catch ex As Exception
+                    WriteLabelPB.BackgroundImage = Nothing
+                    _barcodeText = String.Empty
+                    ReportGridHelper.ProfileName = BACKDRP_NONE
+                End Try
+            End If
+
+        End If
+
+        p.Dispose()
+        ' The status bar labels carry the chosen form and label out of both dialogs, so the
+        ' current path and name are read back from them here.
+        _currentFilePath = ToolStripStatusLabel2.Text()
+        _currentFileName = ToolStripStatusLabel4.Text
+
+        PrintTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+        PrintMI.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+        GraphicsTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+
+        ' A freshly opened label starts with no unsaved changes.
+        _fileModified = False
+
+        LoadLabelFromDB(_currentFileName)
+
+        _defaultSaveFolder = LabelContentsRTB.Rtf()
+        Dim lPoint As Point = LabelContentsRTB.GetPositionFromCharIndex(LabelContentsRTB.Text.Length)
+
+        If _currentFileName <> String.Empty And _currentFileName <> cNoForm Then
+            AddRecentFile(_currentFileName)
+            DeleteTSB.Enabled = True
+            DeleteMenuItem.Enabled = True
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmOptionsScreen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPath As System.Windows.Forms.TabPage
+    Friend WithEvents PanelPath As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonBrowseGraphics As System.Windows.Forms.Button
+    Friend WithEvents ButtonBrowseData As System.Windows.Forms.Button
+    Friend WithEvents TextBoxGraphicFiles As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLabelsForms As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TabForm As System.Windows.Forms.TabPage
+    Friend WithEvents PanelForm As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents RadioButtonMM As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonCM As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonInch As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonLabel As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonForm As System.Windows.Forms.RadioButton
+    Friend WithEvents ComboBoxForm As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents MaskedTextCareLg As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents MaskedTextCareMed As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents MaskedTextCareSmall As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelRPP As System.Windows.Forms.Label
+    Friend WithEvents LabelLPR As System.Windows.Forms.Label
+    Friend WithEvents LabelWidth As System.Windows.Forms.Label
+    Friend WithEvents LabelHeight As System.Windows.Forms.Label
+    Friend WithEvents LabelFormDes As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TabFont As System.Windows.Forms.TabPage
+    Friend WithEvents PanelFont As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmOptionsScreen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonSetFont As System.Windows.Forms.Button
+    Friend WithEvents RadioJustR As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioJustC As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioJustL As System.Windows.Forms.RadioButton
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents LabelFont As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDownPoints As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxItalic As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxUnderline As System.Windows.Forms.CheckBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxBold As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPrinting As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonNewPage As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonNewRow As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonDoNothing As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents HelpToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents ScreenFontLabel As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxScreenFont As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents HelpToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents EnableDataCKB As System.Windows.Forms.CheckBox
+    Friend WithEvents CalcSizeLabel As System.Windows.Forms.Label
+    Friend WithEvents ByteAmountMTB As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+End Class
