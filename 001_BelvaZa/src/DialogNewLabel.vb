@@ -170,12 +170,12 @@ Public Class DialogNewLabel
                     ' picture box drawn over it.
                     rectArr = ReportGridHelper.ComputePrintAreas(Me.CreateGraphics, thisForm, _dotCal)
 
-                    With My.Forms.EditorPanel.LabelFormPanel
+                    With My.Forms.frmCalrelinMain.LabelFormPanel
                         .Width = rectArr(0).Width
                         .Height = rectArr(0).Height
                     End With
 
-                    With My.Forms.EditorPanel.LabelContentsRTB
+                    With My.Forms.frmCalrelinMain.LabelContentsRTB
                         .Width = rectArr(1).Width
                         .Height = rectArr(1).Height
                         .SetBounds(0, 0, rectArr(1).Width, rectArr(1).Height)
@@ -183,7 +183,7 @@ Public Class DialogNewLabel
 
                     End With
 
-                    With My.Forms.EditorPanel.WriteLabelPB
+                    With My.Forms.frmCalrelinMain.WriteLabelPB
 
                         .Width = rectArr(1).Width
                         .Height = rectArr(1).Height
@@ -193,7 +193,7 @@ Public Class DialogNewLabel
                         ' Left and Top are set after SetBounds and override its position. The
                         ' picture box sits at the bottom of the form panel: a panel 400 high and a
                         ' box 300 high give Top = 100.
-                        .Top = My.Forms.EditorPanel.LabelFormPanel.Height - .Height
+                        .Top = My.Forms.frmCalrelinMain.LabelFormPanel.Height - .Height
                         Try
                             ' A blank, missing or unreadable image path ends up in the empty
                             ' Catch. In that case _background and the layout keep their previous
@@ -226,7 +226,7 @@ Public Class DialogNewLabel
                     CurrentForm = Trim(ComboNewForm.Text)
                     CurrentLabel = Trim(TextBoxLabelName.Text)
 
-                    My.Forms.EditorPanel.LabelContentsRTB.Invalidate()
+                    My.Forms.frmCalrelinMain.LabelContentsRTB.Invalidate()
 
                 Catch NullRefE As NullReferenceException
 
@@ -261,7 +261,7 @@ Public Class DialogNewLabel
         End If
         rectArr = Nothing
 
-        My.Forms.EditorPanel.SaveTSB.Enabled = True
+        My.Forms.frmCalrelinMain.SaveTSB.Enabled = True
 
         _LabelIsNew = True
         If RadioButton6LPI.Checked Then

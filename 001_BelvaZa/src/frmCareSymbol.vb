@@ -530,15 +530,15 @@ Public Class frmCareSymbol
         If RadioButtonSmall.Checked Then
             ' VB's / always divides in floating point, so an integer setting is not truncated. For
             ' example, a CareSmall of 30 gives 30 / 75 = 0.4.
-            imgScale = CSng(EditorPanel.CareSmall / 75)
+            imgScale = CSng(frmCalrelinMain.CareSmall / 75)
         ElseIf RadioButtonMed.Checked Then
-            imgScale = CSng(EditorPanel.CareMed / 65)
+            imgScale = CSng(frmCalrelinMain.CareMed / 65)
         Else 'If RadioButtonLg.Checked Then
-            imgScale = CSng(EditorPanel.CareLg / 55)
+            imgScale = CSng(frmCalrelinMain.CareLg / 55)
         End If
 
         'set aside labelcontentsrtb property before calling ResizeImage
-        gMgr.gCContext = EditorPanel.LabelContentsRTB.CreateGraphics
+        gMgr.gCContext = frmCalrelinMain.LabelContentsRTB.CreateGraphics
 
         ' If this yields Nothing, RtfString and LineSpacing keep their previous values and the
         ' form still closes.

@@ -649,7 +649,7 @@ Public Class frmLabelSelector
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        frmAbout.ShowDialog()
+        frmSplashScreen1.ShowDialog()
     End Sub
 
     Private Sub HelpToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click, HelpToolStripButton.Click
@@ -754,8 +754,8 @@ Public Class frmLabelSelector
                         Dim Ok As Boolean
                         Ok = NewFP.ReadForm(LabelFormName.Text)
                         Bounds = ReportGridHelper.ComputePrintAreas(Me.CreateGraphics, NewFP, mvarcalval)
-                        Call ReportGridHelper.LayoutPanels(Bounds, EditorPanel.LabelFormPanel, EditorPanel.LabelContentsRTB, EditorPanel.WriteLabelPB)
-                        EditorPanel.LabelContentsRTB.Rtf = RtfText
+                        Call ReportGridHelper.LayoutPanels(Bounds, frmCalrelinMain.LabelFormPanel, frmCalrelinMain.LabelContentsRTB, frmCalrelinMain.WriteLabelPB)
+                        frmCalrelinMain.LabelContentsRTB.Rtf = RtfText
                     Catch ex As Exception
                         'either user has canceled form or error occurred
                         'either way there is nothing to display
@@ -767,13 +767,13 @@ Public Class frmLabelSelector
                         LabelDefn.ReadLabel(ComboBox1.Text)
                         CurrentLabel = ComboBox1.Text
                         RtfText = LabelDefn.RTF_Text
-                        EditorPanel.LabelContentsRTB.Rtf = RtfText
+                        frmCalrelinMain.LabelContentsRTB.Rtf = RtfText
                     End If
 
                     CurrentForm = LabelFormName.Text
                     ComboBox1.Items.Clear()
-                    EditorPanel.LabelFormPanel.Visible = True
-                    EditorPanel.AdjLinSpMI.Enabled = True
+                    frmCalrelinMain.LabelFormPanel.Visible = True
+                    frmCalrelinMain.AdjLinSpMI.Enabled = True
                     If BackgroundPrintCB.Checked = True Then
                         ReportGridHelper.ProfileName = FF097
                     Else

@@ -21,7 +21,7 @@ Partial Public Class frmOptionsScreen
 
     Private Sub ShowCurrentDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click
         Dim blah As System.Windows.Forms.DialogResult
-        blah = AboutBox1.ShowDialog
+        blah = frmSplashScreen1.ShowDialog
     End Sub
 
     ''' <summary>

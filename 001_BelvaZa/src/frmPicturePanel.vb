@@ -192,7 +192,7 @@ Public Class frmPicturePanel
             Dim myBitmap As New Bitmap(myimage.Width, myimage.Height)
             Dim newtg As Graphics
             Try
-                GPx.gCContext = My.Forms.EditorPanel.LabelContentsRTB.CreateGraphics
+                GPx.gCContext = My.Forms.frmCalrelinMain.LabelContentsRTB.CreateGraphics
                 newtg = System.Drawing.Graphics.FromImage(myBitmap)
                 GPx.gContext = newtg
 
@@ -218,7 +218,7 @@ Public Class frmPicturePanel
                 ResultRTF = GPx.InsertImage(newimg)
 
                 ' This replaces the current selection in the editor with the picture's RTF.
-                My.Forms.EditorPanel.LabelContentsRTB.SelectedRtf = ResultRTF
+                My.Forms.frmCalrelinMain.LabelContentsRTB.SelectedRtf = ResultRTF
                 newtg.Dispose()
                 GPx = Nothing
                 newimg.Dispose()

@@ -32,7 +32,7 @@ Module ReportGridHelper
 
     Public Function CombineFilePath(ByVal folder As String, ByVal fileName As String) As String
         Try
-            Dim combinedPath As String = My.Computer.FileSystem.CombinePath(folder, fileName)
+            Dim combinedPath As String = Global.BelvaZa.My.Computer.FileSystem.CombinePath(folder, fileName)
             Return combinedPath
         Catch e As ArgumentNullException
 
