@@ -266,7 +266,10 @@ Partial Public Class frmCalrelinMain
                         If _marginRight = 1 And lFontFamily.IsStyleAvailable(FontStyle.Italic) Then
                             lFontStyle += FontStyle.Italic
                         End If
-                        LabelContentsRTB.Font = New Font(lFontFamily, lFontPtSz, ToFontStyle(lFontStyle))
+                        LabelContentsRTB.Font = New Font(lFontFamily, lFontPtSz, CType(lFontStyle, FontStyle))
+                        ' Mono lists a family once per font file; a second match would add the
+                        ' styles again.
+                        Exit For
                     End If
                 Next
 
@@ -333,6 +336,55 @@ Partial Public Class frmCalrelinMain
         LabelContentsRTB.Invalidate()
     End Sub
 
+    Private Sub OnNewLabelClick(sender As Object, e As EventArgs) Handles NewTSB.Click, NewMI.Click
+        NewLabel()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the new-label dialog. On OK its form, label, text, dot-matrix mode, background and line
+    ''' spacing go into the editor; the dialog itself sizes the panel and sets the background image.
+    ''' </summary>
+    Private Sub NewLabel()
+        Dim fNL As DialogNewLabel = New DialogNewLabel
+        With fNL
+            .CalVal = _calibrationValue
+            .CurrentLabel = _currentFileName
+            .RtfText = LabelContentsRTB.Rtf
+        End With
+        If fNL.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ToolStripStatusLabel2.Text = fNL.CurrentForm
+            ToolStripStatusLabel4.Text = fNL.CurrentLabel
+            _currentFilePath = fNL.CurrentForm
+            _currentFileName = fNL.CurrentLabel
+            _fontSelectorMode = fNL.DotMatrix
+            LabelFormPanel.BackColor = If(_fontSelectorMode = 0, Color.Lime, Color.RoyalBlue)
+            _barcodeText = fNL.Background
+            If _barcodeText = String.Empty Then WriteLabelPB.BackgroundImage = Nothing
+            _labelTitle = fNL.LineSpacing
+            LabelContentsRTB.Rtf = fNL.RtfText
+            LabelFormPanel.Visible = True
+        End If
+        fNL.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the current label from the label database after asking, as the label selector does,
+    ''' and clears the editor.
+    ''' </summary>
+    Private Sub OnDeleteLabelClick(sender As Object, e As EventArgs) Handles DeleteTSB.Click, DeleteMenuItem.Click
+        If MsgBox(LabelReally, MsgBoxStyle.YesNo + MsgBoxStyle.Question, BlankString) <> MsgBoxResult.Yes Then Exit Sub
+        Dim lLabel As clsCareLabel = New clsCareLabel
+        lLabel.DeleteLabel(_currentFileName)
+        _currentFileName = cNoForm
+        ToolStripStatusLabel4.Text = cNoForm
+        LabelContentsRTB.Clear()
+        _fileModified = False
+        SaveTSB.Enabled = False
+        SaveMI.Enabled = False
+        PrintTSB.Enabled = False
+        PrintMI.Enabled = False
+    End Sub
+
     ''' <summary>
     ''' Calls up the Label Selector Screen and possibly eventually accepts and processes returned form and label
     ''' </summary>
@@ -368,15 +420,7 @@ Partial Public Class frmCalrelinMain
         ' Without the THUMBDB file the new-label dialog runs instead, and lAbort becomes False so
         ' the selector is skipped.
         If Not lFileExists Then
-            Dim fNL As DialogNewLabel = New DialogNewLabel
-            With fNL
-                .CalVal = _calibrationValue
-                .CurrentLabel = _currentFileName
-            End With
-            fNL.ShowDialog()
-            ToolStripStatusLabel2.Text = fNL.CurrentForm
-            ToolStripStatusLabel4.Text = fNL.CurrentLabel
-            fNL.Dispose()
+            NewLabel()
             lAbort = False
         End If
 

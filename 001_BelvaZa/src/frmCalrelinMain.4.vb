@@ -20,6 +20,9 @@ Partial Public Class frmCalrelinMain
 		End Try
 	End Sub
 
+	Private Sub InsertTemplate0(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR1ToolStripMenuItem.Click
+		LabelContentsRTB.SelectedText = StringTable.GetString(161945)
+	End Sub
 	Private Sub InsertTemplate1(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR2ToolStripMenuItem.Click
 		' Each template item inserts its placeholder at the caret and replaces any selected text.
 		LabelContentsRTB.SelectedText = StringTable.GetString(161958)
@@ -49,7 +52,7 @@ Partial Public Class frmCalrelinMain
 		LabelContentsRTB.SelectedText = StringTable.GetString(162062)
 	End Sub
 
-	Private Sub ShowHelpTopic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTSB.Click
+	Private Sub ShowHelpTopic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTSB.Click, HelpMI.Click
 		Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, "AboutCalrelin.htm")
 	End Sub
 
@@ -139,16 +142,15 @@ Partial Public Class frmCalrelinMain
 	Private Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.Click, Label2.Click, Label3.Click
 
 		UpdateLabelContent(CType(sender, System.Windows.Forms.ToolStripMenuItem).Text)
-		' "An_Empty_label" counts as no file, so printing stays off for it, just as for an empty
-		' path.
-		PrintTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> "An_Empty_label"
-		PrintMI.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> "An_Empty_label"
+		' cNoForm counts as no file, so printing stays off for it, just as for an empty path.
+		PrintTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+		PrintMI.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
 
 		SaveTSB.Enabled = False
 		SaveMI.Enabled = False
 
 		' Only real file names go into the recent list.
-		If _currentFileName <> String.Empty And _currentFileName <> "An_Empty_label" Then
+		If _currentFileName <> String.Empty And _currentFileName <> cNoForm Then
 			AddRecentFile(_currentFileName)
 		End If
 
@@ -228,6 +230,130 @@ Partial Public Class frmCalrelinMain
 		If tabStopsForm.DialogResult = DialogResult.OK Then
 			LabelContentsRTB.Rtf = tabStopsForm.RTB.Rtf
 			LabelContentsRTB.Invalidate()
+		End If
+	End Sub
+
+	Private Sub MarkLabelModified(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelContentsRTB.TextChanged
+		' Any change to the label's text leaves it unsaved; loading a label clears the flag again.
+		_fileModified = True
+		SaveTSB.Enabled = True
+		SaveMI.Enabled = True
+	End Sub
+
+	Private Sub ExitProgram(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMI.Click
+		' Closing runs ConfirmSaveOnClose, which saves a modified label.
+		Me.Close()
+	End Sub
+
+	Private Sub ShowAboutBox(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutMI.Click
+		Using about As New frmSplashScreen1
+			about.ShowDialog()
+		End Using
+	End Sub
+
+	Private Sub SwitchEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextModeMI.Click, GraphicModeMI.Click, GraphicsTSB.Click, TextTSB.Click
+		' Graphic mode shows the graphics toolbar, text mode hides it; the menu checks the mode shown.
+		Dim graphicMode As Boolean = sender Is GraphicModeMI Or sender Is GraphicsTSB
+		ToolStrip2.Visible = graphicMode
+		GraphicModeMI.Checked = graphicMode
+		TextModeMI.Checked = Not graphicMode
+	End Sub
+
+	Private Sub InsertPicture(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureTSB.Click, PictureToolStripMenuItem.Click
+		' The picture panel inserts the chosen image into the label by itself.
+		Using pictureForm As New frmPicturePanel With {.PictureDirectory = ReportGridHelper.FormName}
+			pictureForm.ShowForm()
+		End Using
+	End Sub
+
+	Private Sub InsertCareSymbol(ByVal sender As Object, ByVal e As System.EventArgs) Handles CareSymbolTSB.Click, CareSymbolToolStripMenuItem.Click
+		Using careForm As New frmCareSymbol
+			careForm.ShowForm()
+			' The form sets no DialogResult; RtfString is empty unless symbols were inserted.
+			If careForm.RtfString <> String.Empty Then LabelContentsRTB.SelectedRtf = careForm.RtfString
+		End Using
+	End Sub
+
+	Private Sub AdjustLineSpacing(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdjLinSpMI.Click
+		Using spacingForm As New frmLineSpacing With {.AdjRtf = LabelContentsRTB.Rtf, .CurrentLabel = _currentFileName}
+			If spacingForm.ShowDialog() = DialogResult.OK Then LabelContentsRTB.Rtf = spacingForm.AdjRtf
+		End Using
+	End Sub
+
+	Private Sub ShowMarginCheck(ByVal sender As Object, ByVal e As System.EventArgs) Handles MarginCheckMI.Click
+		Dim printing As New clsPrintingRoutines
+		Using marginForm As New frmPrinterMarginCheck With {.RetVal = printing.CheckPrinterMargins(), .Units = _selectedFontSize}
+			marginForm.ShowDialog()
+		End Using
+	End Sub
+
+	Private Sub SelectFontColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontColorTSB.Click
+		If ColorDialog1.ShowDialog() = DialogResult.OK Then LabelContentsRTB.SelectionColor = ColorDialog1.Color
+	End Sub
+
+	Private Sub PrintLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintTSB.Click, PrintMI.Click
+		Using printForm As New frmPrintNormal With {.CurrentLabel = _currentFileName}
+			printForm.ShowDialog()
+		End Using
+	End Sub
+
+	''' <summary>
+	''' The schedule chooses a label and either a merge set or a quantity; OK opens the print window
+	''' for that label with the merge set loaded or the quantity in its first row.
+	''' </summary>
+	Private Sub ShowPrintSchedule(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintSchedMI.Click, VPrintSchedMI.Click
+		Using schedule As New frmGridInputField With {.LabelName = _currentFileName}
+			schedule.IntfCutRB.Enabled = IsDataInterfaceLicensed()
+			schedule.ShowDialog()
+			If schedule.Tag = "OK" Then
+				Using printForm As New frmPrintNormal With {.CurrentLabel = schedule.LabelName}
+					If schedule.LabelQty > 0 Then
+						printForm.DataGridViewPrintNormal.Rows(0).Cells(0).Value = schedule.LabelQty
+					Else
+						printForm.MergeName = schedule.MergeName
+					End If
+					printForm.ShowDialog()
+				End Using
+			End If
+		End Using
+	End Sub
+
+	''' <summary>
+	''' The schedule's cut selection needs the hardware key's data interface, read as the options
+	''' screen reads it: the key's user variable must be exactly 1.
+	''' </summary>
+	Private Shared Function IsDataInterfaceLicensed() As Boolean
+		Dim keyValue As Integer
+		Using sentinel As New clsSentinelKey
+			Dim licence As New clsSentinelKeysLicense
+			Try
+				licence.Initialize_SOFTWARE_KEY()
+				sentinel.SFNTGetLicense(-1544223379, licence.SOFTWARE_KEY, 57907, 32)
+				sentinel.SFNTReadInteger(43, keyValue)
+			Catch ex As Exception
+			End Try
+		End Using
+		Return keyValue = 1
+	End Function
+
+	Private Sub EditCaretLine(ByVal sender As Object, ByVal e As System.EventArgs) Handles InsertLineItem.Click, CopyLineMenuItem.Click, CutLineMenuItem.Click, PasteLineMenuItem.Click, DeleteLineMenuItem.Click
+		' Each item acts on the caret's line of the label text. Copy and Cut put the line's text,
+		' without its line end, on the clipboard; Insert and Paste add a new line above the caret's
+		' line, Paste filling it from the clipboard.
+		Dim lineIndex As Integer = LabelContentsRTB.GetLineFromCharIndex(LabelContentsRTB.SelectionStart)
+		Dim lineStart As Integer = LabelContentsRTB.GetFirstCharIndexFromLine(lineIndex)
+		Dim nextLineStart As Integer = LabelContentsRTB.GetFirstCharIndexFromLine(lineIndex + 1)
+		If nextLineStart < 0 Then nextLineStart = LabelContentsRTB.TextLength + 1
+		LabelContentsRTB.Select(lineStart, nextLineStart - lineStart - 1)
+		If sender Is CopyLineMenuItem Or sender Is CutLineMenuItem Then LabelContentsRTB.Copy()
+		If sender Is CutLineMenuItem Or sender Is DeleteLineMenuItem Then
+			LabelContentsRTB.Select(lineStart, nextLineStart - lineStart)
+			LabelContentsRTB.SelectedText = ""
+		ElseIf sender Is InsertLineItem Or sender Is PasteLineMenuItem Then
+			LabelContentsRTB.Select(lineStart, 0)
+			LabelContentsRTB.SelectedText = vbLf
+			LabelContentsRTB.Select(lineStart, 0)
+			If sender Is PasteLineMenuItem Then LabelContentsRTB.Paste()
 		End If
 	End Sub
 

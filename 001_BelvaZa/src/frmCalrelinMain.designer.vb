@@ -335,7 +335,6 @@ Partial Class frmCalrelinMain
         'AdjLinSpMI
         '
         Me.AdjLinSpMI.BackColor = System.Drawing.SystemColors.InactiveCaption
-        Me.AdjLinSpMI.Enabled = False
         Me.AdjLinSpMI.Image = CType(resources.GetObject("AdjLinSpMI.Image"), System.Drawing.Image)
         Me.AdjLinSpMI.Name = "AdjLinSpMI"
         Me.AdjLinSpMI.Size = New System.Drawing.Size(298, 30)
@@ -500,7 +499,7 @@ Partial Class frmCalrelinMain
         Me.FontBoldTSB.ImageTransparentColor = System.Drawing.Color.Gray
         Me.FontBoldTSB.Name = "FontBoldTSB"
         Me.FontBoldTSB.Size = New System.Drawing.Size(28, 28)
-        Me.FontBoldTSB.Tag = "BOL"
+        Me.FontBoldTSB.Tag = "Bold"
         Me.FontBoldTSB.Text = "Bold"
         Me.FontBoldTSB.ToolTipText = "Select BOLD Text"
         '
@@ -512,7 +511,7 @@ Partial Class frmCalrelinMain
         Me.FontULTSB.ImageTransparentColor = System.Drawing.Color.Gray
         Me.FontULTSB.Name = "FontULTSB"
         Me.FontULTSB.Size = New System.Drawing.Size(28, 28)
-        Me.FontULTSB.Tag = "UDL"
+        Me.FontULTSB.Tag = "Underline"
         Me.FontULTSB.Text = "UnderLine"
         Me.FontULTSB.ToolTipText = "Select UNDERLINED Text"
         '
@@ -524,7 +523,7 @@ Partial Class frmCalrelinMain
         Me.FontItalTSB.ImageTransparentColor = System.Drawing.Color.Gray
         Me.FontItalTSB.Name = "FontItalTSB"
         Me.FontItalTSB.Size = New System.Drawing.Size(28, 28)
-        Me.FontItalTSB.Tag = "ITL"
+        Me.FontItalTSB.Tag = "Italic"
         Me.FontItalTSB.Text = "ToolStripButton4"
         Me.FontItalTSB.ToolTipText = "Select ITALIC Text"
         '
@@ -658,6 +657,7 @@ Partial Class frmCalrelinMain
         Me.LabelContentsRTB.AcceptsTab = True
         Me.LabelContentsRTB.BackColor = System.Drawing.Color.Maroon
         Me.LabelContentsRTB.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.LabelContentsRTB.ContextMenuStrip = Me.ContextMenuStrip1
         Me.LabelContentsRTB.DetectUrls = False
         Me.LabelContentsRTB.ForeColor = System.Drawing.Color.Black
         Me.LabelContentsRTB.Location = New System.Drawing.Point(612, 150)
@@ -683,6 +683,7 @@ Partial Class frmCalrelinMain
         '
         Me.WriteLabelPB.BackColor = System.Drawing.Color.White
         Me.WriteLabelPB.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.WriteLabelPB.ContextMenuStrip = Me.MainCanvasContextMenu
         Me.WriteLabelPB.Location = New System.Drawing.Point(172, 526)
         Me.WriteLabelPB.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.WriteLabelPB.Name = "WriteLabelPB"
