@@ -129,7 +129,7 @@ Public Class MainFormTests
     Public Sub CanvasMenuActsOnTheCaretLine()
         Using main As New frmCalrelinMain
             Dim rtb As RichTextBoxEx = Item(Of RichTextBoxEx)(main, "LabelContentsRTB")
-            Dim menu As ContextMenuStrip = Item(Of PictureBox)(main, "WriteLabelPB").ContextMenuStrip
+            Dim menu As ContextMenuStrip = Item(Of Panel)(main, "Panel1").ContextMenuStrip
             rtb.Text = "A" & vbLf & "B" & vbLf & "C"
             rtb.Select(2, 0)
             menu.Items("CutLineMenuItem").PerformClick()

@@ -640,6 +640,7 @@ Partial Class frmCalrelinMain
         Me.Panel1.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Panel1.BackColor = System.Drawing.SystemColors.ActiveCaption
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel1.ContextMenuStrip = Me.MainCanvasContextMenu
         Me.Panel1.Controls.Add(Me.LabelContentsRTB)
         Me.Panel1.Controls.Add(Me.VertRuler)
         Me.Panel1.Controls.Add(Me.WriteLabelPB)
@@ -683,7 +684,6 @@ Partial Class frmCalrelinMain
         '
         Me.WriteLabelPB.BackColor = System.Drawing.Color.White
         Me.WriteLabelPB.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.WriteLabelPB.ContextMenuStrip = Me.MainCanvasContextMenu
         Me.WriteLabelPB.Location = New System.Drawing.Point(172, 526)
         Me.WriteLabelPB.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.WriteLabelPB.Name = "WriteLabelPB"
