@@ -1,0 +1,33 @@
+Imports System.Reflection
+Imports App.Reporting
+
+Public Class StartupTests
+    ''' <summary>
+    ''' A second start: the options file exists, so the main form, made and shown as the application
+    ''' framework does, loads straight to its window with the intro text and no label.
+    ''' </summary>
+    <Fact>
+    Public Sub MainFormLoadsWithAnOptionsFile()
+        Dim rootPath As MethodInfo = GetType(frmCalrelinMain).GetMethod("GetDataRootPath", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim root As String = CStr(rootPath.Invoke(Nothing, Nothing))
+        Directory.CreateDirectory(root)
+        ReportGridHelper.SelectedItem = root
+        ReportGridHelper.ReportTitle = Path.Combine(root, "Options.xml")
+        ReportGridHelper.MergeFilePath = Path.Combine(root, "Labels")
+        Dim options As New clsUserOptionsFile
+        options.WriteNewOptionsFile()
+        options.UpdateOptionsFile()
+
+        Dim main As frmCalrelinMain = Global.BelvaZa.My.MyProject.Forms.frmCalrelinMain
+        main.Show()
+        Application.DoEvents()
+        Try
+            Assert.True(main.Visible)
+            Assert.False(main.LabelFormPanel.Visible)
+            Assert.Equal(cNoForm, main.ToolStripStatusLabel2.Text)
+            Assert.True(File.Exists(Path.Combine(ReportGridHelper.MergeFilePath, FONT_DB)))
+        Finally
+            main.Close()
+        End Try
+    End Sub
+End Class
