@@ -176,12 +176,12 @@ Public Class clsPrintingRoutines
 
         ' Adds rows while the rounding remainder of the total sheet height, in tenths, exceeds
         ' one label height plus 0.05; m_workRows never drops below the form's row count.
-        While (Math.Abs((_AreaMargins(7) + pageBottomMargin + pageHeight * (m_workRows) + _VertLabelPitch * (m_workRows - 1)) * 10 - CInt((_AreaMargins(7) + pageBottomMargin + pageHeight * (m_workRows) + _VertLabelPitch * (m_workRows - 1)) * 10)) > (pageHeight + 0.05))
+        While (Math.Abs((_AreaMargins(7) / 100 + pageBottomMargin + pageHeight * (m_workRows) + _VertLabelPitch / 100 * (m_workRows - 1)) * 10 - CInt((_AreaMargins(7) / 100 + pageBottomMargin + pageHeight * (m_workRows) + _VertLabelPitch / 100 * (m_workRows - 1)) * 10)) > (pageHeight + 0.05))
             m_workRows += 1
         End While
 
         'convert inches to hundredths for the current page height 
-        worklen(1) = CInt(((pageHeight * m_workRows) + (_VertLabelPitch * (m_workRows - 1))) * 100 + ((_AreaMargins(7) + pageBottomMargin) * 100))
+        worklen(1) = CInt(((pageHeight * m_workRows) + (_VertLabelPitch / 100 * (m_workRows - 1))) * 100 + ((_AreaMargins(7) / 100 + pageBottomMargin) * 100))
 
         ' Stops when the computed rows exceed four times the form's rows.
         If (m_workRows / m_rowsPerPage) > 4 Then
@@ -213,9 +213,14 @@ Public Class clsPrintingRoutines
                 ppd.WindowState = FormWindowState.Maximized
                 With ppd
 
-                    ' Cast throws unless the dialog's second control is a ToolStrip.
-                    CType(ppd.Controls(1), ToolStrip).Items(0).Enabled = False
-                    CType(.Controls(1), ToolStrip).Items(0).Visible = False
+                    ' The print button is hidden: .NET's dialog holds it in a ToolStrip (second
+                    ' control), Mono's in a ToolBar (first control).
+                    If TypeOf .Controls(1) Is ToolStrip Then
+                        CType(ppd.Controls(1), ToolStrip).Items(0).Enabled = False
+                        CType(.Controls(1), ToolStrip).Items(0).Visible = False
+                    Else
+                        CType(.Controls(0), ToolBar).Buttons(0).Visible = False
+                    End If
 
                     ' this is a temporary print preview dialog so we can use the ShowDialog 
                     ' method without worrying about visibile or not. It also ensures that the preview 
@@ -451,12 +456,12 @@ Public Class clsPrintingRoutines
 
         If mf2 <> String.Empty Then
             Dim work As String = mf2.Replace(StringTable.GetString(161875), StringTable.GetString(161882))
-            InputString.Append(mf2)
+            InputString.Append(work)
         End If
 
         If mf3 <> String.Empty Then
             Dim work As String = mf3.Replace(StringTable.GetString(161875), StringTable.GetString(161889))
-            InputString.Append(mf3)
+            InputString.Append(work)
         End If
 
         ' add the final image block 
@@ -544,16 +549,16 @@ Public Class clsPrintingRoutines
 
         Try
 
-            result = Regex.Replace(result, StringTable.GetString(161945), Regex.Escape(mfile.Var(0)))
-            result = Regex.Replace(result, StringTable.GetString(161958), Regex.Escape(mfile.Var(1)))
-            result = Regex.Replace(result, StringTable.GetString(161971), Regex.Escape(mfile.Var(2)))
-            result = Regex.Replace(result, StringTable.GetString(161984), Regex.Escape(mfile.Var(3)))
-            result = Regex.Replace(result, StringTable.GetString(161997), Regex.Escape(mfile.Var(4)))
-            result = Regex.Replace(result, StringTable.GetString(162010), Regex.Escape(mfile.Var(5)))
-            result = Regex.Replace(result, StringTable.GetString(162023), Regex.Escape(mfile.Var(6)))
-            result = Regex.Replace(result, StringTable.GetString(162036), Regex.Escape(mfile.Var(7)))
-            result = Regex.Replace(result, StringTable.GetString(162049), Regex.Escape(mfile.Var(8)))
-            result = Regex.Replace(result, StringTable.GetString(162062), Regex.Escape(mfile.Var(9)))
+            result = Regex.Replace(result, StringTable.GetString(161945), mfile.Var(0).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(161958), mfile.Var(1).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(161971), mfile.Var(2).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(161984), mfile.Var(3).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(161997), mfile.Var(4).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(162010), mfile.Var(5).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(162023), mfile.Var(6).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(162036), mfile.Var(7).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(162049), mfile.Var(8).Replace("$", "$$"))
+            result = Regex.Replace(result, StringTable.GetString(162062), mfile.Var(9).Replace("$", "$$"))
 
         Catch ex As Exception
             result = String.Empty

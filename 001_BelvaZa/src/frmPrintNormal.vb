@@ -84,6 +84,8 @@ Public Class frmPrintNormal
                 DataGridViewPrintNormal.Columns(i).Visible = False 'total visible acessible cells required by user
             Next
         End If
+        ' A merge set named by the caller is loaded as if chosen in the list.
+        If MergeName <> "" Then ComboBoxPrintMerge.SelectedItem = MergeName
     End Sub
 
     Private Sub ComboBoxPrintMerge_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBoxPrintMerge.SelectedIndexChanged, LastPrintJob.Click

@@ -444,16 +444,16 @@ Public Class MergeFile
         Dim NIn_no As XName = ns.GetName("lno")
 
         Dim NQty As XName = ns.GetName("Qty")
-        Dim NV0 As XName = ns.GetName("Var1")
-        Dim NV1 As XName = ns.GetName("Var2")
-        Dim NV2 As XName = ns.GetName("Var3")
-        Dim NV3 As XName = ns.GetName("Var4")
-        Dim NV4 As XName = ns.GetName("Var5")
-        Dim NV5 As XName = ns.GetName("Var6")
-        Dim NV6 As XName = ns.GetName("Var7")
-        Dim NV7 As XName = ns.GetName("Var8")
-        Dim NV8 As XName = ns.GetName("Var9")
-        Dim NV9 As XName = ns.GetName("Var10")
+        Dim NV0 As XName = ns.GetName("Var0")
+        Dim NV1 As XName = ns.GetName("Var1")
+        Dim NV2 As XName = ns.GetName("Var2")
+        Dim NV3 As XName = ns.GetName("Var3")
+        Dim NV4 As XName = ns.GetName("Var4")
+        Dim NV5 As XName = ns.GetName("Var5")
+        Dim NV6 As XName = ns.GetName("Var6")
+        Dim NV7 As XName = ns.GetName("Var7")
+        Dim NV8 As XName = ns.GetName("Var8")
+        Dim NV9 As XName = ns.GetName("Var9")
 
         'reset the label count to zero before starting
         f_LabelRowCount = 0

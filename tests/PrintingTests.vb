@@ -1,0 +1,84 @@
+Imports System.Drawing.Printing
+Imports System.Reflection
+Imports App.Reporting
+
+Public Class PrintingTests
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
+    ''' <summary>Saves merge set "M" in the data folder; each row is its quantity and then Var0, Var1, ...</summary>
+    Private Shared Sub SaveMerge(ParamArray rows As String()())
+        Dim merge As New MergeFile With {.Name = "M", .Description = "Test set"}
+        merge.SaveNewMergeFileBase(CStr(ReportGridHelper.SelectedItem))
+        For i As Integer = 0 To rows.Length - 1
+            merge.Qty = CInt(rows(i)(0))
+            merge.SaveNewMergefileLine(rows(i).Skip(1).Concat(Enumerable.Repeat("", 10)).Take(10).ToArray(), i, CStr(ReportGridHelper.SelectedItem))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub PrintLaysMergeRowsOverPagesOfTheForm()
+        NewDataFolder()
+        Dim sheet As New clsCareForm With {.FlName = "2x2", .Units = 0, .LabelWidth = 2, .LabelHeight = 1, .LabelsPerRow = 2, .RowsPerPage = 2, .PageTopMargin = 0.5, .PageGapVert = 0.25}
+        sheet.SaveNewForm()
+        Dim label As New clsCareLabel With {.RTF_Text = "{\rtf1\ansi 161945\par}", .LabelForm = "2x2", .PrintBackground = "0"}
+        label.SaveNewLabel("L1")
+        SaveMerge({"3", "a"}, {"2", "b"}, {"4", "c"})
+        Dim printing As New clsPrintingRoutines With {.CurrentLabel = "L1", .MergeName = "M"}
+        Dim done As FieldInfo = GetType(clsPrintingRoutines).GetField("_MergeWork", Hidden)
+        Dim labelsBeforePage As New List(Of Integer)
+        Dim preview As New PreviewPrintController
+        Using doc As New PrintDocument With {.PrintController = preview}
+            AddHandler doc.PrintPage, Sub() labelsBeforePage.Add(CInt(done.GetValue(printing)))
+            ' A count above 0 is what the label selector's preview passes; the demo question is asked only for 0.
+            printing.PrintRichTextContents(9, False, doc)
+        End Using
+        Assert.Equal(3, preview.GetPreviewPageInfo().Length)
+        ' Sheet height in hundredths of an inch: top margin, two label rows and the gap between them.
+        Assert.Equal(275, preview.GetPreviewPageInfo()(0).PhysicalSize.Height)
+        Assert.Equal({0, 4, 8}, labelsBeforePage)
+        Assert.Equal(9, CInt(done.GetValue(printing)))
+    End Sub
+
+    <Fact>
+    Public Sub MergedValuesKeepSpacesAndDots()
+        NewDataFolder()
+        SaveMerge({"1", "Cotton 100.5 $1 (dry)", "x.y"})
+        Dim printing As New clsPrintingRoutines With {.MergeName = "M"}
+        Dim merge As MethodInfo = GetType(clsPrintingRoutines).GetMethod("ReplaceMergeCodesSub", Hidden)
+        Dim rtf = merge.Invoke(printing, {New MergeFile, "{\rtf1\ansi 161945 161958\par}", 0})
+        Assert.Equal("{\rtf1\ansi Cotton 100.5 $1 (dry) x.y\par}", rtf)
+    End Sub
+
+    <Fact>
+    Public Sub CountLabelsGoesOnPastRowWithTextOnlyInVar0()
+        Dim root As String = NewDataFolder()
+        SaveMerge({"0", "heading"}, {"2", ""})
+        Dim merge As New MergeFile
+        Assert.Equal(2, merge.CountLabels("M", root))
+        Assert.Equal(2, merge.LabelRowCount)
+    End Sub
+
+    <Fact>
+    Public Sub PrintWindowLoadsTheNamedMergeSet()
+        NewDataFolder()
+        SaveMerge({"3", "a"}, {"2", "b"}, {"4", "c"})
+        Using window As New frmPrintNormal With {.MergeName = "M"}
+            window.Show()
+            Assert.Equal("Test set", window.TextBoxMergeDescr.Text)
+            Assert.Equal({3, 2, 4}, Enumerable.Range(0, 3).Select(Function(i) CInt(window.DataGridViewPrintNormal.Rows(i).Cells(0).Value)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MarginCheckRewritesTheFormsMargins()
+        NewDataFolder()
+        Using check As New frmPrinterMarginCheck With {.RetVal = {25, 800, 30, 1100, 0}}
+            check.RadioButtonPML1.Checked = True
+            check.RadioButtonPMT2.Checked = True
+            GetType(frmPrinterMarginCheck).GetMethod("OK_Button_Click", Hidden).Invoke(check, {check.OK_Button, EventArgs.Empty})
+        End Using
+        Dim sheet As New clsCareForm
+        Assert.True(sheet.ReadForm("12R"))
+        Assert.Equal({0.25F, 0F, 0F, 0.3F}, {sheet.PageLeftMargin, sheet.LabelLeftMargin, sheet.PageTopMargin, sheet.LabelTopMargin})
+    End Sub
+End Class
