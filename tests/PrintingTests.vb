@@ -50,6 +50,14 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
+    Public Sub DotMatrixFontTablesTwoAndThreeAreRenumbered()
+        Dim fix As MethodInfo = GetType(clsPrintingRoutines).GetMethod("FixDotMatrixCodes", BindingFlags.NonPublic Or BindingFlags.Static)
+        ' The markers are the string-table keys the code looks for (161837 head, 161854 tail, 161875 table number).
+        Dim rtf = fix.Invoke(Nothing, {"{161837xx161854 body}", "", "", "", "", "{\f161875 B;}", "{\f161875 C;}", ""})
+        Assert.Equal("{161837xx{\f161882 B;}{\f161889 C;}161896" & vbCrLf & "161854 body}", rtf)
+    End Sub
+
+    <Fact>
     Public Sub CountLabelsGoesOnPastRowWithTextOnlyInVar0()
         Dim root As String = NewDataFolder()
         SaveMerge({"0", "heading"}, {"2", ""})
