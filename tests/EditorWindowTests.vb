@@ -53,7 +53,10 @@ Public Class EditorWindowTests
             ed.SaveBTN.PerformClick()
             Assert.Equal({"3", "5"}, MergeSet(root, "Shirts").Elements("Line").Select(Function(l) l.Element("Qty").Value))
 
-            ed.MergeGrid.Rows(0).Cells(0).Value = "x"
+            ' Typed into the cell, as a user does: the cell must take the text for Save to refuse it.
+            ed.MergeGrid.CurrentCell = ed.MergeGrid.Rows(0).Cells(0)
+            ed.MergeGrid.BeginEdit(True)
+            ed.MergeGrid.EditingControl.Text = "x"
             ClickAndAnswer(ed.SaveBTN, DialogResult.OK)
             Assert.Equal("3", MergeSet(root, "Shirts").Element("Line").Element("Qty").Value)
 

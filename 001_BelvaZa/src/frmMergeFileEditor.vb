@@ -37,7 +37,8 @@ Public Class frmMergeFileEditor
         TextBoxDescr.Text = thisMerge.Description
         For j As Integer = 0 To thisMerge.LabelRowCount - 1
             thisMerge.ReadMergeFileLine(setName, j, ReportGridHelper.MergeFilePath)
-            MergeGrid.Rows(j).Cells(0).Value = thisMerge.Qty
+            ' As text, so that the cell takes any typed quantity and Save can refuse a bad one.
+            MergeGrid.Rows(j).Cells(0).Value = CStr(thisMerge.Qty)
             For k As Integer = 0 To 9
                 MergeGrid.Rows(j).Cells(k + 1).Value = thisMerge.Var(k)
             Next
