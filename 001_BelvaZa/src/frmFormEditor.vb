@@ -14,6 +14,7 @@ Public Class frmFormEditor
         InitializeComponent()
         Me.Font = System.Drawing.SystemFonts.IconTitleFont
         UnitsCB.Items.AddRange([Enum].GetNames(GetType(enumUnits)))
+        UnitsCB.SelectedIndex = 0
     End Sub
 
     Private Sub frmFormEditor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
@@ -94,7 +95,7 @@ Public Class frmFormEditor
         Dim cF As New clsCareForm
         cF.FlName = formName
         cF.FDescription = TextBoxDescr.Text
-        cF.Units = Math.Max(UnitsCB.SelectedIndex, 0)
+        cF.Units = UnitsCB.SelectedIndex
         cF.LabelWidth = CSng(LabelWidthTB.Text)
         cF.LabelHeight = CSng(LabelHeightTB.Text)
         cF.LabelsPerRow = CShort(LabelsPerRowTB.Text)
