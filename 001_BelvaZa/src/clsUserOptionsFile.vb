@@ -70,7 +70,7 @@ Public Class clsUserOptionsFile
     End Sub
     Public Function WriteNewOptionsFile() As Boolean
         Dim doc As XDocument = New XDocument(New XDeclaration("1.0", "", Nothing))
-        doc.Add(New XElement("Options", New XElement("ReportsFile", New XElement("rFname", ""), New XElement("rFsize", "")), New XElement("Font", New XElement("Name", ""), New XElement("Points", ""), New XElement("Bold", ""), New XElement("Italic", ""), New XElement("underline", "")), New XElement("Defaults", New XElement("Justification", ""), New XElement("TheoUnits", ""), New XElement("Name", ""), New XElement("DfltLbl", ""), New XElement("FormsOrLabels", ""), New XElement("CareSmall", ""), New XElement("CareMed", ""), New XElement("CareLg", ""), New XElement("VarAction", ""), New XElement("VarCount", ""), New XElement("FormChange", "")), New XElement("Printer", New XElement("Name", ""), New XElement("DotMat", ""), New XElement("BarcodeFont", ""), New XElement("BarCodePts", ""), New XElement("PrntFnt1", ""), New XElement("FntRep", ""), New XElement("ScrnPts", ""), New XElement("ScrnFnt1", ""), New XElement("PrntFnt2", ""), New XElement("FntRep2", ""), New XElement("ScrnPts2", ""), New XElement("PrntFnt3", ""), New XElement("FntRep3", ""), New XElement("ScrnPts3", "")), New XElement("Calibration", New XElement("CalVal", "")), New XElement("Interface", New XElement("IntEnb", ""), New XElement("IntAuth", ""), New XElement("IntUID", ""), New XElement("IntPW", ""), New XElement("IntSvr", ""), New XElement("IntDB", ""), New XElement("IntExt", ""), New XElement("IntQty", ""), New XElement("PrntBy", "")), New XElement("Report", New XElement("FromRout", ""), New XElement("ToRout", ""), New XElement("DTy", ""), New XElement("FDt", ""), New XElement("ToDt", ""), New XElement("FrmCut", ""), New XElement("ToCut", ""), New XElement("FromSub", ""), New XElement("ToSub", ""), New XElement("FromStyle", ""), New XElement("ToStyle", ""), New XElement("OptionalFields", ""), New XElement("IsSelect", "")), New XElement("RecentFiles", New XElement("RFile1", ""), New XElement("RFile2", ""), New XElement("RFile3", ""))))
+        doc.Add(New XElement("Options", New XElement("ReportsFile", New XElement("rFname", ""), New XElement("rFsize", ""), New XElement("RFile1", ""), New XElement("RFile2", ""), New XElement("RFile3", "")), New XElement("Font", New XElement("Name", ""), New XElement("Points", "0"), New XElement("Bold", "0"), New XElement("Italic", "0"), New XElement("underline", "0")), New XElement("Defaults", New XElement("Justification", "0"), New XElement("TheoUnits", "0"), New XElement("Name", ""), New XElement("DfltLbl", ""), New XElement("FormsOrLabels", "0"), New XElement("CareSmall", "0"), New XElement("CareMed", "0"), New XElement("CareLg", "0"), New XElement("VarAction", "0"), New XElement("VarCount", "0"), New XElement("FormChange", "0")), New XElement("Printer", New XElement("Name", ""), New XElement("DotMat", ""), New XElement("BarcodeFont", ""), New XElement("BarCodePts", "0"), New XElement("PrntFnt1", ""), New XElement("FntRep", ""), New XElement("ScrnPts", "0"), New XElement("ScrnFnt1", ""), New XElement("PrntFnt2", ""), New XElement("FntRep2", ""), New XElement("ScrnPts2", "0"), New XElement("PrntFnt3", ""), New XElement("FntRep3", ""), New XElement("ScrnPts3", "0")), New XElement("Calibration", New XElement("CalVal", "0")), New XElement("Interface", New XElement("IntEnb", "0"), New XElement("IntAuth", "0"), New XElement("IntUID", ""), New XElement("IntPW", ""), New XElement("IntSvr", ""), New XElement("IntDB", ""), New XElement("IntExt", "0"), New XElement("IntQty", "0"), New XElement("PrntBy", "0")), New XElement("Report", New XElement("FromRout", ""), New XElement("ToRout", ""), New XElement("DTy", "0"), New XElement("FDt", ""), New XElement("ToDt", ""), New XElement("FrmCut", ""), New XElement("ToCut", ""), New XElement("FromSub", ""), New XElement("ToSub", ""), New XElement("FromStyle", ""), New XElement("ToStyle", ""), New XElement("OptionalFields", "0"), New XElement("IsSelect", "0"))))
         Try
             'Overwrites the file if one exists, otherwise creates a new file.
             My.Computer.FileSystem.WriteAllText(ReportGridHelper.ReportTitle, doc.ToString(), False)
@@ -169,14 +169,14 @@ Public Class clsUserOptionsFile
                     .Elements("DTy").Value = CStr(DateType)
                     .Elements("FDt").Value = FromDate
                     .Elements("ToDt").Value = ToDate
-                    .Elements("Report").Elements("FrmCut").Value = FromCut
+                    .Elements("FrmCut").Value = FromCut
                     .Elements("ToCut").Value = ToCut
                     .Elements("FromSub").Value = FromSub
                     .Elements("ToSub").Value = ToSub
                     .Elements("FromStyle").Value = FromStyle
                     .Elements("ToStyle").Value = ToStyle
-                    .Elements("Report").Elements("OptionalFields").Value = CStr(OptExclude)
-                    .Elements("Report").Elements("IsSelect").Value = CStr(ISelect)
+                    .Elements("OptionalFields").Value = CStr(OptExclude)
+                    .Elements("IsSelect").Value = CStr(ISelect)
                 End With
             End If
             doc.Save(ReportGridHelper.ReportTitle)
@@ -254,7 +254,7 @@ Public Class clsUserOptionsFile
             PrinterFont1 = AllRecords.Elements("Printer").Elements("PrntFnt1").Value
             FontReplacement1 = AllRecords.Elements("Printer").Elements("FntRep").Value
             ScreenPoints1 = CSng(AllRecords.Elements("Printer").Elements("ScrnPts").Value)
-            ReportGridHelper.StatusText = AllRecords.Elements("Printer").Elements("ScrnFnt1").Value
+            ScreenFont1 = AllRecords.Elements("Printer").Elements("ScrnFnt1").Value : ReportGridHelper.StatusText = ScreenFont1
             PrinterFont2 = AllRecords.Elements("Printer").Elements("PrntFnt2").Value
             FontReplacement2 = AllRecords.Elements("Printer").Elements("FntRep2").Value
             ScreenPoints2 = CSng(AllRecords.Elements("Printer").Elements("ScrnPts2").Value)

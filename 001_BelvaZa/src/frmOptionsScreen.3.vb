@@ -275,7 +275,9 @@ Partial Public Class frmOptionsScreen
              .Just = _shortSettingSeven, _
              .Units = _fontStyleIndex, _
              .DefaultForm = _lookupTextOne, _
-             .DefaultLabel = _lookupTextTwo _
+             .DefaultLabel = _lookupTextTwo, _
+             .CalVal = UserFile.CalVal, .BarcodeFont = UserFile.BarcodeFont, .BarcodePoints = UserFile.BarcodePoints, _
+             .Label1 = UserFile.Label1, .Label2 = UserFile.Label2, .Label3 = UserFile.Label3 _
             }
             If RadioButtonForm.Checked Then
                 updateoptions.FormOrLabel = 0

@@ -96,10 +96,11 @@ Partial Public Class frmOptionsScreen
         Return FontVal
     End Function
 
+    ' The options as read; Save starts from them.
+    Private UserFile As New clsUserOptionsFile
     Private Sub LoadOptions()
         Try
             If File.Exists(ReportGridHelper.ReportTitle) Then
-                Dim UserFile As New clsUserOptionsFile
                 Dim FileRead As Boolean = UserFile.ReadOptionsFile()
                 TextBoxLabelsForms.Text = ReportGridHelper.MergeFilePath
                 TextBoxGraphicFiles.Text = ReportGridHelper.FormName
@@ -203,9 +204,7 @@ Partial Public Class frmOptionsScreen
                         RadioButton3.Checked = True
                 End Select
 
-                ' This setting is taken from the control's current value, not from the options
-                ' file.
-                _intSettingFive = CInt(NumericUpDown1.Value)
+                _intSettingFive = UserFile.VarCount
                 _lookupTextFour = UserFile.PrinterName
                 _pageTitle = UserFile.DotMatrix
                 _pageNote = UserFile.PrinterFont1
@@ -280,12 +279,11 @@ Partial Public Class frmOptionsScreen
     End Sub
 
     Private Sub OnCareMaskLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextCareLg.Leave, MaskedTextCareMed.Leave, MaskedTextCareSmall.Leave
-        Dim MaskTag As Object = CType(sender, MaskedTextBox).Tag
-        If MaskTag = "" Then
+        If sender Is MaskedTextCareSmall Then
             _intSettingOne = CInt(MaskedTextCareSmall.Text)
-        ElseIf MaskTag = "" Then
+        ElseIf sender Is MaskedTextCareMed Then
             _intSettingTwo = CInt(MaskedTextCareMed.Text)
-        ElseIf MaskTag = "" Then
+        ElseIf sender Is MaskedTextCareLg Then
             _intSettingThree = CInt(MaskedTextCareLg.Text)
         End If
     End Sub
@@ -539,7 +537,7 @@ Partial Public Class frmOptionsScreen
         Dim CreateFolder As Boolean
         Dim DefaultFile As String
         Dim LabelsFolder As String = TextBoxLabelsForms.Text
-        DefaultFile = My.Computer.FileSystem.CombinePath(LabelsFolder, "")
+        DefaultFile = My.Computer.FileSystem.CombinePath(LabelsFolder, FONT_DB)
         ' A missing folder and a missing default file both prompt, and both lead to creating the
         ' folder and the default forms.
         If Not Directory.Exists(LabelsFolder) Then
@@ -550,6 +548,7 @@ Partial Public Class frmOptionsScreen
             CreateFolder = True
         Else
             Result = MsgBoxResult.Ok
+            ReportGridHelper.MergeFilePath = LabelsFolder
         End If
 
         If Result = MsgBoxResult.Ok And CreateFolder Then

@@ -162,7 +162,7 @@ Partial Public Class frmOptionsScreen
         End Select
     End Sub
 
-    Private Sub NoOpHandlerOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub UpdateVarCount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
+        _intSettingFive = CInt(NumericUpDown1.Value)
     End Sub
 End Class

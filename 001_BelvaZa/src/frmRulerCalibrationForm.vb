@@ -48,6 +48,7 @@ Public Class frmRulerCalibrationForm
         Dim oProps As New clsUserOptionsFile
         Try
             _CalVal = Convert.ToInt16(CalibrationUpDown.Value)
+            oProps.ReadOptionsFile()
             oProps.CalVal = Convert.ToInt16(CalibrationUpDown.Value)
             Dim bolChanged As Boolean = oProps.UpdateOptionsFile()
         Catch ex As InvalidCastException
