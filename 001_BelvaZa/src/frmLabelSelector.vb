@@ -255,7 +255,7 @@ Public Class frmLabelSelector
                 Lbl.ReadLabel(CurrentLabel)
                 LabelFormName.Text = CurrentForm
                 Lbl.ReadLabel(CurrentLabel)
-                TextBoxDescription.Text = Lbl.LabelName
+                TextBoxDescription.Text = Lbl.LabelDescr
                 LabelDescription.Text = Lbl.LabelDescr
                 If Lbl.PrintBackground = FF097 Then
                     Me.BackgroundPrintCB.Checked = True
@@ -582,7 +582,7 @@ Public Class frmLabelSelector
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click, DeleteToolStripMenuItem.Click
         Dim Lbl As New clsCareLabel
         Dim ResponseMSG As MsgBoxResult
         ResponseMSG = MsgBox(LabelReally, MsgBoxStyle.YesNo + MsgBoxStyle.Question, BlankString)
@@ -635,7 +635,7 @@ Public Class frmLabelSelector
         Me.Close()
     End Sub
 
-    Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
+    Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click, ExitToolStripMenuItem.Click
         Me.Tag = FF109
         Me.Close()
     End Sub

@@ -79,7 +79,7 @@ Public Class frmLabelTabStops
         If Limit = 0 Then
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Else
-            ReDim Preserve Effects(Limit)
+            ReDim Preserve Effects(Limit - 1)
             ' RTB must be set by the caller before OK is clicked with entries. Selecting all
             ' applies the tabs to every paragraph.
             Me.RTB.SelectAll()

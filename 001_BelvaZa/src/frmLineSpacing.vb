@@ -76,14 +76,14 @@ Public Class frmLineSpacing
 
                 ' IndexOf returns -1 once no match is left, which ends the loop. The search starts
                 ' at 1, so a match at index 0 is never taken.
-                SearchLoc = TempRes.IndexOf("\par" & vbNullChar, SearchLoc)
+                SearchLoc = TempRes.IndexOf("\par", SearchLoc)
 
                 If SearchLoc > 0 Then
-                    'Suffix of 32 - space, 13 - carriage return.
+                    'Suffix of 32 - space, 13 - carriage return, 10 - line feed.
                     i = SearchLoc + 3
-                    ' Walks from the "r" of "\par" up to the next space or carriage return, so the
+                    ' Walks from the "r" of "\par" up to the next space or line break, so the
                     ' new spacing command lands after that run.
-                    Do While TempRes.Substring(i, 1) <> " " And Asc(TempRes.Substring(i, 1)) <> 13 And Asc(TempRes.Substring(i, 1)) <> 32
+                    Do While TempRes.Substring(i, 1) <> " " And Asc(TempRes.Substring(i, 1)) <> 13 And Asc(TempRes.Substring(i, 1)) <> 10
                         sb.Append(TempRes.Substring(i, 1))
                         n = n + 1
                         i = i + 1
