@@ -53,7 +53,7 @@ Public Class clsGraphicsManipulation
 
     Private _calval As Long
     Private _linespacing As Integer
-    Private _rtffooterstring As String = ""
+    Private _rtffooterstring As String = "}}"
     Private Const _rtfheaderstring As String = "{\rtf1\ansi\ansicpg1252\deff0\deflang1033"
     Private ReadOnly _rtfstring As String
     Private Const _rtfimageheader As Integer = &H8
@@ -160,7 +160,7 @@ Public Class clsGraphicsManipulation
         Dim _imageWidthInHMM As Integer = TWIPS_PER_INCH * _imageWidth / ReportGridHelper.CurrentPage
         Dim _imageHeightInHMM As Integer = TWIPS_PER_INCH * _imageHeight / ReportGridHelper.CurrentPage
 
-        Dim _mypict As StringBuilder = _myrtfimageheader.Append("{\pict\emfblip")
+        Dim _mypict As StringBuilder = _myrtfimageheader.Append("{\pict\wmetafile8")
         _myrtfimageheader.Append("\picw")
         Dim _mywidth As StringBuilder = _myrtfimageheader.Append(_imageWidth)
         Dim _mypich As StringBuilder = _myrtfimageheader.Append("\pich")

@@ -338,6 +338,7 @@ Partial Class frmCareSymbol
         TreeNode72.Tag = "FGDryCleanRMAll"
         TreeNode72.Text = "Reduced Moisture"
         TreeNode73.Name = "Node60"
+        TreeNode73.Tag = "FGDryCleanAny"
         TreeNode73.Text = "Dry Clean Any Solvent"
         TreeNode74.Name = "Node48"
         TreeNode74.Tag = "FGDryCleanNoSteamF"

@@ -142,11 +142,11 @@ Public Class frmCareSymbol
                                             LocalizedResources.S_DR_LINE)
 
                 Case "FGLineDrySplash"
-                    CSPreview.Image = CareImageSize(LocalizedResources.L_DR_SHADE, LocalizedResources.M_DR_LINE, _
-                                            LocalizedResources.S_DR_LINE)
+                    CSPreview.Image = CareImageSize(LocalizedResources.L_DR_SHADE, LocalizedResources.M_DR_SHADE, _
+                                            LocalizedResources.S_DR_SHADE)
 
                 Case "FGDripDryStandNone"
-                    CSPreview.Image = CareImageSize(LocalizedResources.L_DRY_DRIP, LocalizedResources.L_DRY_DRIP, _
+                    CSPreview.Image = CareImageSize(LocalizedResources.L_DRY_DRIP, LocalizedResources.M_DRY_DRIP, _
                                             LocalizedResources.S_DRY_DRIP)
 
                 Case "FGNoTumbleDryHeat"
@@ -191,7 +191,7 @@ Public Class frmCareSymbol
                                             LocalizedResources.S_IR_TALLL)
 
                 Case "FGGenLaro"
-                    CSPreview.Image = CareImageSize(LocalizedResources.L_IR_TALLM, LocalizedResources.M_IR_TALLL, _
+                    CSPreview.Image = CareImageSize(LocalizedResources.L_IR_TALLM, LocalizedResources.M_IR_TALLM, _
                                             LocalizedResources.S_IR_TALLM)
 
                 Case "FGGenSpecInstruct"
@@ -260,8 +260,8 @@ Public Class frmCareSymbol
                                             LocalizedResources.S_MW40CGD)
 
                 Case "FGGenMnnb"
-                    CSPreview.Image = CareImageSize(LocalizedResources.L_MW50CGD, LocalizedResources.L_MW50CGD, _
-                                            LocalizedResources.L_MW50CGD)
+                    CSPreview.Image = CareImageSize(LocalizedResources.L_MW50CGD, LocalizedResources.M_MW50CGD, _
+                                            LocalizedResources.S_MW50CGD)
 
                 Case "FGGenMhb"
                     CSPreview.Image = CareImageSize(LocalizedResources.L_MWT60CGD, LocalizedResources.M_MWT60CGD, _
@@ -305,7 +305,7 @@ Public Class frmCareSymbol
 
                 Case "FGTumbleDryPP"
                     'Tumble Dry Permanent Press, no heat
-                    CSPreview.Image = CareImageSize(LocalizedResources.L_TD_PP_NH, LocalizedResources.L_TD_PP_NH, _
+                    CSPreview.Image = CareImageSize(LocalizedResources.L_TD_PP_NH, LocalizedResources.M_TD_PP_NH, _
                                             LocalizedResources.S_TD_PP_NH)
 
                 Case "FGTumbleDryPPL"
@@ -340,7 +340,7 @@ Public Class frmCareSymbol
                 Case "FGTumbleDryDelicateNH"
                     'Tumble Dry Delicate, No Heat
                     CSPreview.Image = CareImageSize(LocalizedResources.L_TD_GENNH, LocalizedResources.M_TD_GENNH, _
-                                            LocalizedResources.S_TD_GEN_H)
+                                            LocalizedResources.S_TD_GENNH)
 
                 Case "FGDryCleanAny"
                     ' Dry Clean All
@@ -431,7 +431,7 @@ Public Class frmCareSymbol
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         'copy the selected symbol to PictureBoxCSHorz
         Dim gMgr As New clsGraphicsManipulation
         Dim cnt As Int16
@@ -496,10 +496,10 @@ Public Class frmCareSymbol
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this runs on every size change and on Button3.Click. CheckedChanged fires
+    ''' Despite its name, this runs on every size change and on Button4.Click. CheckedChanged fires
     ''' for both the old and the new radio button, but clearing twice gives the same empty strip.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonLg.CheckedChanged, RadioButtonMed.CheckedChanged, RadioButtonSmall.CheckedChanged, Button3.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonLg.CheckedChanged, RadioButtonMed.CheckedChanged, RadioButtonSmall.CheckedChanged, Button4.Click
         'reset preview graphics
         CSPreview.Image = Nothing
         ' Cleared so a symbol must be chosen again from the tree before it can be appended at the
@@ -563,6 +563,10 @@ Public Class frmCareSymbol
         ' RtfString and LineSpacing.
         Me.Close()
 
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Close()
     End Sub
 
 End Class
