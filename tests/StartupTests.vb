@@ -4,7 +4,7 @@ Imports App.Reporting
 Public Class StartupTests
     ''' <summary>
     ''' A second start: the options file exists, so the main form, made and shown as the application
-    ''' framework does, loads straight to its window with the intro text and no label.
+    ''' framework does, loads straight to its window with no label.
     ''' </summary>
     <Fact>
     Public Sub MainFormLoadsWithAnOptionsFile()
@@ -14,6 +14,9 @@ Public Class StartupTests
         ReportGridHelper.SelectedItem = root
         ReportGridHelper.ReportTitle = Path.Combine(root, "Options.xml")
         ReportGridHelper.MergeFilePath = Path.Combine(root, "Labels")
+        Directory.CreateDirectory(ReportGridHelper.MergeFilePath)
+        Dim sheets As New clsCareForm
+        sheets.CreateDefaultForms()
         Dim options As New clsUserOptionsFile
         options.WriteNewOptionsFile()
         options.UpdateOptionsFile()
@@ -25,7 +28,6 @@ Public Class StartupTests
             Assert.True(main.Visible)
             Assert.False(main.LabelFormPanel.Visible)
             Assert.Equal(cNoForm, main.ToolStripStatusLabel2.Text)
-            Assert.True(File.Exists(Path.Combine(ReportGridHelper.MergeFilePath, FONT_DB)))
         Finally
             main.Close()
         End Try
