@@ -17,6 +17,8 @@ Public Class MainFormLabelTests
         Member(form, "_currentFileName", name)
         Member(form, "_currentFilePath", "12R")
         form.LabelContentsRTB.Text = text
+        ' Typing marks the label modified; these start from a label as stored.
+        Member(form, "_fileModified", False)
         Return form
     End Function
 

@@ -73,7 +73,7 @@ Public Class frmPrintNormal
         iVarCount = Convert.ToInt32(NumericUpDownVar.Value)
         myOptions = Nothing
         DataGridViewPrintNormal.Rows(0).Cells(0).ReadOnly = False
-        Call ReportGridHelper.FillComboBox(ComboBoxPrintMerge, 2, variMergeName)
+        Call ReportGridHelper.FillComboBox(ComboBoxPrintMerge, 2, "")
         ' Column 0 is the quantity, so columns 0 to VarCount stay visible. For example, with
         ' VarCount 3, columns 0 to 3 show and columns 4 to 10 are hidden.
         For i As Integer = 0 To iVarCount
