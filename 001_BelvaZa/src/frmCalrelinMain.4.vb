@@ -275,7 +275,7 @@ Partial Public Class frmCalrelinMain
 	End Sub
 
 	Private Sub AdjustLineSpacing(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdjLinSpMI.Click
-		Using spacingForm As New frmLineSpacing With {.AdjRtf = LabelContentsRTB.Rtf, .CurrentLabel = _currentFileName}
+		Using spacingForm As New frmLineSpacing With {.AdjRtf = LabelContentsRTB.Rtf}
 			If spacingForm.ShowDialog() = DialogResult.OK Then LabelContentsRTB.Rtf = spacingForm.AdjRtf
 		End Using
 	End Sub
@@ -305,6 +305,8 @@ Partial Public Class frmCalrelinMain
 		Using schedule As New frmGridInputField With {.LabelName = _currentFileName}
 			schedule.IntfCutRB.Enabled = IsDataInterfaceLicensed()
 			schedule.ShowDialog()
+			' The schedule hides itself, and Mono then leaves this window disabled.
+			Me.Enabled = True
 			If schedule.Tag = "OK" Then
 				Using printForm As New frmPrintNormal With {.CurrentLabel = schedule.LabelName}
 					If schedule.LabelQty > 0 Then
