@@ -70,7 +70,6 @@ Public Class MainFormLabelTests
     Public Sub EmptyRecentSlotClearsTheCurrentLabel()
         NewDataFolder()
         Dim form As frmCalrelinMain = EditedLabel("SHIRT", "text")
-        Member(form, "_fileModified", False)
         form.Label2.Text = cNoLabel
         Member(form, "UpdateMenuState", form.Label2, EventArgs.Empty)
         Assert.Equal(cNoForm, Member(form, "_currentFileName"))
