@@ -335,6 +335,7 @@ Partial Class frmCalrelinMain
         'AdjLinSpMI
         '
         Me.AdjLinSpMI.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me.AdjLinSpMI.Enabled = False
         Me.AdjLinSpMI.Image = CType(resources.GetObject("AdjLinSpMI.Image"), System.Drawing.Image)
         Me.AdjLinSpMI.Name = "AdjLinSpMI"
         Me.AdjLinSpMI.Size = New System.Drawing.Size(298, 30)
