@@ -96,6 +96,7 @@ Public Class EditorWindowTests
             Assert.Equal(2, ed.UnitsCB.SelectedIndex)
             Assert.Equal("50.5", ed.LabelWidthTB.Text)
             Assert.Equal("12", ed.RowsPerPageTB.Text)
+            Assert.Equal("1", ed.PageRightMarginTB.Text)
             ed.LabelHeightTB.Text = "7"
             ed.SaveBTN.PerformClick()
             Assert.Equal("7", Assert.Single(sheets()).Element("flheight").Value)

@@ -1,13 +1,20 @@
 Imports System.Text.RegularExpressions
 Imports HarmonyLib
+Imports App.Reporting
 
 Public Class LabelWindowTests
-    ''' <summary>Closes every message box that opens while the returned timer runs (the demo notice).</summary>
-    Friend Shared Function AnswerMessageBoxes() As Timer
+    ''' <summary>
+    ''' Closes every message box that opens while the returned timer runs (the demo notice), with
+    ''' the answer given, and adds each box's caption to captions.
+    ''' </summary>
+    Friend Shared Function AnswerMessageBoxes(Optional answer As DialogResult = DialogResult.Cancel, Optional captions As List(Of String) = Nothing) As Timer
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   If f.GetType().Name = "MessageBoxForm" Then f.Close()
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       captions?.Add(f.Text)
+                                       f.DialogResult = answer
+                                   End If
                                Next
                            End Sub
         t.Start()
@@ -24,11 +31,42 @@ Public Class LabelWindowTests
         Using t As Timer = AnswerMessageBoxes(), sel As New frmLabelSelector With {.SaveLabel = True, .CurrentLabel = "JUMPER", .CurrentForm = sheet, .RtfText = lbl.RTF_Text,
                 .FTable1 = "", .FTable2 = "", .FTable3 = "", .FCode1 = "", .FCode2 = "", .FCode3 = ""}
             sel.Show()
+            ' The default sheets are in inches.
+            Assert.Equal(Format(ReportGridHelper.ConvertUnits(0, ReportGridHelper.PrintUnits, 4.5F), FF092), sel.LabelFormWidth.Text)
             sel.SaveToolStripButton.PerformClick()
         End Using
         Dim saved As New clsCareLabel
         saved.ReadLabel("JUMPER")
         Assert.Equal("WOOL JUMPER", saved.LabelDescr)
+    End Sub
+
+    <Fact>
+    Public Sub SwitchingLabelsSavesTheOneShownAndDeleteLeavesNothingToSave()
+        NewDataFolder()
+        Dim rtb As New RichTextBox
+        For Each name As String In {"SHIRT", "JACKET"}
+            rtb.Text = name
+            Dim lbl As New clsCareLabel With {.LabelDescr = name, .LabelForm = If(name = "SHIRT", "12R", "03R"), .RTF_Text = rtb.Rtf}
+            lbl.SaveNewLabel(name)
+        Next
+        Dim captions As New List(Of String)
+        Using t As Timer = AnswerMessageBoxes(DialogResult.Yes, captions), sel As New frmLabelSelector With {.CurrentLabel = "SHIRT"}
+            sel.Show()
+            sel.ComboBox1.SelectedItem = "SHIRT"
+            sel.TextBoxDescription.Text = "EDITED"
+            sel.ComboBox1.SelectedItem = "JACKET"
+            Dim shirt As New clsCareLabel, jacket As New clsCareLabel
+            shirt.ReadLabel("SHIRT") : jacket.ReadLabel("JACKET")
+            Assert.Equal({"EDITED", "12R"}, {shirt.LabelDescr, shirt.LabelForm})
+            Assert.Equal({"JACKET", "03R"}, {jacket.LabelDescr, jacket.LabelForm})
+            rtb.Rtf = jacket.RTF_Text
+            Assert.Equal("JACKET", rtb.Text.TrimEnd())
+
+            sel.ToolStripButton1.PerformClick()
+            captions.Clear()
+            sel.ComboBox1.SelectedItem = "SHIRT"
+            Assert.DoesNotContain("Changes Not Saved", captions)
+        End Using
     End Sub
 
     <Fact>

@@ -32,6 +32,9 @@ Public Class MainFormTests
         Dim formName As String = New clsCareForm().GetFormsList().First(Function(n) n <> "")
         Using main As New frmCalrelinMain
             main.LabelContentsRTB.Text = "previous label"
+            ' A dot-matrix label's font table, as LoadLabelFromDB leaves it.
+            SetField(main, "_copiedLineText", "{\fTABLE1\fnil Roman10cpi;}")
+            SetField(main, "_variableName", "\fs20")
             WhenShown(Of DialogNewLabel)(Sub(d)
                                              d.ComboNewForm.Text = formName
                                              d.TextBoxLabelName.Text = "NEW1"
@@ -43,6 +46,7 @@ Public Class MainFormTests
             Assert.Equal(formName, main.ToolStripStatusLabel2.Text)
             Assert.Equal("", main.LabelContentsRTB.Text)
             Assert.Equal("180", Field(main, "_labelTitle"))
+            Assert.Equal({"", ""}, {Field(main, "_copiedLineText"), Field(main, "_variableName")})
         End Using
     End Sub
 
@@ -150,9 +154,11 @@ Public Class MainFormTests
         Using main As New frmCalrelinMain
             Dim rtb As RichTextBoxEx = main.LabelContentsRTB
             rtb.Text = "abc"
+            SetField(main, "_fileModified", False)
             rtb.SelectAll()
             main.FontItalTSB.PerformClick()
             Assert.True(rtb.SelectionFont.Italic And Not rtb.SelectionFont.Underline And Not rtb.SelectionFont.Bold)
+            Assert.True(CBool(Field(main, "_fileModified")))
             main.FontBoldTSB.PerformClick()
             Assert.True(rtb.SelectionFont.Bold And rtb.SelectionFont.Italic)
         End Using
@@ -178,6 +184,31 @@ Public Class MainFormTests
             main.LabelContentsRTB.SelectedText = "x"
             Assert.True(CBool(Field(main, "_fileModified")))
             Assert.True(main.SaveTSB.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KeysLeaveTheSelectedText()
+        Using main As New frmCalrelinMain
+            Dim rtb As RichTextBoxEx = main.LabelContentsRTB
+            rtb.Text = "Line 1" & vbLf & "Line 2"
+            rtb.Select(7, 6)
+            For Each key As Keys In {Keys.Control Or Keys.C, Keys.Right, Keys.Shift Or Keys.Left}
+                GetType(Control).GetMethod("OnKeyDown", Members).Invoke(rtb, {New KeyEventArgs(key)})
+            Next
+            Assert.Equal("Line 1" & vbLf & "Line 2", rtb.Text)
+            Assert.Equal("Line 2", rtb.SelectedText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CancelInOpenLeavesNoLabelChosen()
+        NewDataFolder()
+        Using main As New frmCalrelinMain
+            WhenShown(Of DialogNewLabel)(Sub(d) d.Cancel_Button.PerformClick())
+            main.OpenTSB.PerformClick()
+            Assert.True(String.IsNullOrEmpty(CStr(Field(main, "_currentFileName"))))
+            Assert.True(String.IsNullOrEmpty(CStr(Field(main, "_currentFilePath"))))
         End Using
     End Sub
 End Class

@@ -211,6 +211,7 @@ Public Class clsCareForm
                                                                                  New XElement("frowsperpage", Me.RowsPerPage), _
                                                                                  New XElement("fpagetopmargin", Me.PageTopMargin), _
                                                                                  New XElement("fpageleftmargin", Me.PageLeftMargin), _
+                                                                                 New XElement("fpagerightmargin", Me.PageRightMargin), _
                                                                                  New XElement("fpagebottommargin", Me.PageBottomMargin), _
                                                                                  New XElement("fpagegaphorz", Me.PageGapHorz), _
                                                                                  New XElement("fpagegapvert", Me.PageGapVert), _
@@ -251,6 +252,7 @@ Public Class clsCareForm
                                                                             New XElement("frowsperpage"), _
                                                                             New XElement("fpagetopmargin"), _
                                                                             New XElement("fpageleftmargin"), _
+                                                                            New XElement("fpagerightmargin"), _
                                                                             New XElement("fpagebottommargin"), _
                                                                             New XElement("fpagegaphorz"), _
                                                                             New XElement("fpagegapvert"), _
@@ -261,13 +263,14 @@ Public Class clsCareForm
                        New XElement("new", New Object() {New XComment("12 rows of 4 labels"), _
                                                                      New XElement("flname", "12R"), _
                                                                         New XElement("fdescription", "A4 12 rows by 4 labels per row"), _
-                                                                        New XElement("funits", 10), _
+                                                                        New XElement("funits", 0), _
                                                                         New XElement("flwidth", "4.5"), _
                                                                         New XElement("flheight", "1.5"), _
                                                                         New XElement("fcolperrow", "4"), _
                                                                         New XElement("frowsperpage", "12"), _
                                                                         New XElement("fpagetopmargin", ".7"), _
                                                                         New XElement("fpageleftmargin", ".2"), _
+                                                                        New XElement("fpagerightmargin", "0"), _
                                                                         New XElement("fpagebottommargin", "0"), _
                                                                         New XElement("fpagegaphorz", "20"), _
                                                                         New XElement("fpagegapvert", "0"), _
@@ -278,13 +281,14 @@ Public Class clsCareForm
                        New XElement("new", New Object() {New XComment("3 rows of 7 labels"), _
                                                                          New XElement("flname", "03R"), _
                                                                             New XElement("fdescription", "A4 3 rows by 7 labels per row"), _
-                                                                            New XElement("funits", 10), _
+                                                                            New XElement("funits", 0), _
                                                                             New XElement("flwidth", "2"), _
                                                                             New XElement("flheight", "0.38"), _
                                                                             New XElement("fcolperrow", "7"), _
                                                                             New XElement("frowsperpage", "3"), _
                                                                             New XElement("fpagetopmargin", "0.1"), _
                                                                             New XElement("fpageleftmargin", "0.09375"), _
+                                                                            New XElement("fpagerightmargin", "0"), _
                                                                             New XElement("fpagebottommargin", "0"), _
                                                                             New XElement("fpagegaphorz", "20"), _
                                                                             New XElement("fpagegapvert", "1.5"), _
@@ -302,6 +306,7 @@ Public Class clsCareForm
                                                                             New XElement("frowsperpage"), _
                                                                             New XElement("fpagetopmargin"), _
                                                                             New XElement("fpageleftmargin"), _
+                                                                            New XElement("fpagerightmargin"), _
                                                                             New XElement("fpagebottommargin"), _
                                                                             New XElement("fpagegaphorz"), _
                                                                             New XElement("fpagegapvert"), _
@@ -319,6 +324,7 @@ Public Class clsCareForm
                                                                             New XElement("frowsperpage"), _
                                                                             New XElement("fpagetopmargin"), _
                                                                             New XElement("fpageleftmargin"), _
+                                                                            New XElement("fpagerightmargin"), _
                                                                             New XElement("fpagebottommargin"), _
                                                                             New XElement("fpagegaphorz"), _
                                                                             New XElement("fpagegapvert"), _
@@ -336,6 +342,7 @@ Public Class clsCareForm
                                                                             New XElement("frowsperpage"), _
                                                                             New XElement("fpagetopmargin"), _
                                                                             New XElement("fpageleftmargin"), _
+                                                                            New XElement("fpagerightmargin"), _
                                                                             New XElement("fpagebottommargin"), _
                                                                             New XElement("fpagegaphorz"), _
                                                                             New XElement("fpagegapvert"), _
@@ -353,6 +360,7 @@ Public Class clsCareForm
                                                                             New XElement("frowsperpage"), _
                                                                             New XElement("fpagetopmargin"), _
                                                                             New XElement("fpageleftmargin"), _
+                                                                            New XElement("fpagerightmargin"), _
                                                                             New XElement("fpagebottommargin"), _
                                                                             New XElement("fpagegaphorz"), _
                                                                             New XElement("fpagegapvert"), _
@@ -370,6 +378,7 @@ Public Class clsCareForm
                                                                             New XElement("frowsperpage"), _
                                                                             New XElement("fpagetopmargin"), _
                                                                             New XElement("fpageleftmargin"), _
+                                                                            New XElement("fpagerightmargin"), _
                                                                             New XElement("fpagebottommargin"), _
                                                                             New XElement("fpagegaphorz"), _
                                                                             New XElement("fpagegapvert"), _
@@ -387,6 +396,7 @@ Public Class clsCareForm
                                                                             New XElement("frowsperpage"), _
                                                                             New XElement("fpagetopmargin"), _
                                                                             New XElement("fpageleftmargin"), _
+                                                                            New XElement("fpagerightmargin"), _
                                                                             New XElement("fpagebottommargin"), _
                                                                             New XElement("fpagegaphorz"), _
                                                                             New XElement("fpagegapvert"), _
@@ -576,6 +586,7 @@ Public Class clsCareForm
             Me.RowsPerPage = CShort(result.Elements("frowsperpage").Value)
             Me.PageTopMargin = CSng(result.Elements("fpagetopmargin").Value)
             Me.PageLeftMargin = CSng(result.Elements("fpageleftmargin").Value)
+            Me.PageRightMargin = CSng(result.Elements("fpagerightmargin").Value)
             Me.PageBottomMargin = CSng(result.Elements("fpagebottommargin").Value)
             Me.PageGapHorz = CSng(result.Elements("fpagegaphorz").Value)
             Me.PageGapVert = CSng(result.Elements("fpagegapvert").Value)
@@ -616,6 +627,7 @@ Public Class clsCareForm
             Me.RowsPerPage = CShort(result.Elements("frowsperpage").Value)
             Me.PageTopMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpagetopmargin").Value))
             Me.PageLeftMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpageleftmargin").Value))
+            Me.PageRightMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpagerightmargin").Value))
             Me.PageBottomMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpagebottommargin").Value))
             Me.PageGapHorz = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpagegaphorz").Value))
             ' The vertical gap goes through ConvertUnits to ReportGridHelper.PrintUnits, unlike

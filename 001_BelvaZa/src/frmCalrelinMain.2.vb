@@ -342,9 +342,10 @@ Partial Public Class frmCalrelinMain
 
     ''' <summary>
     ''' Shows the new-label dialog. On OK its form, label, text, dot-matrix mode, background and line
-    ''' spacing go into the editor; the dialog itself sizes the panel and sets the background image.
+    ''' spacing go into the editor, the dot-matrix font tables start empty, and True is returned; the
+    ''' dialog itself sizes the panel and sets the background image.
     ''' </summary>
-    Private Sub NewLabel()
+    Private Function NewLabel() As Boolean
         Dim fNL As DialogNewLabel = New DialogNewLabel
         With fNL
             .CalVal = _calibrationValue
@@ -357,15 +358,22 @@ Partial Public Class frmCalrelinMain
             _currentFilePath = fNL.CurrentForm
             _currentFileName = fNL.CurrentLabel
             _fontSelectorMode = fNL.DotMatrix
+            _copiedLineText = String.Empty
+            _cutLineText = String.Empty
+            _pasteBuffer = String.Empty
+            _variableName = String.Empty
+            _careSymbolName = String.Empty
+            _graphicFileName = String.Empty
             LabelFormPanel.BackColor = If(_fontSelectorMode = 0, Color.Lime, Color.RoyalBlue)
             _barcodeText = fNL.Background
             If _barcodeText = String.Empty Then WriteLabelPB.BackgroundImage = Nothing
             _labelTitle = fNL.LineSpacing
             LabelContentsRTB.Rtf = fNL.RtfText
             LabelFormPanel.Visible = True
+            NewLabel = True
         End If
         fNL.Dispose()
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Deletes the current label from the label database after asking, as the label selector does,
@@ -394,6 +402,10 @@ Partial Public Class frmCalrelinMain
     Private Sub OnOpenLabelClick(sender As Object, e As EventArgs) Handles OpenTSB.Click, OpenMI.Click
 
         Dim lAbort As Boolean = True
+        Dim lChosen As Boolean
+        Dim lLabelShown As Boolean = LabelFormPanel.Visible
+        Dim lFileName As String = _currentFileName
+        Dim lFilePath As String = _currentFilePath
         Dim lSystemPath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, THUMBDB)
         Dim lFileExists As Boolean
 
@@ -420,7 +432,7 @@ Partial Public Class frmCalrelinMain
         ' Without the THUMBDB file the new-label dialog runs instead, and lAbort becomes False so
         ' the selector is skipped.
         If Not lFileExists Then
-            NewLabel()
+            lChosen = NewLabel()
             lAbort = False
         End If
 
@@ -441,6 +453,7 @@ Partial Public Class frmCalrelinMain
             ' Returned settings are applied only when the selector sets its Tag to
             ' FORM_UPDATE_TAG; otherwise the existing ones stay.
             If p.Tag = FORM_UPDATE_TAG Then
+                lChosen = True
                 _fontSelectorMode = p.DotMatrix()
                 _copiedLineText = p.FTable1
                 _cutLineText = p.FTable2
@@ -478,9 +491,16 @@ Partial Public Class frmCalrelinMain
 
         p.Dispose()
         ' The status bar labels carry the chosen form and label out of both dialogs, so the
-        ' current path and name are read back from them here.
-        _currentFilePath = ToolStripStatusLabel2.Text()
-        _currentFileName = ToolStripStatusLabel4.Text
+        ' current path and name are read back from them here. A cancel leaves the current label
+        ' and its shown area as they were.
+        If lChosen Then
+            _currentFilePath = ToolStripStatusLabel2.Text()
+            _currentFileName = ToolStripStatusLabel4.Text
+        Else
+            _currentFilePath = lFilePath
+            _currentFileName = lFileName
+            LabelFormPanel.Visible = lLabelShown
+        End If
 
         PrintTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
         PrintMI.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm

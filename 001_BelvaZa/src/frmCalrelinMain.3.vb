@@ -353,16 +353,19 @@ Partial Public Class frmCalrelinMain
     Private Sub OnAlignLeftClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles JustLeftTSB.Click
         LabelContentsRTB.SelectionAlignment = HorizontalAlignment.Left
         Me._alignmentIndex = 0
+        MarkLabelModified(sender, e)
     End Sub
 
     Private Sub OnAlignCenterClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles JustCtrTSB.Click
         LabelContentsRTB.SelectionAlignment = HorizontalAlignment.Center
         Me._alignmentIndex = 1
+        MarkLabelModified(sender, e)
     End Sub
 
     Private Sub OnAlignRightClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles JustRightTSB.Click
         LabelContentsRTB.SelectionAlignment = HorizontalAlignment.Right
         Me._alignmentIndex = 2
+        MarkLabelModified(sender, e)
     End Sub
 #End Region
 #Region "Invoke the options dialog"
@@ -411,6 +414,7 @@ Partial Public Class frmCalrelinMain
                     Me._pictureFileName = _labelFont.Name
                     Me._rulerScale = _labelFont.SizeInPoints
                     LabelContentsRTB.SelectionFont = FontDialog1.Font
+                    MarkLabelModified(sender, e)
                 End If
             Catch ex As ArgumentException
                 MsgBox("Nonproportional font", vbInformation, "Nonproportional font selected")
@@ -549,6 +553,7 @@ Partial Public Class frmCalrelinMain
             End With
             LabelContentsRTB.Font = New Font(f1.FontFamily, f1.Size, ToFontStyle(newstyle))
         End Try
+        MarkLabelModified(sender, e)
 
     End Sub
 #End Region

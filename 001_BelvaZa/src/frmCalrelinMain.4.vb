@@ -176,9 +176,9 @@ Partial Public Class frmCalrelinMain
 	End Function
 
 	Private Sub ProcessLabelKeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles LabelContentsRTB.KeyDown
-		LabelContentsRTB.SelectedText = ""
 		Dim lastCharPosition As Point = LabelContentsRTB.GetPositionFromCharIndex(LabelContentsRTB.Text.Length)
 		Dim caretIndex As Integer = LabelContentsRTB.SelectionStart
+		Dim selectionLength As Integer = LabelContentsRTB.SelectionLength
 		Dim caretLine As Integer = LabelContentsRTB.GetLineFromCharIndex(caretIndex)
 		Dim lineStartPosition As Point = LabelContentsRTB.GetPositionFromCharIndex(caretIndex)
 		lineStartPosition.X = 0
@@ -189,14 +189,20 @@ Partial Public Class frmCalrelinMain
 		Dim lastLine As Integer = LabelContentsRTB.GetLineFromCharIndex(textLength)
 		' If measuring throws, the key is not suppressed and the panel colour stays as it was.
 		Try
-			' SelectionFont reads the font at the caret, so the caret is moved to the end to
-			' measure the last line in its own font and then put back at caretIndex.
-			LabelContentsRTB.SelectionStart = textLength
-			lastLineSize = MeasureTextSize(LabelContentsRTB.Lines(lastLine), LabelContentsRTB.SelectionFont)
-			LabelContentsRTB.SelectionStart = 0
-			LabelContentsRTB.SelectionStart = caretIndex
-			caretLineSize = MeasureTextSize(LabelContentsRTB.Lines(caretLine), LabelContentsRTB.SelectionFont)
-			Dim charSize As SizeF = MeasureTextSize(StringTable.GetString(171933), LabelContentsRTB.SelectionFont)
+			' Only Return and Down can fill the label, so other keys (copy, arrows, keyboard
+			' selection) leave the caret and the selection alone.
+			If e.KeyCode = Keys.Return Or e.KeyCode = Keys.Down Then
+				' SelectionFont reads the font at the caret, so the caret is moved to the end to
+				' measure the last line in its own font and then put back at caretIndex, with the
+				' selection that the key replaces.
+				LabelContentsRTB.SelectionStart = textLength
+				lastLineSize = MeasureTextSize(LabelContentsRTB.Lines(lastLine), LabelContentsRTB.SelectionFont)
+				LabelContentsRTB.SelectionStart = 0
+				LabelContentsRTB.SelectionStart = caretIndex
+				caretLineSize = MeasureTextSize(LabelContentsRTB.Lines(caretLine), LabelContentsRTB.SelectionFont)
+				Dim charSize As SizeF = MeasureTextSize(StringTable.GetString(171933), LabelContentsRTB.SelectionFont)
+				LabelContentsRTB.SelectionLength = selectionLength
+			End If
 
 			If lastCharPosition.Y + lastLineSize.Height + caretLineSize.Height >= LabelContentsRTB.Height And (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Down) Then
 				_isCalibrated = True
@@ -224,17 +230,18 @@ Partial Public Class frmCalrelinMain
 	End Sub
 
 	Private Sub EditTabStops(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdjustTabStopsToolStripMenuItem.Click
-		Dim tabStopsForm As New frmLabelTabStops With {.RTB = LabelContentsRTB}
-		tabStopsForm.ShowDialog()
-		' The dialog's RTF is copied back only on OK.
-		If tabStopsForm.DialogResult = DialogResult.OK Then
-			LabelContentsRTB.Rtf = tabStopsForm.RTB.Rtf
-			LabelContentsRTB.Invalidate()
-		End If
+		Using tabStopsForm As New frmLabelTabStops With {.RTB = LabelContentsRTB}
+			tabStopsForm.ShowDialog()
+			' The dialog's RTF is copied back only on OK.
+			If tabStopsForm.DialogResult = DialogResult.OK Then
+				LabelContentsRTB.Rtf = tabStopsForm.RTB.Rtf
+				LabelContentsRTB.Invalidate()
+			End If
+		End Using
 	End Sub
 
 	Private Sub MarkLabelModified(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelContentsRTB.TextChanged
-		' Any change to the label's text leaves it unsaved; loading a label clears the flag again.
+		' Any change to the label's text or formatting leaves it unsaved; loading a label clears the flag again.
 		_fileModified = True
 		SaveTSB.Enabled = True
 		SaveMI.Enabled = True
@@ -288,7 +295,7 @@ Partial Public Class frmCalrelinMain
 	End Sub
 
 	Private Sub SelectFontColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontColorTSB.Click
-		If ColorDialog1.ShowDialog() = DialogResult.OK Then LabelContentsRTB.SelectionColor = ColorDialog1.Color
+		If ColorDialog1.ShowDialog() = DialogResult.OK Then LabelContentsRTB.SelectionColor = ColorDialog1.Color : MarkLabelModified(sender, e)
 	End Sub
 
 	Private Sub PrintLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintTSB.Click, PrintMI.Click

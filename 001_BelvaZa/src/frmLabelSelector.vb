@@ -350,6 +350,7 @@ Public Class frmLabelSelector
         TextBoxNewLabel.Visible = False
         ComboBox1.Visible = True
         ReloadComboBox = False
+        ContentsChanged = False
     End Sub
 
     ''' <summary>
@@ -397,13 +398,13 @@ Public Class frmLabelSelector
         End If
         Lbl.FFLineSpacing = FFLineSpacing
         If ComboBox1.Visible = True Then
-            LLName = Trim(ComboBox1.Text())
+            LLName = Trim(CurrentLabel)
         Else
             LLName = Trim(TextBoxNewLabel.Text)
         End If
         ' The branch is chosen by TextBoxNewLabel.Text, not by LLName.
-        ' ComboBox1_SelectedIndexChanged copies ComboBox1.Text into TextBoxNewLabel so that this
-        ' check sees the selected name.
+        ' ComboBox1_SelectedIndexChanged copies CurrentLabel, the label whose fields are shown, into
+        ' TextBoxNewLabel so that this check sees that name.
         If LabelInList() Then
             Dim OK As Boolean = Lbl.UpdateLabel(LLName)
         Else
@@ -442,7 +443,7 @@ Public Class frmLabelSelector
         If Not SaveLabel Then
             ReloadComboBox = False
             If ContentsChanged Then
-                TextBoxNewLabel.Text = ComboBox1.Text
+                TextBoxNewLabel.Text = CurrentLabel
                 Dim ResponseMSG As MsgBoxResult
                 ResponseMSG = MsgBox(LocalizedResources.ChangesNotSaved, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Changes Not Saved")
                 If ResponseMSG = Windows.Forms.DialogResult.Yes Then
@@ -600,6 +601,7 @@ Public Class frmLabelSelector
             LabelFormHeight.Text = s
             LabelFormWidth.Text = s
             PanelPreview.Visible = False
+            ContentsChanged = False
         End If
     End Sub
 
