@@ -310,6 +310,9 @@ Public Class frmIntfCut
         Me.Close()
 
     End Sub
+    Private Sub HelpToolStripButton_Click(sender As Object, e As EventArgs) Handles HelpToolStripButton.Click
+        Help.ShowHelp(Me, HelpProvider1.HelpNamespace)
+    End Sub
     '###########################################################################################
     ' Multiform selection not allowed for All Cuts option
     '###########################################################################################

@@ -401,7 +401,7 @@ Partial Public Class frmOptionsScreen
     End Sub
 
 
-    Private Sub OnOkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub OnOkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, ExitToolStripMenuItem.Click
         ' Tag is set before Close so the folder check in OnTagValidate no longer runs.
         Me.Tag = Button2.Tag
         ReportGridHelper.MergeFilePath = _stringSettingOne

@@ -235,6 +235,11 @@ Public Class frmPrintNormal
         ReportGridHelper.InsertSelectedRows(DataGridViewPrintNormal, iRowsMoveCur, iColumnsMoveCur)
     End Sub
 
+    Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
+        ' edit the current cell
+        DataGridViewPrintNormal.BeginEdit(True)
+    End Sub
+
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click, DelToolStripMenuItem.Click
         'delete row
         ReportGridHelper.RemoveSelectedRows(DataGridViewPrintNormal, iRowsMoveCur, iColumnsMoveCur)
