@@ -59,6 +59,34 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub DotMatrixFontsAreSavedWithTheirScreenPointsAndShownAgain()
+        NewDataFolder()
+        Dim opts As New clsUserOptionsFile With {.DotMatrix = "DotMatrix"}
+        opts.WriteNewOptionsFile()
+        opts.UpdateOptionsFile()
+        ' The screen lists the fonts of the DotMatrix queue's PPD (stubs/DotMatrix.ppd, installed by .ci/run).
+        Using f As New frmOptionsScreen
+            f.Show()
+            Find(Of TabControl)(f, "TabControl1").SelectedTab = Find(Of TabPage)(f, "TabPrinting")
+            For Each name As String In {"Courier17cpi", "Roman10cpi"}
+                Find(Of ListBox)(f, "ListBox1").SelectedItem = name
+                Find(Of Button)(f, "Button3").PerformClick()
+            Next
+            Find(Of Button)(f, "Button1").PerformClick()
+        End Using
+
+        Dim back As New clsUserOptionsFile
+        Assert.True(back.ReadOptionsFile())
+        Assert.Equal({"Courier17cpi", "Roman10cpi"}, {back.PrinterFont1, back.PrinterFont2})
+        ' Seventeen characters per inch take a smaller screen font than ten.
+        Assert.True(0 < back.ScreenPoints1 AndAlso back.ScreenPoints1 < back.ScreenPoints2)
+        Using f As New frmOptionsScreen
+            f.Show()
+            Assert.Equal({"Courier17cpi", "Roman10cpi"}, Find(Of ListBox)(f, "ListBox2").Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CalibrationSaveKeepsOtherOptions()
         Dim root As String = NewDataFolder()
         WriteOptions(root)
