@@ -67,6 +67,24 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
+    Public Sub UpdateMergeFileLineChangesThatLineInTheFolderGiven()
+        Dim root As String = NewDataFolder()
+        SaveMerge({"3", "a"}, {"2", "b"}, {"4", "c"})
+        Dim merge As New MergeFile
+        merge.ReadMergeFileBase("M", root)
+        merge.ReadMergeFileLine("M", 1, root)
+        merge.Qty = 7
+        merge.Var(0) = "B"
+        Assert.True(merge.UpdateMergeFileLine(1, root))
+        Dim back As New List(Of String)
+        For i As Integer = 0 To 2
+            merge.ReadMergeFileLine("M", i, root)
+            back.Add(merge.Qty & merge.Var(0))
+        Next
+        Assert.Equal({"3a", "7B", "4c"}, back)
+    End Sub
+
+    <Fact>
     Public Sub PrintWindowLoadsTheNamedMergeSet()
         NewDataFolder()
         SaveMerge({"3", "a"}, {"2", "b"}, {"4", "c"})

@@ -11,8 +11,7 @@ Imports System.Text
 Public Class MergeFile
 #Region " Class Variables "
     ''' <summary>
-    ''' Set only through DataPath and read only by UpdateMergeFileLine. The other methods take a
-    ''' folder argument instead.
+    ''' Set only through DataPath and read by no method; each takes a folder argument instead.
     ''' </summary>
     Private f_mergepath As String
     Private f_name As String
@@ -207,6 +206,7 @@ Public Class MergeFile
         Next
 
         xd.Save(fpath)
+        Return True
 
     End Function
 
@@ -238,6 +238,7 @@ Public Class MergeFile
             files.Elements(NN).Value = f_name
             files.Elements(ND).Value = f_descr
             xd.Save(fpath)
+            Return True
         Catch ex As InvalidCastException
 
         End Try
@@ -247,9 +248,7 @@ Public Class MergeFile
     End Function
 
     ''' <summary>
-    ''' Loads and saves f_mergepath, not the fpath argument, so DataPath must be set first. Values
-    ''' come from f_qty and f_var, and because the VB Value property on a sequence writes only its
-    ''' first element, each pass lands on the first Line of each matching set.
+    ''' Values come from f_qty and f_var and go to the Line whose lno is iCount in each matching set.
     ''' </summary>
     Public Function UpdateMergeFileLine(ByVal iCount As Integer, ByVal fpath As String) As Boolean
 
@@ -277,7 +276,7 @@ Public Class MergeFile
 
         Try
             fpath = My.Computer.FileSystem.CombinePath(fpath, "mergefiles.xml")
-            xd = XDocument.Load(f_mergepath)
+            xd = XDocument.Load(fpath)
             'test to see if the file is a duplicate
             files = From Fs In xd.Descendants(NF) _
           Where Fs.Descendants(NN).Value = f_name
@@ -287,7 +286,7 @@ Public Class MergeFile
             For Each file In files
 
                 Dim Lines = From Ln In file.Elements(NIn) _
-                            Select Ln
+                            Where Ln.Attribute("lno").Value = iCount.ToString
 
                 For Each l In Lines
                     Lines.Elements(NQty).Value = f_qty
@@ -305,16 +304,14 @@ Public Class MergeFile
 
             Next
 
-            xd.Save(f_mergepath)
+            xd.Save(fpath)
             xd = Nothing
+            Return True
         Catch exInv As InvalidCastException
             MsgBox("There was an error saving a merge file entry.  Check your data and save again.", MsgBoxStyle.Exclamation, "Invalid Entry")
         Catch EX As FileNotFoundException
 
         End Try
-        ' A cast error is reported by message box and a missing file is ignored, but both paths
-        ' still reach this Return True.
-        Return True
     End Function
 
     Public Function ReadMergeFileBase(ByVal mergeName As String, ByVal fpath As String) As Boolean
