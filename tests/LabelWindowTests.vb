@@ -25,7 +25,7 @@ Public Class LabelWindowTests
     Public Sub SavingAnExistingLabelKeepsItsDescription()
         NewDataFolder()
         Dim sheet As String = "12R" ' one of the default sheets
-        Dim lbl As New clsCareLabel With {.LabelDescr = "WOOL JUMPER", .LabelForm = sheet, .RTF_Text = "{\rtf1 A\par}"}
+        Dim lbl As New clsCareLabel With {.LabelDescr = "WOOL JUMPER", .LabelForm = sheet, .RTF_Text = "{\rtf1 A\par}", .ImageProcess = FF097}
         lbl.SaveNewLabel("JUMPER")
         ' Set as the main window's Save hands them over.
         Using t As Timer = AnswerMessageBoxes(), sel As New frmLabelSelector With {.SaveLabel = True, .CurrentLabel = "JUMPER", .CurrentForm = sheet, .RtfText = lbl.RTF_Text,
@@ -37,7 +37,7 @@ Public Class LabelWindowTests
         End Using
         Dim saved As New clsCareLabel
         saved.ReadLabel("JUMPER")
-        Assert.Equal("WOOL JUMPER", saved.LabelDescr)
+        Assert.Equal({"WOOL JUMPER", FF097}, {saved.LabelDescr, saved.ImageProcess})
     End Sub
 
     <Fact>

@@ -268,6 +268,11 @@ Public Class frmLabelSelector
                 End If
 
                 BackgroundTB.Text = Lbl.Background
+                If Lbl.ImageProcess = FF097 Then
+                    BITileRB.Checked = True
+                Else
+                    BIStretchRB.Checked = True
+                End If
             Else
                 LabelDescription.Text = String.Empty
                 BackgroundTB.Text = Background
