@@ -37,6 +37,12 @@ Public Class CareSymbolTests
             dlg.ImageNewHeight.Text = "2"
             GetType(frmPicturePanel).GetMethod("ImageNewHeight_Leave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dlg, {dlg.ImageNewHeight, EventArgs.Empty})
             Assert.Equal("3", dlg.ImageNewWidth.Text)
+            ' Enter in an empty box leaves the other box as it is.
+            For Each box As TextBoxBase In {dlg.ImageNewHeight, dlg.ImageNewWidth}
+                box.Text = ""
+                GetType(frmPicturePanel).GetMethod(box.Name & "_KeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dlg, {box, New KeyEventArgs(Keys.Enter)})
+            Next
+            Assert.Equal("", dlg.ImageNewHeight.Text)
         End Using
     End Sub
 End Class

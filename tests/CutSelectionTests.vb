@@ -12,7 +12,7 @@ Public Class CutSelectionTests
 
     ''' <summary>A fresh cuts table made by the shipped cuts.sql with four cuts, the Interface options in
     ''' Options.xml, and the form open with every filter blank.</summary>
-    Private Shared Function OpenForm(password As String) As frmIntfCut
+    Private Shared Function OpenForm(password As String, Optional moreCuts As Integer = 0) As frmIntfCut
         Dim csb As New Npgsql.NpgsqlConnectionStringBuilder With {.Host = Env("BELVAZA_DB_SERVER"), .Database = Env("BELVAZA_DB_NAME"), .Username = Env("BELVAZA_DB_USER"), .Password = Env("BELVAZA_DB_PASSWORD")}
         Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         While Not Directory.Exists(Path.Combine(dir.FullName, "001_BelvaZa")) : dir = dir.Parent : End While
@@ -20,7 +20,8 @@ Public Class CutSelectionTests
             conn.Open()
             Dim sql As String = "DROP TABLE IF EXISTS cuts;" & File.ReadAllText(Path.Combine(dir.FullName, "001_BelvaZa", "src", "DBInterfaceClassLibrary", "cuts.sql")) &
                 "INSERT INTO cuts VALUES ('1001','A','ST1','AB-19','2024-01-10','2024-02-01','2024-03-01',false,120), ('1001','B','ST1','AB-20','2024-01-10','2024-02-15','2024-03-01',false,80)," &
-                " ('1002','','ST2','CD-19','2024-01-20','2024-03-10','2024-04-01',true,50), ('1003','','ST3','AB-29','2024-02-05','2024-03-20','2024-04-15',false,30);"
+                " ('1002','','ST2','CD-19','2024-01-20','2024-03-10','2024-04-01',true,50), ('1003','','ST3','AB-29','2024-02-05','2024-03-20','2024-04-15',false,30);" &
+                "INSERT INTO cuts (cut, quantity) SELECT 2000 + g, 1 FROM generate_series(1, " & moreCuts & ") g;"
             Using cmd As New Npgsql.NpgsqlCommand(sql, conn)
                 cmd.ExecuteNonQuery()
             End Using
@@ -65,6 +66,26 @@ Public Class CutSelectionTests
             frm.FromDateTB.Text = "03/01/2024"
             frm.ToDateTB.Text = "03/31/2024"
             Assert.Equal({"1002  ST2 50", "1003  ST3 30"}, LoadCuts(frm))
+            ' A mistyped date is left as typed, and marked red.
+            For Each box As TextBox In {frm.FromDateTB, frm.ToDateTB}
+                box.Text = "13/45/2024"
+                GetType(frmIntfCut).GetMethod(box.Name & "_Leave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {box, EventArgs.Empty})
+            Next
+            Assert.Equal("13/45/2024", frm.FromDateTB.Text)
+            Assert.True(frm.DateRedPB.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AllCutsWarnsWhenThereAreMoreThanOneReportTakes()
+        Using frm As frmIntfCut = OpenForm(Env("BELVAZA_DB_PASSWORD"), 97)
+            frm.SelectAllRB.Checked = True
+            Assert.Equal(100, LoadCuts(frm).Length)
+            Dim captions As New List(Of String)
+            Using t As Timer = LabelWindowTests.AnswerMessageBoxes(DialogResult.No, captions)
+                frm.OKBTN.PerformClick()
+            End Using
+            Assert.Equal({"Care Production Interface"}, captions)
         End Using
     End Sub
 

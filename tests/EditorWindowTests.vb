@@ -67,6 +67,41 @@ Public Class EditorWindowTests
     End Sub
 
     <Fact>
+    Public Sub SheetsAreFoundByExactNameAndReadTheSameInEveryCulture()
+        Dim root As String = NewDataFolder()
+        Dim sheet As New clsCareForm With {.FlName = "T2", .LabelWidth = 1.5F}
+        sheet.SaveNewForm()
+        sheet.SaveNewForm()
+        Assert.False(New clsCareForm().ReadForm("T9"))
+        Assert.False(New clsCareForm With {.FlName = "T9"}.UpdateForm("T9"))
+        Assert.True(sheet.DeleteForm("T2"))
+        Assert.False(New clsCareForm().ReadForm("T2"))
+
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Dim wide As New clsCareForm
+            Assert.True(wide.ReadForm("03R"))
+            Assert.Equal(0.38F, wide.LabelHeight)
+            wide.LabelWidth = 2.25F
+            wide.UpdateForm("03R")
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            Assert.True(wide.ReadForm("03R"))
+            Assert.Equal(2.25F, wide.LabelWidth)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+
+        ' Without the sheets file a new sheet is not saved, and the user is told so.
+        File.Delete(Path.Combine(root, "Form_Template.xml"))
+        Dim captions As New List(Of String)
+        Using t As Timer = LabelWindowTests.AnswerMessageBoxes(DialogResult.OK, captions)
+            sheet.SaveNewForm()
+        End Using
+        Assert.Single(captions)
+    End Sub
+
+    <Fact>
     Public Sub LabelSheetIsCreatedReopenedChangedAndDeleted()
         Dim root As String = NewDataFolder()
         Dim sheets = Function() XDocument.Load(Path.Combine(root, "Form_Template.xml")).Root.Elements("new").Where(Function(n) n.Element("flname").Value = "T1").ToList()

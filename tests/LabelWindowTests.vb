@@ -70,6 +70,23 @@ Public Class LabelWindowTests
     End Sub
 
     <Fact>
+    Public Sub StoredLabelIsUpdatedWithoutPlacementOrSheetAndDeletedWithEveryCopy()
+        NewDataFolder()
+        For i As Integer = 1 To 2
+            Dim copy As New clsCareLabel With {.LabelDescr = "OLD", .LabelForm = "12R", .RTF_Text = ""}
+            copy.SaveNewLabel("TWIN")
+        Next
+        ' The label selector leaves ImageProcess unset when no placement is checked.
+        Dim edit As New clsCareLabel With {.LabelDescr = "NEW", .RTF_Text = "", .FTable1 = "", .FTable2 = "", .FTable3 = "", .FCode1 = "", .FCode2 = "", .FCode3 = ""}
+        edit.UpdateLabel("TWIN")
+        Dim stored As New clsCareLabel
+        stored.ReadLabel("TWIN")
+        Assert.Equal({"NEW", "12R"}, {stored.LabelDescr, stored.LabelForm})
+        edit.DeleteLabel("TWIN")
+        Assert.DoesNotContain("TWIN", New clsCareLabel().GetLabelsList())
+    End Sub
+
+    <Fact>
     Public Sub LineSpacingFollowsEveryLineEnd()
         Dim label As New RichTextBox With {.Text = "ONE" & vbLf & "TWO" & vbLf & "THREE"}
         Using dlg As New frmLineSpacing With {.AdjRtf = label.Rtf}

@@ -93,6 +93,13 @@ Public Class OptionsTests
         Using f As New frmRulerCalibrationForm
             Find(Of NumericUpDown)(f, "CalibrationUpDown").Value = -3
             GetType(frmRulerCalibrationForm).GetMethod("CalibrationOK_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+            ' A centimetre scale whose offset cancels the (bitmap's 96) DPI has no step: painting it must end.
+            f.Units = 1
+            f.CalVal = -96
+            Using canvas As New Drawing.Bitmap(50, 50), g As Drawing.Graphics = Drawing.Graphics.FromImage(canvas)
+                Dim paint As Action = Sub() GetType(frmRulerCalibrationForm).GetMethod("frmRulerCalibrationForm_Paint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, New PaintEventArgs(g, f.ClientRectangle)})
+                Assert.True(Threading.Tasks.Task.Run(paint).Wait(10000))
+            End Using
         End Using
 
         Dim back As New clsUserOptionsFile

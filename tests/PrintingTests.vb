@@ -40,6 +40,52 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
+    Public Sub RowActionOneStartsTheNextMergeRowOnTheNextLineOverAStretchedBackground()
+        Dim root As String = NewDataFolder()
+        Dim picture As String = Path.Combine(root, "back.png")
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(picture)
+        End Using
+        Dim opts As New clsUserOptionsFile With {.VarAction = 1}
+        opts.WriteNewOptionsFile()
+        opts.UpdateOptionsFile()
+        Dim sheet As New clsCareForm With {.FlName = "2x2", .Units = 0, .LabelWidth = 2, .LabelHeight = 1, .LabelsPerRow = 2, .RowsPerPage = 2}
+        sheet.SaveNewForm()
+        Dim label As New clsCareLabel With {.RTF_Text = "{\rtf1\ansi 161945\par}", .LabelForm = "2x2", .PrintBackground = "1", .Background = picture, .ImageProcess = FF100}
+        label.SaveNewLabel("L1")
+        SaveMerge({"1", "a"}, {"1", "b"}, {"1", "c"})
+        Dim printing As New clsPrintingRoutines With {.CurrentLabel = "L1", .MergeName = "M"}
+        Dim preview As New PreviewPrintController
+        Using doc As New PrintDocument With {.PrintController = preview}
+            printing.PrintRichTextContents(3, False, doc)
+        End Using
+        ' a and b each start a line of the first sheet; c starts the second.
+        Assert.Equal(2, preview.GetPreviewPageInfo().Length)
+    End Sub
+
+    <Fact>
+    Public Sub MergeSetsAndLinesAreFoundByTheirExactNameAndNumber()
+        Dim root As String = NewDataFolder()
+        Dim merge As New MergeFile With {.Name = "M", .Description = "Test set"}
+        merge.SaveNewMergeFileBase(root)
+        For Each row As Integer In {0, 10, 1}
+            merge.Qty = row + 1
+            merge.SaveNewMergefileLine({"row" & row, "", "", "", "", "", "", "", "", ""}, row, root)
+        Next
+        merge.ReadMergeFileLine("M", 1, root)
+        Assert.Equal("row1", merge.Var(0))
+        Assert.Equal(2, merge.CountLabels("M", 1, root))
+        For Each name As String In {"D", "D"}
+            Dim other As New MergeFile With {.Name = name, .Description = "Other"}
+            other.SaveNewMergeFileBase(root)
+        Next
+        Assert.Equal({"M", "D", "D"}, MergeFile.GetMergeList(root))
+        Assert.True(MergeFile.DeleteMergeFile("D", root))
+        Assert.Equal({"M"}, MergeFile.GetMergeList(root))
+        Assert.False(New MergeFile().ReadMergeFileBase("D", root))
+    End Sub
+
+    <Fact>
     Public Sub MergedValuesKeepSpacesAndDots()
         NewDataFolder()
         SaveMerge({"1", "Cotton 100.5 $1 (dry)", "x.y"})
@@ -92,6 +138,41 @@ Public Class PrintingTests
             window.Show()
             Assert.Equal("Test set", window.TextBoxMergeDescr.Text)
             Assert.Equal({3, 2, 4}, Enumerable.Range(0, 3).Select(Function(i) CInt(window.DataGridViewPrintNormal.Rows(i).Cells(0).Value)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintWindowGridCopiesCutsAndPastesWholeRows()
+        NewDataFolder()
+        Using window As New frmPrintNormal
+            window.Show()
+            Dim grid As DataGridView = window.DataGridViewPrintNormal
+            For r As Integer = 0 To 99
+                grid.Rows(r).Cells(1).Value = "v" & r
+            Next
+            Dim selectRows = Sub(rows As Integer())
+                                 grid.ClearSelection()
+                                 For Each r As Integer In rows
+                                     grid.Rows(r).Cells(0).Selected = True
+                                     grid.Rows(r).Cells(1).Selected = True
+                                 Next
+                             End Sub
+            selectRows({3, 4})
+            window.CopyToolStripMenuItem.PerformClick()
+            grid.CurrentCell = grid.Rows(10).Cells(0)
+            window.PasteToolStripMenuItem.PerformClick()
+            Assert.Equal({"v3", "v4", "v12"}, {grid(1, 10).Value, grid(1, 11).Value, grid(1, 12).Value})
+            ' The first row alone, then two rows: the rest move up and the rows freed at the end are empty.
+            selectRows({0})
+            window.CutToolStripMenuItem.PerformClick()
+            Assert.Equal("v1", grid(1, 0).Value)
+            selectRows({0, 1})
+            window.CutToolStripMenuItem.PerformClick()
+            Assert.Equal({"v3", "v99", Nothing, Nothing, Nothing}, {grid(1, 0).Value, grid(1, 96).Value, grid(1, 97).Value, grid(1, 98).Value, grid(1, 99).Value})
+            ' An edit in the last field of the last row is committed before printing, in that row.
+            grid.CurrentCell = grid(CInt(window.NumericUpDownVar.Value), 99)
+            GetType(frmPrintNormal).GetMethod("MoveToNextCell", Hidden).Invoke(window, Nothing)
+            Assert.Equal(99, grid.CurrentCell.RowIndex)
         End Using
     End Sub
 

@@ -28,6 +28,12 @@ Public Class StartupTests
             Assert.True(main.Visible)
             Assert.False(main.LabelFormPanel.Visible)
             Assert.Equal(cNoForm, main.ToolStripStatusLabel2.Text)
+            ' With a label open, Tab stays in its text until Ctrl+Tab switches it to moving between controls.
+            main.LabelFormPanel.Visible = True
+            Dim tabKey As MethodInfo = GetType(frmCalrelinMain).GetMethod("ProcessTabKey", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Assert.False(CBool(tabKey.Invoke(main, {True})))
+            GetType(frmCalrelinMain).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {New KeyEventArgs(Keys.Control Or Keys.Tab)})
+            Assert.True(CBool(tabKey.Invoke(main, {True})))
         Finally
             main.Close()
         End Try

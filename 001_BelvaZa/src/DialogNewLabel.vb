@@ -145,7 +145,7 @@ Public Class DialogNewLabel
                     ' A non-empty LabelName after reading means a label with this name already
                     ' exists, so the dialog refuses it. A missing file or a null reference is
                     ' ignored and treated as no existing label.
-                    thisLabel.ReadLabel(TextBoxLabelName.Text)
+                    thisLabel.ReadLabel(Trim(TextBoxLabelName.Text))
                     If thisLabel.LabelName IsNot Nothing Then
                         If thisLabel.LabelName <> String.Empty Then
 
@@ -168,7 +168,9 @@ Public Class DialogNewLabel
                     thisForm.ReadForm(CurrentForm)
                     ' Index 0 sizes the whole form panel. Index 1 sizes both the text box and the
                     ' picture box drawn over it.
-                    rectArr = ReportGridHelper.ComputePrintAreas(Me.CreateGraphics, thisForm, _dotCal)
+                    Using g As Graphics = Me.CreateGraphics
+                        rectArr = ReportGridHelper.ComputePrintAreas(g, thisForm, _dotCal)
+                    End Using
 
                     With My.Forms.frmCalrelinMain.LabelFormPanel
                         .Width = rectArr(0).Width

@@ -15,10 +15,10 @@ Public Class RichTextBoxEx
     End Structure
     <StructLayout(LayoutKind.Sequential)> _
     Private Structure NativeRect
-        Public Right As Integer
         Public Left As Integer
-        Public Bottom As Integer
         Public Top As Integer
+        Public Right As Integer
+        Public Bottom As Integer
     End Structure
     <StructLayout(LayoutKind.Sequential)> _
     Private Structure FormatRangeData
@@ -156,22 +156,15 @@ ByVal wParam As Int32, ByVal lParam As IntPtr) As Int32
         End If
 
         ' The message takes a pointer, so the structure is copied to unmanaged memory and freed
-        ' after both messages return.
+        ' after the message returns.
         lParam = Marshal.AllocCoTaskMem(Marshal.SizeOf(fr))
         Marshal.StructureToPtr(fr, lParam, False)
 
-        Dim lpLParam As IntPtr = Marshal.AllocCoTaskMem(Marshal.SizeOf(fr.PageRect))
-        Marshal.StructureToPtr(fr.PageRect, lpLParam, False)
-
-        '.Render the text
+        '.Render the text (wParam 1), or only measure it (wParam 0)
         Dim res As Integer = SendMessage(Handle, _
        EM_FORMATRANGE, wParam, lParam)
 
-        Dim res1 As Integer = SendMessage(Handle, _
-       EM_DISPLAYBAND, 0, lpLParam)
-
         Marshal.FreeCoTaskMem(lParam)
-        Marshal.FreeCoTaskMem(lpLParam)
 
         e.Graphics.ReleaseHdc(hdc)
         '.Return the character position after the last rendered character

@@ -192,8 +192,7 @@ Public Class clsCareForm
     Public Sub SaveNewForm()
         Try
             SetDataPath()
-            ' When the file does not exist nothing is written and no message is shown. The catch
-            ' below is reached only if the file disappears between this check and the load.
+            ' When the file does not exist nothing is written and the message below is shown.
             If File.Exists(Me.mXmlDoc) Then
 
                 Dim xmlDataDoc As XDocument = XDocument.Load(Me.mXmlDoc)
@@ -222,6 +221,8 @@ Public Class clsCareForm
                 ' Rewrites the whole file with the loaded document plus the new entry.
                 xmlDataDoc.Save(Me.mXmlDoc)
                 xmlDataDoc = Nothing
+            Else
+                Throw New FileNotFoundException
             End If
         Catch ex As FileNotFoundException
             Dim resultMsg As MsgBoxResult = MsgBox("There is no Template file on this machine." & _
@@ -432,31 +433,31 @@ Public Class clsCareForm
             Dim updateEntry = From fctrl In xmlDataDoc.Elements("template").Elements("new") _
                                        Where (fctrl.Elements("flname").Value = targetForm)
 
-            If updateEntry Is Nothing Then
+            If Not updateEntry.Any() Then
                 Return False
             Else
                 ' Setting Value on a sequence of elements writes only the first element in it.
                 ' Only the first matching entry is changed, even if several share the name.
                 updateEntry.Elements("fdescription").Value = Me.FDescription
-                ' Single values are written as strings through the VB conversion for the current
-                ' culture. ReadForm reads them back with the same rules.
+                ' Single values are written in the invariant form that XElement writes and
+                ' ReadForm reads.
                 updateEntry.Elements("funits").Value = Me.Units
-                updateEntry.Elements("flwidth").Value = Me.LabelWidth
-                updateEntry.Elements("flheight").Value = Me.LabelHeight
+                updateEntry.Elements("flwidth").Value = Xml.XmlConvert.ToString(Me.LabelWidth)
+                updateEntry.Elements("flheight").Value = Xml.XmlConvert.ToString(Me.LabelHeight)
                 updateEntry.Elements("fcolperrow").Value = Me.LabelsPerRow
                 updateEntry.Elements("frowsperpage").Value = Me.RowsPerPage
-                updateEntry.Elements("fpagegaphorz").Value = Me.PageGapHorz
-                updateEntry.Elements("fpagegapvert").Value = Me.PageGapVert
+                updateEntry.Elements("fpagegaphorz").Value = Xml.XmlConvert.ToString(Me.PageGapHorz)
+                updateEntry.Elements("fpagegapvert").Value = Xml.XmlConvert.ToString(Me.PageGapVert)
 
-                updateEntry.Elements("fpagetopmargin").Value = Me.PageTopMargin
-                updateEntry.Elements("fpageleftmargin").Value = Me.PageLeftMargin
-                updateEntry.Elements("fpagerightmargin").Value = Me.PageRightMargin
-                updateEntry.Elements("fpagebottommargin").Value = Me.PageBottomMargin
+                updateEntry.Elements("fpagetopmargin").Value = Xml.XmlConvert.ToString(Me.PageTopMargin)
+                updateEntry.Elements("fpageleftmargin").Value = Xml.XmlConvert.ToString(Me.PageLeftMargin)
+                updateEntry.Elements("fpagerightmargin").Value = Xml.XmlConvert.ToString(Me.PageRightMargin)
+                updateEntry.Elements("fpagebottommargin").Value = Xml.XmlConvert.ToString(Me.PageBottomMargin)
 
-                updateEntry.Elements("flabeltopmargin").Value = Me.LabelTopMargin
-                updateEntry.Elements("flabelleftmargin").Value = Me.LabelLeftMargin
-                updateEntry.Elements("flabelrightmargin").Value = Me.LabelRightMargin
-                updateEntry.Elements("flabelbottommargin").Value = Me.LabelBottomMargin
+                updateEntry.Elements("flabeltopmargin").Value = Xml.XmlConvert.ToString(Me.LabelTopMargin)
+                updateEntry.Elements("flabelleftmargin").Value = Xml.XmlConvert.ToString(Me.LabelLeftMargin)
+                updateEntry.Elements("flabelrightmargin").Value = Xml.XmlConvert.ToString(Me.LabelRightMargin)
+                updateEntry.Elements("flabelbottommargin").Value = Xml.XmlConvert.ToString(Me.LabelBottomMargin)
 
                 ' The save rewrites the whole file from the loaded document.
                 xmlDataDoc.Save(Me.mXmlDoc)
@@ -487,24 +488,24 @@ Public Class clsCareForm
                            Where (fctrl.Elements("flname").Value = targetForm)
 
 
-            If updateEntry Is Nothing Then
+            If Not updateEntry.Any() Then
                 Return False
             Else
                 SetDataPath()
-                updateEntry.Elements("fpagetopmargin").Value = pageRect.X
-                updateEntry.Elements("fpageleftmargin").Value = pageRect.Y
-                updateEntry.Elements("fpagerightmargin").Value = pageRect.Width
-                updateEntry.Elements("fpagebottommargin").Value = pageRect.Height
-                updateEntry.Elements("flabeltopmargin").Value = labelRect.X
-                updateEntry.Elements("flabelleftmargin").Value = labelRect.Y
+                updateEntry.Elements("fpagetopmargin").Value = Xml.XmlConvert.ToString(pageRect.X)
+                updateEntry.Elements("fpageleftmargin").Value = Xml.XmlConvert.ToString(pageRect.Y)
+                updateEntry.Elements("fpagerightmargin").Value = Xml.XmlConvert.ToString(pageRect.Width)
+                updateEntry.Elements("fpagebottommargin").Value = Xml.XmlConvert.ToString(pageRect.Height)
+                updateEntry.Elements("flabeltopmargin").Value = Xml.XmlConvert.ToString(labelRect.X)
+                updateEntry.Elements("flabelleftmargin").Value = Xml.XmlConvert.ToString(labelRect.Y)
                 ' When leftSameRight is True the left margin (labelRect.Y) is also written as the
                 ' right margin and labelRect.Width is ignored.
                 If leftSameRight = True Then
-                    updateEntry.Elements("flabelrightmargin").Value = labelRect.Y
+                    updateEntry.Elements("flabelrightmargin").Value = Xml.XmlConvert.ToString(labelRect.Y)
                 Else
-                    updateEntry.Elements("flabelrightmargin").Value = labelRect.Width
+                    updateEntry.Elements("flabelrightmargin").Value = Xml.XmlConvert.ToString(labelRect.Width)
                 End If
-                updateEntry.Elements("flabelbottommargin").Value = labelRect.Height
+                updateEntry.Elements("flabelbottommargin").Value = Xml.XmlConvert.ToString(labelRect.Height)
                 ' Saves the whole document back to the file, not just the changed entry.
                 xmlDataDoc.Save(Me.mXmlDoc)
                 Return True
@@ -540,7 +541,7 @@ Public Class clsCareForm
             ' A query result is a sequence, not Nothing, so this branch runs whenever the load
             ' succeeds. An unmatched name still saves the file and returns True.
             If deleteEntry IsNot Nothing Then
-                For Each fctrl As XElement In deleteEntry
+                For Each fctrl As XElement In deleteEntry.ToList()
                     fctrl.Remove()
                 Next
                 xmlDataDoc.Save(Me.mXmlDoc)
@@ -572,28 +573,27 @@ Public Class clsCareForm
             Dim ql = From fctrl In XDocument.Load(Me.mXmlDoc).Elements("template").Elements("new") _
                                        Where fctrl.Elements("flname").Value = targetForm
             Dim result = From fctrl In ql Select fctrl
+            If Not ql.Any() Then Return False
 
             Me.FlName = result.Elements("flname").Value
             Me.FDescription = result.Elements("fdescription").Value
-            ' CSng and CShort parse with the current culture, so a stored value such as "0.38"
-            ' only reads back correctly where the decimal separator matches the one used when the
-            ' file was written.
-            Me.Units = CSng(result.Elements("funits").Value)
-            Me.LabelWidth = CSng(result.Elements("flwidth").Value)
-            Me.LabelHeight = CSng(result.Elements("flheight").Value)
+            ' Lengths are read in the invariant form they are written in, whatever the culture.
+            Me.Units = Xml.XmlConvert.ToSingle(result.Elements("funits").Value)
+            Me.LabelWidth = Xml.XmlConvert.ToSingle(result.Elements("flwidth").Value)
+            Me.LabelHeight = Xml.XmlConvert.ToSingle(result.Elements("flheight").Value)
             ' CShort rounds a fractional value to the nearest whole number rather than failing.
             Me.LabelsPerRow = CShort(result.Elements("fcolperrow").Value)
             Me.RowsPerPage = CShort(result.Elements("frowsperpage").Value)
-            Me.PageTopMargin = CSng(result.Elements("fpagetopmargin").Value)
-            Me.PageLeftMargin = CSng(result.Elements("fpageleftmargin").Value)
-            Me.PageRightMargin = CSng(result.Elements("fpagerightmargin").Value)
-            Me.PageBottomMargin = CSng(result.Elements("fpagebottommargin").Value)
-            Me.PageGapHorz = CSng(result.Elements("fpagegaphorz").Value)
-            Me.PageGapVert = CSng(result.Elements("fpagegapvert").Value)
-            Me.LabelTopMargin = CSng(result.Elements("flabeltopmargin").Value)
-            Me.LabelLeftMargin = CSng(result.Elements("flabelleftmargin").Value)
-            Me.LabelRightMargin = CSng(result.Elements("flabelrightmargin").Value)
-            Me.LabelBottomMargin = CSng(result.Elements("flabelbottommargin").Value)
+            Me.PageTopMargin = Xml.XmlConvert.ToSingle(result.Elements("fpagetopmargin").Value)
+            Me.PageLeftMargin = Xml.XmlConvert.ToSingle(result.Elements("fpageleftmargin").Value)
+            Me.PageRightMargin = Xml.XmlConvert.ToSingle(result.Elements("fpagerightmargin").Value)
+            Me.PageBottomMargin = Xml.XmlConvert.ToSingle(result.Elements("fpagebottommargin").Value)
+            Me.PageGapHorz = Xml.XmlConvert.ToSingle(result.Elements("fpagegaphorz").Value)
+            Me.PageGapVert = Xml.XmlConvert.ToSingle(result.Elements("fpagegapvert").Value)
+            Me.LabelTopMargin = Xml.XmlConvert.ToSingle(result.Elements("flabeltopmargin").Value)
+            Me.LabelLeftMargin = Xml.XmlConvert.ToSingle(result.Elements("flabelleftmargin").Value)
+            Me.LabelRightMargin = Xml.XmlConvert.ToSingle(result.Elements("flabelrightmargin").Value)
+            Me.LabelBottomMargin = Xml.XmlConvert.ToSingle(result.Elements("flabelbottommargin").Value)
             Return True
         Catch ex As Exception
             Return False
@@ -612,31 +612,32 @@ Public Class clsCareForm
             Dim ql = From fctrl In XDocument.Load(Me.mXmlDoc).Elements("template").Elements("new") _
                                        Where fctrl.Elements("flname").Value = targetForm
             Dim result = From fctrl In ql Select fctrl
+            If Not ql.Any() Then Return False
 
             ' The same partial-fill rule as ReadForm applies: properties set before a failing
             ' conversion keep their new values.
             Me.FlName = result.Elements("flname").Value
             Me.FDescription = result.Elements("fdescription").Value
-            Me.Units = CSng(result.Elements("funits").Value)
+            Me.Units = Xml.XmlConvert.ToSingle(result.Elements("funits").Value)
             ' Lengths are passed through ReportGridHelper.ScaleToUnit using Units as the source
             ' unit. CShort rounds Units to a whole number before the call. LabelsPerRow and
             ' RowsPerPage are counts and are not scaled.
-            Me.LabelWidth = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("flwidth").Value))
-            Me.LabelHeight = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("flheight").Value))
+            Me.LabelWidth = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flwidth").Value))
+            Me.LabelHeight = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flheight").Value))
             Me.LabelsPerRow = CShort(result.Elements("fcolperrow").Value)
             Me.RowsPerPage = CShort(result.Elements("frowsperpage").Value)
-            Me.PageTopMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpagetopmargin").Value))
-            Me.PageLeftMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpageleftmargin").Value))
-            Me.PageRightMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpagerightmargin").Value))
-            Me.PageBottomMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpagebottommargin").Value))
-            Me.PageGapHorz = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("fpagegaphorz").Value))
+            Me.PageTopMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagetopmargin").Value))
+            Me.PageLeftMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpageleftmargin").Value))
+            Me.PageRightMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagerightmargin").Value))
+            Me.PageBottomMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagebottommargin").Value))
+            Me.PageGapHorz = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagegaphorz").Value))
             ' The vertical gap goes through ConvertUnits to ReportGridHelper.PrintUnits, unlike
             ' the other lengths, which use ScaleToUnit.
-            Me.PageGapVert = ReportGridHelper.ConvertUnits(CShort(Me.Units), ReportGridHelper.PrintUnits, CSng(result.Elements("fpagegapvert").Value))
-            Me.LabelTopMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("flabeltopmargin").Value))
-            Me.LabelLeftMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("flabelleftmargin").Value))
-            Me.LabelRightMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("flabelrightmargin").Value))
-            Me.LabelBottomMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), CSng(result.Elements("flabelbottommargin").Value))
+            Me.PageGapVert = ReportGridHelper.ConvertUnits(CShort(Me.Units), ReportGridHelper.PrintUnits, Xml.XmlConvert.ToSingle(result.Elements("fpagegapvert").Value))
+            Me.LabelTopMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabeltopmargin").Value))
+            Me.LabelLeftMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelleftmargin").Value))
+            Me.LabelRightMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelrightmargin").Value))
+            Me.LabelBottomMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelbottommargin").Value))
             Return True
         Catch ex As Exception
             Return False

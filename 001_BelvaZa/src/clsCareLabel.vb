@@ -294,12 +294,16 @@ Public Class clsCareLabel
                         Catch ex As ArgumentNullException
 
                         End Try
-                        ' Same add-if-missing step, without the ArgumentNullException guard.
-                        .Elements("ImageProcess").Value = ImageProcess
-                        If .Elements("ImageProcess").Value Is Nothing Then
-                            LabelNode.Add(imgproc)
+                        Try
+                            ' Same add-if-missing step as for Background.
                             .Elements("ImageProcess").Value = ImageProcess
-                        End If
+                            If .Elements("ImageProcess").Value Is Nothing Then
+                                LabelNode.Add(imgproc)
+                                .Elements("ImageProcess").Value = ImageProcess
+                            End If
+                        Catch ex As ArgumentNullException
+
+                        End Try
 
 
                         ' Same "2" default as for a new label. It is written back to the property
@@ -308,7 +312,11 @@ Public Class clsCareLabel
 
                         .Elements("FineLineSpacing").Value = FFLineSpacing
 
-                        .Elements("LabelForm").Value = LabelForm
+                        Try
+                            .Elements("LabelForm").Value = LabelForm
+                        Catch ex As ArgumentNullException
+
+                        End Try
                     End With
 
                 Next
@@ -469,7 +477,7 @@ Public Class clsCareLabel
             If Labels Is Nothing Then
                 Return False
             Else
-                For Each Lbl As XElement In Labels
+                For Each Lbl As XElement In Labels.ToList()
                     Lbl.Remove()
                 Next
 

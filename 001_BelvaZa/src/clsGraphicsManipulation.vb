@@ -212,7 +212,7 @@ Public Class clsGraphicsManipulation
             ' The first call passes no buffer and a size of zero and only returns the number
             ' of bytes needed; the second call fills the buffer.
             Dim bufferSize As UInt32 = GdipEmfToWmfBits(hEnhMetaFile, 0, Nothing, &H8, EmfToWmfFlags.Default)
-            Dim buffer() As Byte = New Byte(bufferSize) {}
+            Dim buffer() As Byte = New Byte(bufferSize - 1) {}
             Dim convertedSize As UInt32 = GdipEmfToWmfBits(hEnhMetaFile, bufferSize, buffer, _rtfimageheader, EmfToWmfFlags.Default)
 
             Dim i As UInt32

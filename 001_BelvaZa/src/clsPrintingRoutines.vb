@@ -360,8 +360,9 @@ Public Class clsPrintingRoutines
             Dim spointPicture As New Point(CInt(areapage(2) / 14.4), CInt(areapage(0) / 14.4))
 
             If _Background <> String.Empty And _PrintBackgroundImage = 1 Then
-                ' Process print image mode 
-                Dim brush As New TextureBrush(Image.FromFile(_Background), System.Drawing.Drawing2D.WrapMode.Tile)
+                ' Process print image mode; the image is read once a page and disposed at its end.
+                If BackgroundImage.BackgroundImage Is Nothing Then BackgroundImage.BackgroundImage = Image.FromFile(_Background)
+                Dim brush As New TextureBrush(BackgroundImage.BackgroundImage, System.Drawing.Drawing2D.WrapMode.Tile)
                 BackgroundImage.Width = _AreaMargins(5) - _AreaMargins(1) - _AreaMargins(0)
                 BackgroundImage.Height = _AreaMargins(4) - _AreaMargins(3) - _AreaMargins(2)
                 If _ImageProcess = 1 Then
@@ -400,9 +401,9 @@ Public Class clsPrintingRoutines
                 _MergeRecs = _MergeFile.CountLabels(_MergeFile.Name, _LabelIdx, ReportGridHelper.SelectedItem)
                 _LabelCount = 0
 
-                ' Action 1 starts the next merge row on a new line of labels.
+                ' Action 1 starts the next merge row at the start of the next line of labels.
                 If _PrinterActions = 1 Then
-                    RtbLabelIdx = _LabelsPerRow
+                    RtbLabelIdx = 0
                     RtbRowIdx += 1
                 End If
                 ' Action 2 ends the page, so the next merge row starts on a new sheet.
@@ -413,8 +414,6 @@ Public Class clsPrintingRoutines
                 End If
 
             End If
-            ' After action 1 the row was already advanced above, so this wrap advances it
-            ' again and the next merge row starts two rows further down.
             If RtbLabelIdx = _LabelsPerRow Then
                 RtbLabelIdx = 0
                 RtbRowIdx += 1
@@ -432,6 +431,7 @@ Public Class clsPrintingRoutines
         ev.HasMorePages = _MergeWork < _LabelsWanted
 
         wlicense.Dispose()
+        If BackgroundImage.BackgroundImage IsNot Nothing Then BackgroundImage.BackgroundImage.Dispose()
         BackgroundImage.Dispose()
     End Sub
 

@@ -176,9 +176,9 @@ Partial Public Class frmCalrelinMain
 
     Private Shared Function GetDataRootPath() As String
 
-        ' Keeps the text up to 24 characters past the last backslash of UserAppDataPath, then
-        ' appends CareForm. Substring throws if fewer than 23 characters follow that backslash.
-        Return Windows.Forms.Application.UserAppDataPath.Substring(0, Windows.Forms.Application.UserAppDataPath.LastIndexOf("\") + 24) & "CareForm"
+        ' Keeps the text up to 24 characters past the last backslash of UserAppDataPath (all of
+        ' it when fewer follow), then appends CareForm.
+        Return Windows.Forms.Application.UserAppDataPath.Substring(0, Math.Min(Windows.Forms.Application.UserAppDataPath.LastIndexOf("\") + 24, Windows.Forms.Application.UserAppDataPath.Length)) & "CareForm"
 
     End Function
 
@@ -223,7 +223,9 @@ Partial Public Class frmCalrelinMain
             ' MergeFilePath also skips the sizing.
             If ReportGridHelper.MergeFilePath <> Nothing And ReportGridHelper.MergeFilePath <> cNoForm Then
                 If cF.ReadForm(_clipboardText) Then
-                    r = ReportGridHelper.ComputePrintAreas(Me.CreateGraphics(), cF, _calibrationValue)
+                    Using g As Graphics = Me.CreateGraphics()
+                        r = ReportGridHelper.ComputePrintAreas(g, cF, _calibrationValue)
+                    End Using
                     ' A NullReferenceException while sizing is caught, so earlier sizes stay and
                     ' the font setup below still runs.
                     Try

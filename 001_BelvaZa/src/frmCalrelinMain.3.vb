@@ -96,6 +96,7 @@ Partial Public Class frmCalrelinMain
         ' Both rulers span 19 inches at screen DPI, for example 1824 pixels at 96 DPI.
         VertRuler.Height = CInt(myg.DpiY) * 19
         HorzRuler.Width = CInt(myg.DpiX) * 19
+        myg.Dispose()
 
     End Sub
 #End Region

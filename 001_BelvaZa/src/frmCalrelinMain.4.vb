@@ -82,7 +82,9 @@ Partial Public Class frmCalrelinMain
 			' If we do not want to do the normal stuff
 			' that occurs when a user presses the Tab key,
 			' return false now.
+			Return False
 		End If
+		Return MyBase.ProcessTabKey(forward)
 	End Function
 	Private Sub ConfirmSaveOnClose(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		' Only a modified label is saved on close, and only while the label panel has a width.
@@ -163,7 +165,7 @@ Partial Public Class frmCalrelinMain
 			text = StringTable.GetString(171933)
 		End If
 
-		Dim measureFont As New Font(textFont, CType(CInt(textFont.Size), FontStyle))
+		Dim measureFont As New Font(textFont, textFont.Style)
 		' A 1x1 bitmap gives a Graphics object to measure with, without drawing anything on
 		' screen.
 		Dim measureBitmap As New Bitmap(1, 1)

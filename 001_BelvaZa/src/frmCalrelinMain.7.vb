@@ -142,7 +142,9 @@ Partial Public Class frmCalrelinMain
         lLabel.ReadLabel(labelName)
         If lLabel.LabelForm <> String.Empty Then _currentFilePath = lLabel.LabelForm
         If lForm.ReadForm(_currentFilePath) Then
-            ReportGridHelper.LayoutPanels(ReportGridHelper.ComputePrintAreas(Me.CreateGraphics(), lForm, _calibrationValue), LabelFormPanel, LabelContentsRTB, WriteLabelPB)
+            Using g As Graphics = Me.CreateGraphics()
+                ReportGridHelper.LayoutPanels(ReportGridHelper.ComputePrintAreas(g, lForm, _calibrationValue), LabelFormPanel, LabelContentsRTB, WriteLabelPB)
+            End Using
         End If
         HorzRuler.Invalidate()
         VertRuler.Invalidate()

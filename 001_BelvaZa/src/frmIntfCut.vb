@@ -160,7 +160,8 @@ Public Class frmIntfCut
                 End If
             Next
 
-            If idx > 99 Then
+            ' A filled slot after the 100 copied means there were more cuts than one report takes.
+            If Trim(CutText(idx + 1)) <> String.Empty Then
 
                 Dim valnum As MsgBoxResult = MsgBox("To much data for one station report " & vbCrLf & _
                               "TOO MUCH DATA?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Care Production Interface")
@@ -326,15 +327,15 @@ Public Class frmIntfCut
     ' Format the data entered if it is valid.  Then verify them.
     '###########################################################################################
     Private Sub FromDateTB_Leave(sender As Object, e As EventArgs) Handles FromDateTB.Leave
-        ' Text with a slash is parsed by CDate using the current culture. Text that CDate cannot
-        ' read raises an exception here.
+        ' Text with a slash is parsed by CDate using the current culture. Text that is no date
+        ' is left as typed, and the red mark shows.
         If Me.FromDateTB.Text.Contains("/") = True Then
-            Me.FromDateTB.Text = Format(CDate(Me.FromDateTB.Text), "MM/dd/yyyy")
+            If IsDate(Me.FromDateTB.Text) Then Me.FromDateTB.Text = Format(CDate(Me.FromDateTB.Text), "MM/dd/yyyy")
         ElseIf Me.FromDateTB.Text.Length > 5 Then
             Me.FromDateTB.Text = String.Format("{0}/{1}/{2}", Me.FromDateTB.Text.Substring(0, 2), _
                                               Me.FromDateTB.Text.Substring(2, 2), _
                                                Me.FromDateTB.Text.Substring(4))
-            Me.FromDateTB.Text = Format(CDate(Me.FromDateTB.Text), "MM/dd/yyyy")
+            If IsDate(Me.FromDateTB.Text) Then Me.FromDateTB.Text = Format(CDate(Me.FromDateTB.Text), "MM/dd/yyyy")
         End If
         ' Red and green are always opposite. Green shows only when both boxes hold a date, so
         ' leaving either box rechecks the pair.
@@ -372,12 +373,12 @@ Public Class frmIntfCut
 
         With Me.ToDateTB
             If .Text.Contains("/") = True Then
-                .Text = Format(CDate(.Text), "MM/dd/yyyy")
+                If IsDate(.Text) Then .Text = Format(CDate(.Text), "MM/dd/yyyy")
             ElseIf .Text.Length > 5 Then
                 .Text = String.Format("{0}/{1}/{2}", .Text.Substring(0, 2), _
                                                    .Text.Substring(2, 2), _
                                                     .Text.Substring(4))
-                .Text = Format(CDate(.Text), "MM/dd/yyyy")
+                If IsDate(.Text) Then .Text = Format(CDate(.Text), "MM/dd/yyyy")
             End If
             ' The From box is checked here too, so the mark reflects both ends whichever box was
             ' left.

@@ -99,11 +99,11 @@ Public Class frmLineSpacing
                     If OrigRtfEnd.Substring(0, 3) = "\sa" Then
 
                         i = 1
-                        Do While TempRes.Substring(i, 1) <> " " And Asc(TempRes.Substring(i, 1)) <> 13 And Asc(TempRes.Substring(i, 1)) <> 32
+                        Do While OrigRtfEnd.Substring(i, 1) <> " " And Asc(OrigRtfEnd.Substring(i, 1)) <> 13 And Asc(OrigRtfEnd.Substring(i, 1)) <> 32
                             i = i + 1
                         Loop
 
-                        OrigRtfEnd = OrigRtfEnd.Substring(i - 1)
+                        OrigRtfEnd = OrigRtfEnd.Substring(i)
                     End If
 
                     OrigRtfBegin += OrigRtfEnd

@@ -126,7 +126,7 @@ Partial Public Class frmOptionsScreen
                 RadioButton3.Checked = True
         End Select
         MaskedTextCareSmall.Text = Format(_intSettingOne, MaskedTextCareSmall.Mask)
-        MaskedTextCareMed.Text = Format(_intSettingTwo, MaskedTextCareSmall.Mask)
+        MaskedTextCareMed.Text = Format(_intSettingTwo, MaskedTextCareMed.Mask)
         MaskedTextCareLg.Text = Format(_intSettingThree, MaskedTextCareLg.Mask)
         NumericUpDown1.Value = _intSettingFive
         ' With no merge file path, PanelPath is brought to the front instead of filling the form

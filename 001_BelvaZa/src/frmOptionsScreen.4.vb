@@ -93,6 +93,7 @@ Partial Public Class frmOptionsScreen
             ' once the text is narrower than this.
             If Text.Width < ((MyBmp.DpiX - 14) * 2) Then Loop1 = False
         End While
+        MyBmp.Dispose()
         Return FontVal
     End Function
 
@@ -280,11 +281,11 @@ Partial Public Class frmOptionsScreen
 
     Private Sub OnCareMaskLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextCareLg.Leave, MaskedTextCareMed.Leave, MaskedTextCareSmall.Leave
         If sender Is MaskedTextCareSmall Then
-            _intSettingOne = CInt(MaskedTextCareSmall.Text)
+            _intSettingOne = CInt(Val(MaskedTextCareSmall.Text))
         ElseIf sender Is MaskedTextCareMed Then
-            _intSettingTwo = CInt(MaskedTextCareMed.Text)
+            _intSettingTwo = CInt(Val(MaskedTextCareMed.Text))
         ElseIf sender Is MaskedTextCareLg Then
-            _intSettingThree = CInt(MaskedTextCareLg.Text)
+            _intSettingThree = CInt(Val(MaskedTextCareLg.Text))
         End If
     End Sub
 
@@ -365,17 +366,18 @@ Partial Public Class frmOptionsScreen
     End Sub
 
     Private Sub OnBrowseLabelsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowseData.Click
-        ' The dialog result is not checked. After Cancel, SelectedPath keeps its earlier value and
-        ' the box receives that.
+        ' Only a chosen folder replaces the box and the merge path; Cancel leaves both as they were.
         Dim Result As DialogResult = FolderBrowserDialog1.ShowDialog
-        TextBoxLabelsForms.Text = FolderBrowserDialog1.SelectedPath
-        ReportGridHelper.MergeFilePath = TextBoxLabelsForms.Text
+        If Result = Windows.Forms.DialogResult.OK Then
+            TextBoxLabelsForms.Text = FolderBrowserDialog1.SelectedPath
+            ReportGridHelper.MergeFilePath = TextBoxLabelsForms.Text
+        End If
 
     End Sub
 
     Private Sub OnBrowseGraphicsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowseGraphics.Click
         Dim Result As DialogResult = FolderBrowserDialog1.ShowDialog
-        TextBoxGraphicFiles.Text = FolderBrowserDialog1.SelectedPath
+        If Result = Windows.Forms.DialogResult.OK Then TextBoxGraphicFiles.Text = FolderBrowserDialog1.SelectedPath
 
     End Sub
 
@@ -440,7 +442,7 @@ Partial Public Class frmOptionsScreen
 
     Private Sub OnChooseFontClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSetFont.Click
         Dim Result As DialogResult = FontDialog1.ShowDialog()
-        If Result = DialogResult.OK Then
+        If Result = Windows.Forms.DialogResult.OK Then
             Dim fnt As Font = FontDialog1.Font
             LabelFont.Text = fnt.Name
             CheckBoxBold.Checked = fnt.Bold

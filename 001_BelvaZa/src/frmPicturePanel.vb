@@ -144,7 +144,7 @@ Public Class frmPicturePanel
     Private Sub ImageNewHeight_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles ImageNewHeight.KeyDown
         'NB tab was added for Laptop users
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
-            If CheckBoxProportional.Checked Then
+            If CheckBoxProportional.Checked And IsNumeric(ImageNewHeight.Text) Then
                 ' When proportional, width = height * width/height. For a 600 x 400 image, typing
                 ' 2 gives 3.
                 ImageNewWidth.Text = Format(CSng(ImageNewHeight.Text) * MultiplierWidth, FormatString)
@@ -155,7 +155,7 @@ Public Class frmPicturePanel
     Private Sub ImageNewWidth_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles ImageNewWidth.KeyDown
         'NB tab was added for Laptop users
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
-            If CheckBoxProportional.Checked Then
+            If CheckBoxProportional.Checked And IsNumeric(ImageNewWidth.Text) Then
                 ' When proportional, height = width * height/width. For a 600 x 400 image, typing
                 ' 3 gives 2.
                 ImageNewHeight.Text = Format(CSng(ImageNewWidth.Text) * MultiplierHeight, FormatString)

@@ -214,7 +214,7 @@ Public Class frmPrintNormal
             ' Tab past the last visible field wraps to the quantity cell of the next row. A var
             ' count of 0 leaves Tab with its default behaviour.
             If curCell.X > iMaxVar And iMaxVar <> 0 Then
-                If DataGridViewPrintNormal.CurrentRow.Index < 100 Then ' you are still on same line
+                If DataGridViewPrintNormal.CurrentRow.Index < 99 Then ' you are still on same line
                     curCell.Y += 1
                 End If
                 curCell.X = 0 ' goto start of next line move down one cell but allow for user deletions
@@ -370,7 +370,7 @@ Public Class frmPrintNormal
         Dim curCell As Point = DataGridViewPrintNormal.CurrentCellAddress
         Dim iMaxVar As Integer = Convert.ToInt32(NumericUpDownVar.Value)
         If curCell.X >= iMaxVar Then
-            If DataGridViewPrintNormal.CurrentRow.Index < 100 Then
+            If DataGridViewPrintNormal.CurrentRow.Index < 99 Then
                 curCell.Y += 1
                 curCell.X = 0
             End If

@@ -7,6 +7,7 @@ Partial Class frmPrinterMarginCheck
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
             If disposing Then
+                RemoveHandler Microsoft.Win32.SystemEvents.UserPreferenceChanged, AddressOf SystemEvents_UserPreferenceChanged
                 If Not (components Is Nothing) Then
                     components.Dispose()
                 End If

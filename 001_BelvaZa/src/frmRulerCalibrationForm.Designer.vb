@@ -7,6 +7,7 @@ Partial Class frmRulerCalibrationForm
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
             If disposing Then
+                RemoveHandler Microsoft.Win32.SystemEvents.UserPreferenceChanged, AddressOf SystemEvents_UserPreferenceChanged
                 If components IsNot Nothing Then
                     components.Dispose()
                 End If

@@ -69,7 +69,7 @@ Public Class frmRulerCalibrationForm
         Dim i As Integer
 
         'select graphics caanvas
-        Dim g As Graphics = Me.CreateGraphics
+        Dim g As Graphics = e.Graphics
 
         'Do this to get the graphics dimensions to match up with the actual
         'printed ruler. This also means that the displayed ruler is not what
@@ -142,6 +142,8 @@ Public Class frmRulerCalibrationForm
 
             ' Millimetre spacing in pixels, for example 100 / 25.4 ≈ 3.94.
             sngInc = dblX_Res / 25.3999862840007 '1mm
+            ' An offset of minus the screen DPI leaves no millimetre step, and a zero step never ends.
+            If sngInc = 0 Then Exit Sub
 
             For sngX = 0 To sngY Step sngInc
 

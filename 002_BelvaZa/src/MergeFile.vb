@@ -342,7 +342,7 @@ Public Class MergeFile
         files = From Fs In xd.Descendants(NF) _
       Where Fs.Descendants(NN).Value = mergeName
         'see if there actualy is a match
-        If files Is Nothing Then Return False
+        If Not files.Any() Then Return False
 
         'add as member variables to return
         f_name = files.Elements(NN).Value
@@ -395,7 +395,7 @@ Public Class MergeFile
             For Each file In files
 
                 Dim Lines = From Ln In file.Elements(NIn) _
-                            Where Ln.Attribute(NIn_no).Value.Contains(iCount.ToString)
+                            Where Ln.Attribute(NIn_no).Value = iCount.ToString
 
                 ' The text is converted to Integer implicitly; non-numeric text raises
                 ' InvalidCastException, which is not caught here.
@@ -476,7 +476,7 @@ Public Class MergeFile
                 For Each file In files
                     bVar = False
                     Dim Lines = From Ln In file.Elements(NIn) _
-                                Where Ln.Attribute(NIn_no).Value.Contains(i.ToString)
+                                Where Ln.Attribute(NIn_no).Value = i.ToString
 
                     With Lines
                         ' Sums Qty over the rows read. For rows with Qty 3 and 2 followed by an
@@ -559,7 +559,7 @@ Public Class MergeFile
             For Each file In files
 
                 Dim Lines = From Ln In file.Elements(NIn) _
-                            Where Ln.Attribute(NIn_no).Value.Contains(rowNumber.ToString)
+                            Where Ln.Attribute(NIn_no).Value = rowNumber.ToString
 
                 ' CInt rounds fractional text and throws on non-numeric text; neither case is
                 ' caught.
@@ -600,8 +600,8 @@ Public Class MergeFile
             Dim files = From Fs In xd.Descendants(NF) _
                 Select Fs
 
-            ' ReDim takes an upper bound, so r gets Count + 1 slots, and ReDim Preserve r(i) keeps
-            ' i + 1. With 3 sets the result has 4 entries and the last is Nothing.
+            ' ReDim takes an upper bound, so r gets Count + 1 slots; ReDim Preserve r(i - 1) keeps
+            ' the i names read.
             ReDim r(files.Count)
             If files Is Nothing Then Return r
             For Each file In files
@@ -616,7 +616,7 @@ Public Class MergeFile
                 End Try
             Next
             'resize the array if rows were deleted
-            ReDim Preserve r(i)
+            ReDim Preserve r(i - 1)
 
             Return r
 
@@ -647,7 +647,7 @@ Public Class MergeFile
             If files Is Nothing Then Return False
 
             Try
-                For Each file In files
+                For Each file In files.ToList()
                     ' Removes the whole File element, its lines included.
                     file.Remove()
                 Next

@@ -210,10 +210,10 @@ Module ReportGridHelper
         Dim cell As DataGridViewCell
         Dim firstFound As Boolean
 
-        ' A whole row is buffered once per selected cell, so a row with three selected cells takes
-        ' three buffer rows. firstRow and lastRow follow the SelectedCells order, not the row
-        ' order.
+        ' A whole row is buffered once, however many of its cells are selected. firstRow and
+        ' lastRow follow the SelectedCells order, not the row order.
         For Each cell In grid.SelectedCells
+            If firstFound And cell.RowIndex = lastRow Then Continue For
 
             If Not firstFound Then
                 firstRow = cell.RowIndex
@@ -240,12 +240,13 @@ Module ReportGridHelper
         ReDim CellBuffer(100, 10) 'Sets rows to 100, 0-based
 
         Dim columnIndex As Integer
-        Dim rowCount, lastRowSeen As Integer
+        Dim rowCount As Integer, lastRowSeen As Integer = -1
         Dim cell As DataGridViewCell
         Dim firstFound, topFound As Boolean
 
         'Checks to see how many rows were selected.  Find first selected row.
         For Each cell In grid.SelectedCells
+            If firstFound And cell.RowIndex = lastRow Then Continue For
 
             If Not firstFound Then
                 firstRow = cell.RowIndex
@@ -293,9 +294,11 @@ Module ReportGridHelper
             Next
         Next
 
-        'Don't forget to reset the last row
-        For columnIndex = 0 To grid.ColumnCount - 1
-            grid.Rows(99).Cells(columnIndex).Value = Nothing
+        'Don't forget to reset the last rows
+        For rowIndex = 100 - rowCount To 99
+            For columnIndex = 0 To grid.ColumnCount - 1
+                grid.Rows(rowIndex).Cells(columnIndex).Value = Nothing
+            Next
         Next
 
     End Sub
@@ -342,7 +345,7 @@ Module ReportGridHelper
     Friend Sub InsertSelectedRows(ByRef grid As DataGridView, ByRef firstRow As Integer, ByVal lastRow As Integer)
         Dim selectedRowCount, lastRowSeen As Integer
         Dim noSavedRow As Boolean
-        lastRowSeen = 0
+        lastRowSeen = -1
 
         For Each selectedCell As Object In grid.SelectedCells
             If lastRowSeen <> selectedCell.RowIndex Then
