@@ -15,10 +15,10 @@ Public Class RichTextBoxEx
     End Structure
     <StructLayout(LayoutKind.Sequential)> _
     Private Structure NativeRect
-        Public Left As Integer
-        Public Top As Integer
         Public Right As Integer
+        Public Left As Integer
         Public Bottom As Integer
+        Public Top As Integer
     End Structure
     <StructLayout(LayoutKind.Sequential)> _
     Private Structure FormatRangeData
@@ -106,9 +106,10 @@ ByVal wParam As Int32, ByVal lParam As IntPtr) As Int32
     End Property
 
     ''' <summary>
-    ''' rcA is the print rectangle and rcB the page rectangle, each indexed left, top, right,
-    ''' bottom, so both need at least four elements. When measureOnly is set, wParam 0 measures
-    ''' without drawing. The result is the first character that did not fit, which the caller passes
+    ''' rcA is the print rectangle and rcB the page rectangle, each indexed top, bottom, left,
+    ''' right as the printing routine fills them; NativeRect's field order turns that into the
+    ''' native left, top, right, bottom. Both need at least four elements. When measureOnly is
+    ''' set, wParam 0 measures without drawing. The result is the first character that did not fit, which the caller passes
     ''' as the next charFrom for the following page.
     ''' </summary>
     Public Function FormatRange( _

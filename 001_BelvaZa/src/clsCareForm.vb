@@ -559,7 +559,7 @@ Public Class clsCareForm
     ''' Fills the properties from the first entry whose flname equals targetForm, using the values
     ''' exactly as stored. Any exception returns False. Properties assigned before the failing line
     ''' keep their new values, so the object can be left partly filled. A blank entry is one
-    ''' example: the names are copied, then CSng of an empty value throws.
+    ''' example: the names are copied, then converting an empty value throws.
     ''' </summary>
     Public Function ReadForm(ByVal targetForm As String) As Boolean
 

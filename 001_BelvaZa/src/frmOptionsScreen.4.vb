@@ -368,7 +368,7 @@ Partial Public Class frmOptionsScreen
     Private Sub OnBrowseLabelsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowseData.Click
         ' Only a chosen folder replaces the box and the merge path; Cancel leaves both as they were.
         Dim Result As DialogResult = FolderBrowserDialog1.ShowDialog
-        If Result = Windows.Forms.DialogResult.OK Then
+        If Result = DialogResult.OK Then
             TextBoxLabelsForms.Text = FolderBrowserDialog1.SelectedPath
             ReportGridHelper.MergeFilePath = TextBoxLabelsForms.Text
         End If
@@ -377,7 +377,7 @@ Partial Public Class frmOptionsScreen
 
     Private Sub OnBrowseGraphicsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowseGraphics.Click
         Dim Result As DialogResult = FolderBrowserDialog1.ShowDialog
-        If Result = Windows.Forms.DialogResult.OK Then TextBoxGraphicFiles.Text = FolderBrowserDialog1.SelectedPath
+        If Result = DialogResult.OK Then TextBoxGraphicFiles.Text = FolderBrowserDialog1.SelectedPath
 
     End Sub
 
@@ -442,7 +442,7 @@ Partial Public Class frmOptionsScreen
 
     Private Sub OnChooseFontClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSetFont.Click
         Dim Result As DialogResult = FontDialog1.ShowDialog()
-        If Result = Windows.Forms.DialogResult.OK Then
+        If Result = DialogResult.OK Then
             Dim fnt As Font = FontDialog1.Font
             LabelFont.Text = fnt.Name
             CheckBoxBold.Checked = fnt.Bold
