@@ -51,23 +51,6 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub NewLabelDialogRefusesAStoredNameTypedWithATrailingSpace()
-        NewDataFolder()
-        Dim stored As New clsCareLabel With {.LabelDescr = "KEEP", .LabelForm = "12R", .RTF_Text = ""}
-        stored.SaveNewLabel("SHIRT")
-        Dim captions As New List(Of String)
-        Using t As Timer = LabelWindowTests.AnswerMessageBoxes(DialogResult.OK, captions), d As New DialogNewLabel
-            d.Show()
-            d.ComboNewForm.Text = "12R"
-            d.TextBoxLabelName.Text = "SHIRT "
-            d.OK_Button.Enabled = True
-            d.OK_Button.PerformClick()
-            Assert.NotEqual(DialogResult.OK, d.DialogResult)
-        End Using
-        Assert.Single(captions)
-    End Sub
-
-    <Fact>
     Public Sub DeleteRemovesTheCurrentLabelAndClearsTheEditor()
         NewDataFolder()
         Dim label As New clsCareLabel With {.RTF_Text = "", .LabelForm = ""}

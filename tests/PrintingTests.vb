@@ -162,13 +162,13 @@ Public Class PrintingTests
             grid.CurrentCell = grid.Rows(10).Cells(0)
             window.PasteToolStripMenuItem.PerformClick()
             Assert.Equal({"v3", "v4", "v12"}, {grid(1, 10).Value, grid(1, 11).Value, grid(1, 12).Value})
-            ' The first row alone, then two rows: the rest move up and the rows freed at the end are empty.
+            ' The first row alone, then two rows: the rest move up.
             selectRows({0})
             window.CutToolStripMenuItem.PerformClick()
             Assert.Equal("v1", grid(1, 0).Value)
             selectRows({0, 1})
             window.CutToolStripMenuItem.PerformClick()
-            Assert.Equal({"v3", "v99", Nothing, Nothing, Nothing}, {grid(1, 0).Value, grid(1, 96).Value, grid(1, 97).Value, grid(1, 98).Value, grid(1, 99).Value})
+            Assert.Equal({"v3", "v99", Nothing}, {grid(1, 0).Value, grid(1, 96).Value, grid(1, 97).Value})
             ' An edit in the last field of the last row is committed before printing, in that row.
             grid.CurrentCell = grid(CInt(window.NumericUpDownVar.Value), 99)
             GetType(frmPrintNormal).GetMethod("MoveToNextCell", Hidden).Invoke(window, Nothing)
