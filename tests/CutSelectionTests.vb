@@ -21,8 +21,9 @@ Public Class CutSelectionTests
             Dim sql As String = "DROP TABLE IF EXISTS cuts;" & File.ReadAllText(Path.Combine(dir.FullName, "001_BelvaZa", "src", "DBInterfaceClassLibrary", "cuts.sql")) &
                 "INSERT INTO cuts VALUES ('1001','A','ST1','AB-19','2024-01-10','2024-02-01','2024-03-01',false,120), ('1001','B','ST1','AB-20','2024-01-10','2024-02-15','2024-03-01',false,80)," &
                 " ('1002','','ST2','CD-19','2024-01-20','2024-03-10','2024-04-01',true,50), ('1003','','ST3','AB-29','2024-02-05','2024-03-20','2024-04-15',false,30);" &
-                "INSERT INTO cuts (cut, quantity) SELECT 2000 + g, 1 FROM generate_series(1, " & moreCuts & ") g;"
+                "INSERT INTO cuts (cut, quantity) SELECT 2000 + g, 1 FROM generate_series(1, @more) g;"
             Using cmd As New Npgsql.NpgsqlCommand(sql, conn)
+                cmd.Parameters.AddWithValue("more", moreCuts)
                 cmd.ExecuteNonQuery()
             End Using
         End Using
