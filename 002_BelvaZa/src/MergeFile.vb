@@ -167,7 +167,7 @@ Public Class MergeFile
         Dim NF As XName = ns.GetName("File")
         Dim NN As XName = ns.GetName("Name")
 
-        Dim xd As New xml.Linq.XDocument
+        Dim xd As New XDocument
 
         Try
             fpath = My.Computer.FileSystem.CombinePath(fpath, "mergefiles.xml")
@@ -324,7 +324,7 @@ Public Class MergeFile
         Dim ND As XName = ns.GetName("Description")
 
         Dim files As IEnumerable(Of XElement)
-        Dim xd As New xml.Linq.XDocument
+        Dim xd As New XDocument
 
         Try
             fpath = My.Computer.FileSystem.CombinePath(fpath, "mergefiles.xml")
@@ -379,7 +379,7 @@ Public Class MergeFile
             ReDim f_var(10)
 
 
-            Dim xd As xml.Linq.XDocument
+            Dim xd As XDocument
             fpath = My.Computer.FileSystem.CombinePath(fpath, "mergefiles.xml")
             xd = XDocument.Load(fpath)
 
@@ -458,7 +458,7 @@ Public Class MergeFile
         Try
             Dim i As Integer
 
-            Dim xd As xml.Linq.XDocument
+            Dim xd As XDocument
             fpath = My.Computer.FileSystem.CombinePath(fpath, "mergefiles.xml")
             xd = XDocument.Load(fpath)
 
@@ -544,7 +544,7 @@ Public Class MergeFile
 
         Try
 
-            Dim xd As xml.Linq.XDocument
+            Dim xd As XDocument
             fpath = My.Computer.FileSystem.CombinePath(fpath, "mergefiles.xml")
             xd = XDocument.Load(fpath)
 
@@ -593,7 +593,7 @@ Public Class MergeFile
 
         Try
 
-            Dim xd As xml.Linq.XDocument
+            Dim xd As XDocument
             fpath = My.Computer.FileSystem.CombinePath(fpath, "mergefiles.xml")
             xd = XDocument.Load(fpath)
             Dim i As Integer = 0
@@ -637,7 +637,7 @@ Public Class MergeFile
         Dim Nam As XName = ns.GetName("Name")
 
         Try
-            Dim xd As xml.Linq.XDocument
+            Dim xd As XDocument
             fpath = My.Computer.FileSystem.CombinePath(fpath, "mergefiles.xml")
             xd = XDocument.Load(fpath)
 
