@@ -400,16 +400,16 @@ Public Class MergeFile
                 ' The text is converted to Integer implicitly; non-numeric text raises
                 ' InvalidCastException, which is not caught here.
                 f_qty = Lines.Elements(NQty).Value
-                f_var(0) = CheckNumericVar(Lines.Elements(NV0).Value)
-                f_var(1) = CheckNumericVar(Lines.Elements(NV1).Value)
-                f_var(2) = CheckNumericVar(Lines.Elements(NV2).Value)
-                f_var(3) = CheckNumericVar(Lines.Elements(NV3).Value)
-                f_var(4) = CheckNumericVar(Lines.Elements(NV4).Value)
-                f_var(5) = CheckNumericVar(Lines.Elements(NV5).Value)
-                f_var(6) = CheckNumericVar(Lines.Elements(NV6).Value)
-                f_var(7) = CheckNumericVar(Lines.Elements(NV7).Value)
-                f_var(8) = CheckNumericVar(Lines.Elements(NV8).Value)
-                f_var(9) = CheckNumericVar(Lines.Elements(NV9).Value)
+                f_var(0) = EmptyIfMissing(Lines.Elements(NV0).Value)
+                f_var(1) = EmptyIfMissing(Lines.Elements(NV1).Value)
+                f_var(2) = EmptyIfMissing(Lines.Elements(NV2).Value)
+                f_var(3) = EmptyIfMissing(Lines.Elements(NV3).Value)
+                f_var(4) = EmptyIfMissing(Lines.Elements(NV4).Value)
+                f_var(5) = EmptyIfMissing(Lines.Elements(NV5).Value)
+                f_var(6) = EmptyIfMissing(Lines.Elements(NV6).Value)
+                f_var(7) = EmptyIfMissing(Lines.Elements(NV7).Value)
+                f_var(8) = EmptyIfMissing(Lines.Elements(NV8).Value)
+                f_var(9) = EmptyIfMissing(Lines.Elements(NV9).Value)
             Next
 
 
@@ -422,11 +422,8 @@ Public Class MergeFile
 
     End Sub
 
-    Private Shared Function CheckNumericVar(ByVal iPut As String) As String
+    Private Shared Function EmptyIfMissing(ByVal iPut As String) As String
         If iPut = String.Empty Then Return String.Empty
-        If IsNumeric(iPut.Substring(0, 1)) Then
-            iPut = iPut
-        End If
         Return iPut
     End Function
 
@@ -488,8 +485,6 @@ Public Class MergeFile
                         ' Any non-empty string compares greater than "". A missing element gives
                         ' Nothing, which VB compares as empty.
                         ElseIf .Elements(NV0).Value > "" Or _
-                                .Elements(NV1).Value > "" Or _
-                                .Elements(NV0).Value > "" Or _
                                 .Elements(NV1).Value > "" Or _
                                 .Elements(NV2).Value > "" Or _
                                 .Elements(NV3).Value > "" Or _
@@ -553,8 +548,6 @@ Public Class MergeFile
 
             If files Is Nothing Then Return 0
 
-            Dim i As Integer
-
             'next find out merge item
             For Each file In files
 
@@ -566,7 +559,6 @@ Public Class MergeFile
                 CountLabels = CInt(Lines.Elements(NQty).Value)
                 'see if the label is empty
                 If CDbl(Lines.Elements(NQty).Value) = 0 Then
-                    i = 100
                     Exit For
                 Else
                     f_LabelRowCount += 1
@@ -611,7 +603,6 @@ Public Class MergeFile
                 Catch ex As Exception
                     'If I get an error then ignore it
                     'just continue on with the next row
-                    i = i
                     Continue For
                 End Try
             Next
