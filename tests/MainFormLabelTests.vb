@@ -14,8 +14,8 @@ Public Class MainFormLabelTests
 
     Private Shared Function EditedLabel(name As String, text As String) As frmCalrelinMain
         Dim form As New frmCalrelinMain
-        Member(form, "_currentFileName", name)
-        Member(form, "_currentFilePath", "12R")
+        Member(form, "_currentLabel", name)
+        Member(form, "_currentForm", "12R")
         form.LabelContentsRTB.Text = text
         ' Typing marks the label modified; these start from a label as stored.
         Member(form, "_fileModified", False)
@@ -31,8 +31,8 @@ Public Class MainFormLabelTests
         End Using
         Dim form As frmCalrelinMain = EditedLabel("SHIRT", "Wash at 30")
         Member(form, "UpdateStandardFontTable", "~Draft 10cpi~", New Font(FontFamily.GenericMonospace, 10))
-        Member(form, "_fontSelectorMode", 1)
-        Member(form, "_barcodeText", picture)
+        Member(form, "_dotMatrix", 1)
+        Member(form, "_background", picture)
         form.WriteLabelPB.BackgroundImageLayout = ImageLayout.Stretch
         Member(form, "SaveFile")
 
@@ -44,8 +44,8 @@ Public Class MainFormLabelTests
         Assert.Equal(Color.RoyalBlue, opened.LabelFormPanel.BackColor)
         Assert.NotNull(opened.WriteLabelPB.BackgroundImage)
         Assert.Equal(ImageLayout.Stretch, opened.WriteLabelPB.BackgroundImageLayout)
-        Assert.Equal("{\fTABLE0\fnil ~Draft 10cpi~;}", Member(opened, "_copiedLineText"))
-        Assert.Equal("\fs20", Member(opened, "_variableName"))
+        Assert.Equal("{\fTABLE0\fnil ~Draft 10cpi~;}", Member(opened, "_fontTable1"))
+        Assert.Equal("\fs20", Member(opened, "_fontCode1"))
         Assert.Equal("12R", opened.ToolStripStatusLabel2.Text)
         Assert.False(CBool(Member(opened, "_fileModified")))
     End Sub
@@ -72,8 +72,8 @@ Public Class MainFormLabelTests
         Dim form As frmCalrelinMain = EditedLabel("SHIRT", "text")
         form.Label2.Text = cNoLabel
         Member(form, "UpdateMenuState", form.Label2, EventArgs.Empty)
-        Assert.Equal(cNoForm, Member(form, "_currentFileName"))
-        Assert.Equal(cNoForm, Member(form, "_currentFilePath"))
+        Assert.Equal(cNoForm, Member(form, "_currentLabel"))
+        Assert.Equal(cNoForm, Member(form, "_currentForm"))
         Assert.False(form.PrintTSB.Enabled)
     End Sub
 End Class

@@ -33,8 +33,8 @@ Public Class MainFormTests
         Using main As New frmCalrelinMain
             main.LabelContentsRTB.Text = "previous label"
             ' A dot-matrix label's font table, as LoadLabelFromDB leaves it.
-            SetField(main, "_copiedLineText", "{\fTABLE1\fnil Roman10cpi;}")
-            SetField(main, "_variableName", "\fs20")
+            SetField(main, "_fontTable1", "{\fTABLE1\fnil Roman10cpi;}")
+            SetField(main, "_fontCode1", "\fs20")
             WhenShown(Of DialogNewLabel)(Sub(d)
                                              d.ComboNewForm.Text = formName
                                              d.TextBoxLabelName.Text = "NEW1"
@@ -42,11 +42,11 @@ Public Class MainFormTests
                                              d.OK_Button.PerformClick()
                                          End Sub)
             main.NewTSB.PerformClick()
-            Assert.Equal("NEW1", Field(main, "_currentFileName"))
+            Assert.Equal("NEW1", Field(main, "_currentLabel"))
             Assert.Equal(formName, main.ToolStripStatusLabel2.Text)
             Assert.Equal("", main.LabelContentsRTB.Text)
-            Assert.Equal("180", Field(main, "_labelTitle"))
-            Assert.Equal({"", ""}, {Field(main, "_copiedLineText"), Field(main, "_variableName")})
+            Assert.Equal("180", Field(main, "_lineSpacing"))
+            Assert.Equal({"", ""}, {Field(main, "_fontTable1"), Field(main, "_fontCode1")})
         End Using
     End Sub
 
@@ -56,7 +56,7 @@ Public Class MainFormTests
         Dim label As New clsCareLabel With {.RTF_Text = "", .LabelForm = ""}
         label.SaveNewLabel("DEL1")
         Using main As New frmCalrelinMain
-            SetField(main, "_currentFileName", "DEL1")
+            SetField(main, "_currentLabel", "DEL1")
             main.LabelContentsRTB.Text = "label text"
             WhenShown(Of Form)(Sub(question) question.DialogResult = DialogResult.Yes)
             main.DeleteMenuItem.PerformClick()
@@ -71,7 +71,7 @@ Public Class MainFormTests
         NewDataFolder()
         Dim printed As String = Nothing
         Using main As New frmCalrelinMain
-            SetField(main, "_currentFileName", "LBL1")
+            SetField(main, "_currentLabel", "LBL1")
             WhenShown(Of frmPrintNormal)(Sub(p)
                                              printed = p.CurrentLabel
                                              p.Close()
@@ -88,7 +88,7 @@ Public Class MainFormTests
         Dim printed As String = Nothing
         Dim quantity As Object = Nothing
         Using main As New frmCalrelinMain
-            SetField(main, "_currentFileName", "LBL1")
+            SetField(main, "_currentLabel", "LBL1")
             WhenShown(Of frmGridInputField)(Sub(g)
                                                 cutOffered = g.IntfCutRB.Enabled
                                                 g.QuantityRB.Checked = True
@@ -168,11 +168,11 @@ Public Class MainFormTests
     Public Sub DefaultItalicIsNotTakenForUnderline()
         NewDataFolder()
         Using main As New frmCalrelinMain
-            SetField(main, "_clipboardText", New clsCareForm().GetFormsList().First(Function(n) n <> ""))
+            SetField(main, "_defaultForm", New clsCareForm().GetFormsList().First(Function(n) n <> ""))
             ' Mono lists this family several times.
-            SetField(main, "_pictureFileName", FontFamily.GenericSansSerif.Name)
-            SetField(main, "_rulerScale", 10.0F)
-            SetField(main, "_marginRight", 1S)
+            SetField(main, "_fontName", FontFamily.GenericSansSerif.Name)
+            SetField(main, "_fontPoints", 10.0F)
+            SetField(main, "_fontItalic", 1S)
             GetType(frmCalrelinMain).GetMethod("ApplyLabelFont", Members).Invoke(main, Nothing)
             Assert.True(main.LabelContentsRTB.Font.Italic And Not main.LabelContentsRTB.Font.Underline, main.LabelContentsRTB.Font.Style.ToString())
         End Using
@@ -207,8 +207,8 @@ Public Class MainFormTests
         Using main As New frmCalrelinMain
             WhenShown(Of DialogNewLabel)(Sub(d) d.Cancel_Button.PerformClick())
             main.OpenTSB.PerformClick()
-            Assert.True(String.IsNullOrEmpty(CStr(Field(main, "_currentFileName"))))
-            Assert.True(String.IsNullOrEmpty(CStr(Field(main, "_currentFilePath"))))
+            Assert.True(String.IsNullOrEmpty(CStr(Field(main, "_currentLabel"))))
+            Assert.True(String.IsNullOrEmpty(CStr(Field(main, "_currentForm"))))
         End Using
     End Sub
 End Class

@@ -72,7 +72,7 @@ Partial Public Class frmCalrelinMain
         End If
         UpdateFormStatus()
 
-        If _lineText <> "" And _lineText <> cNoForm Then LoadLabelFromDB(_lineText)
+        If _defaultLabel <> "" And _defaultLabel <> cNoForm Then LoadLabelFromDB(_defaultLabel)
 
         'Post create set up
         If LabelContentsRTB.Visible Then
@@ -91,17 +91,17 @@ Partial Public Class frmCalrelinMain
     End Sub
 
     Private Sub UpdateFormStatus()
-        _currentFilePath = _clipboardText
+        _currentForm = _defaultForm
         ' With neither a default form nor a default label, the intro text is shown and the panel
         ' is hidden.
-        If _clipboardText = String.Empty And _lineText = String.Empty Then
+        If _defaultForm = String.Empty And _defaultLabel = String.Empty Then
             LabelFormPanel.Visible = False
             LabelContentsRTB.Rtf = LocalizedResources.IntroRtf
             ToolStripStatusLabel2.Text = cNoForm
         Else
-            _currentFilePath = _clipboardText
+            _currentForm = _defaultForm
             ApplyLabelFont()
-            ToolStripStatusLabel2.Text = _clipboardText
+            ToolStripStatusLabel2.Text = _defaultForm
             LabelFormPanel.Visible = True
         End If
 
@@ -137,8 +137,8 @@ Partial Public Class frmCalrelinMain
             End If
         End If
 
-        _lineText = lUserOptions.DefaultLabel
-        _clipboardText = lUserOptions.DefaultForm
+        _defaultLabel = lUserOptions.DefaultLabel
+        _defaultForm = lUserOptions.DefaultForm
 
         'load variables in local memory per user prefs.
 
@@ -185,22 +185,20 @@ Partial Public Class frmCalrelinMain
     Private Sub ApplyUserOptions(userOptions As clsUserOptionsFile)
         'load variables in local memory per user prefs.
 
-        _pictureFileName = userOptions.FontName
-        ' ApplyLabelFont reads these fields as follows: _rulerScale is the point size and
-        ' _pictureFileName the font name. _marginLeft means bold, _marginRight italic and
-        ' _marginTop underline, each only when it equals 1.
-        _rulerScale = userOptions.FontPoints()
-        _marginLeft = userOptions.FontBold()
-        _marginRight = userOptions.FontItalic
-        _marginTop = userOptions.FontUnderline
+        _fontName = userOptions.FontName
+        ' ApplyLabelFont applies each font style only when its value equals 1.
+        _fontPoints = userOptions.FontPoints()
+        _fontBold = userOptions.FontBold()
+        _fontItalic = userOptions.FontItalic
+        _fontUnderline = userOptions.FontUnderline
         _alignmentIndex = userOptions.Just
-        _selectedFontSize = userOptions.Units
-        ReportGridHelper.PrintUnits = _selectedFontSize
-        _clipboardText = userOptions.DefaultForm
+        _units = userOptions.Units
+        ReportGridHelper.PrintUnits = _units
+        _defaultForm = userOptions.DefaultForm
         _careSmallSize = userOptions.CareSmall
         CareMed = userOptions.CareMed
         _careLgSize = userOptions.CareLg
-        _pageCount = userOptions.VarAction
+        _varAction = userOptions.VarAction
         _printerName = userOptions.PrinterName
         _calibrationValue = userOptions.CalVal
 
@@ -222,7 +220,7 @@ Partial Public Class frmCalrelinMain
             ' Visual Basic treats Nothing as an empty string in this comparison, so an empty
             ' MergeFilePath also skips the sizing.
             If ReportGridHelper.MergeFilePath <> Nothing And ReportGridHelper.MergeFilePath <> cNoForm Then
-                If cF.ReadForm(_clipboardText) Then
+                If cF.ReadForm(_defaultForm) Then
                     Using g As Graphics = Me.CreateGraphics()
                         r = ReportGridHelper.ComputePrintAreas(g, cF, _calibrationValue)
                     End Using
@@ -248,24 +246,24 @@ Partial Public Class frmCalrelinMain
                     End Try
                 End If
 
-                lFontPtSz = _rulerScale
-                lFontName = _pictureFileName
+                lFontPtSz = _fontPoints
+                lFontName = _fontName
                 LabelFormPanel.BackColor = Color.Lime
 
                 ' If no installed family matches the saved name, the RichTextBox keeps its current
                 ' font.
                 For Each lFontFamily As FontFamily In fontFamilies
                     If lFontFamily.Name = lFontName Then
-                        If _marginLeft = 1 And lFontFamily.IsStyleAvailable(FontStyle.Bold) Then
+                        If _fontBold = 1 And lFontFamily.IsStyleAvailable(FontStyle.Bold) Then
                             lFontStyle = FontStyle.Bold
                         End If
-                        If _marginTop = 1 And lFontFamily.IsStyleAvailable(FontStyle.Underline) Then
+                        If _fontUnderline = 1 And lFontFamily.IsStyleAvailable(FontStyle.Underline) Then
                             ' FontStyle values are flags (Bold 1, Italic 2, Underline 4), and each
                             ' is added at most once, so addition acts as Or. Example: bold,
                             ' underline and italic give 1 + 4 + 2 = 7.
                             lFontStyle += FontStyle.Underline
                         End If
-                        If _marginRight = 1 And lFontFamily.IsStyleAvailable(FontStyle.Italic) Then
+                        If _fontItalic = 1 And lFontFamily.IsStyleAvailable(FontStyle.Italic) Then
                             lFontStyle += FontStyle.Italic
                         End If
                         LabelContentsRTB.Font = New Font(lFontFamily, lFontPtSz, CType(lFontStyle, FontStyle))
@@ -298,19 +296,19 @@ Partial Public Class frmCalrelinMain
     Private Sub EditLabel()
         Dim lSelector As frmLabelSelector = New frmLabelSelector With {
             .SaveLabel = True,
-            .CurrentForm = _currentFilePath,
-            .CurrentLabel = _currentFileName,
+            .CurrentForm = _currentForm,
+            .CurrentLabel = _currentLabel,
             .RtfText = LabelContentsRTB.Rtf,
-            .DotMatrix = _fontSelectorMode,
-            .FTable1 = _copiedLineText,
-            .FTable2 = _cutLineText,
-            .FTable3 = _pasteBuffer,
-            .FCode1 = _variableName,
-            .FCode2 = _careSymbolName,
-            .FCode3 = _graphicFileName,
-            .Background = _barcodeText,
+            .DotMatrix = _dotMatrix,
+            .FTable1 = _fontTable1,
+            .FTable2 = _fontTable2,
+            .FTable3 = _fontTable3,
+            .FCode1 = _fontCode1,
+            .FCode2 = _fontCode2,
+            .FCode3 = _fontCode3,
+            .Background = _background,
             .BackgroundImageLayout = WriteLabelPB.BackgroundImageLayout,
-            .FFLineSpacing = _labelTitle,
+            .FFLineSpacing = _lineSpacing,
             .CalVal = _calibrationValue}
         Dim lSaved As Boolean = lSelector.ShowDialog()
         ' Saving in the selector clears the modified flag. This method never sets it.
@@ -318,22 +316,22 @@ Partial Public Class frmCalrelinMain
             _fileModified = Not lSelector.ChangesSaved
         End If
         If lSelector.ChangesSaved Then
-            _currentFilePath = lSelector.CurrentForm
-            _currentFileName = lSelector.CurrentLabel
+            _currentForm = lSelector.CurrentForm
+            _currentLabel = lSelector.CurrentLabel
         End If
         lSelector.Dispose()
         SaveTSB.Enabled = _fileModified
         SaveMI.Enabled = _fileModified
         ' Printing is allowed only when nothing is unsaved and a real form is selected.
         If Not _fileModified Then
-            PrintTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
-            PrintMI.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+            PrintTSB.Enabled = _currentForm <> String.Empty And _currentForm <> cNoForm
+            PrintMI.Enabled = _currentForm <> String.Empty And _currentForm <> cNoForm
         Else
             PrintTSB.Enabled = False
             PrintMI.Enabled = False
         End If
-        If _currentFileName <> String.Empty And _currentFileName <> cNoForm Then
-            AddRecentFile(_currentFileName)
+        If _currentLabel <> String.Empty And _currentLabel <> cNoForm Then
+            AddRecentFile(_currentLabel)
         End If
         LabelContentsRTB.Invalidate()
     End Sub
@@ -351,25 +349,25 @@ Partial Public Class frmCalrelinMain
         Dim fNL As DialogNewLabel = New DialogNewLabel
         With fNL
             .CalVal = _calibrationValue
-            .CurrentLabel = _currentFileName
+            .CurrentLabel = _currentLabel
             .RtfText = LabelContentsRTB.Rtf
         End With
         If fNL.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ToolStripStatusLabel2.Text = fNL.CurrentForm
             ToolStripStatusLabel4.Text = fNL.CurrentLabel
-            _currentFilePath = fNL.CurrentForm
-            _currentFileName = fNL.CurrentLabel
-            _fontSelectorMode = fNL.DotMatrix
-            _copiedLineText = String.Empty
-            _cutLineText = String.Empty
-            _pasteBuffer = String.Empty
-            _variableName = String.Empty
-            _careSymbolName = String.Empty
-            _graphicFileName = String.Empty
-            LabelFormPanel.BackColor = If(_fontSelectorMode = 0, Color.Lime, Color.RoyalBlue)
-            _barcodeText = fNL.Background
-            If _barcodeText = String.Empty Then WriteLabelPB.BackgroundImage = Nothing
-            _labelTitle = fNL.LineSpacing
+            _currentForm = fNL.CurrentForm
+            _currentLabel = fNL.CurrentLabel
+            _dotMatrix = fNL.DotMatrix
+            _fontTable1 = String.Empty
+            _fontTable2 = String.Empty
+            _fontTable3 = String.Empty
+            _fontCode1 = String.Empty
+            _fontCode2 = String.Empty
+            _fontCode3 = String.Empty
+            LabelFormPanel.BackColor = If(_dotMatrix = 0, Color.Lime, Color.RoyalBlue)
+            _background = fNL.Background
+            If _background = String.Empty Then WriteLabelPB.BackgroundImage = Nothing
+            _lineSpacing = fNL.LineSpacing
             LabelContentsRTB.Rtf = fNL.RtfText
             LabelFormPanel.Visible = True
             NewLabel = True
@@ -384,8 +382,8 @@ Partial Public Class frmCalrelinMain
     Private Sub OnDeleteLabelClick(sender As Object, e As EventArgs) Handles DeleteTSB.Click, DeleteMenuItem.Click
         If MsgBox(LabelReally, MsgBoxStyle.YesNo + MsgBoxStyle.Question, BlankString) <> MsgBoxResult.Yes Then Exit Sub
         Dim lLabel As clsCareLabel = New clsCareLabel
-        lLabel.DeleteLabel(_currentFileName)
-        _currentFileName = cNoForm
+        lLabel.DeleteLabel(_currentLabel)
+        _currentLabel = cNoForm
         ToolStripStatusLabel4.Text = cNoForm
         LabelContentsRTB.Clear()
         _fileModified = False
@@ -406,8 +404,8 @@ Partial Public Class frmCalrelinMain
         Dim lAbort As Boolean = True
         Dim lChosen As Boolean
         Dim lLabelShown As Boolean = LabelFormPanel.Visible
-        Dim lFileName As String = _currentFileName
-        Dim lFilePath As String = _currentFilePath
+        Dim lFileName As String = _currentLabel
+        Dim lFilePath As String = _currentForm
         Dim lSystemPath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, THUMBDB)
         Dim lFileExists As Boolean
 
@@ -415,7 +413,7 @@ Partial Public Class frmCalrelinMain
 
         ' The save caution is shown only for a visible, chosen and modified form. If it returns
         ' False, the current form and label reset to cNoForm.
-        If LabelFormPanel.Width > 0 And _currentFilePath <> String.Empty And _currentFilePath <> cNoForm And _fileModified Then
+        If LabelFormPanel.Width > 0 And _currentForm <> String.Empty And _currentForm <> cNoForm And _fileModified Then
             lFileExists = CautionSaveIsRecommended()
         Else
             lFileExists = True
@@ -423,8 +421,8 @@ Partial Public Class frmCalrelinMain
 
         Me.Cursor = Cursors.WaitCursor
         If Not lFileExists Then
-            _currentFileName = cNoForm
-            _currentFilePath = cNoForm
+            _currentLabel = cNoForm
+            _currentForm = cNoForm
         End If
 
         'start
@@ -443,9 +441,9 @@ Partial Public Class frmCalrelinMain
             p.SaveLabel = False
             p.CalVal = _calibrationValue
             If LabelFormPanel.Width > 0 Then
-                p.CurrentLabel = _currentFileName
-                p.CurrentForm = _currentFilePath
-                p.Background = _barcodeText
+                p.CurrentLabel = _currentLabel
+                p.CurrentForm = _currentForm
+                p.Background = _background
                 p.BackgroundImageLayout = WriteLabelPB.BackgroundImageLayout
                 Me.LabelFormPanel.Visible = False
             End If
@@ -456,15 +454,15 @@ Partial Public Class frmCalrelinMain
             ' FORM_UPDATE_TAG; otherwise the existing ones stay.
             If p.Tag = FORM_UPDATE_TAG Then
                 lChosen = True
-                _fontSelectorMode = p.DotMatrix()
-                _copiedLineText = p.FTable1
-                _cutLineText = p.FTable2
-                _pasteBuffer = p.FTable3
-                _variableName = p.FCode1
-                _careSymbolName = p.FCode2
-                _graphicFileName = p.FCode3
+                _dotMatrix = p.DotMatrix()
+                _fontTable1 = p.FTable1
+                _fontTable2 = p.FTable2
+                _fontTable3 = p.FTable3
+                _fontCode1 = p.FCode1
+                _fontCode2 = p.FCode2
+                _fontCode3 = p.FCode3
                 ' Mode 0 shows the lime background and any other mode shows royal blue.
-                If _fontSelectorMode = 0 Then
+                If _dotMatrix = 0 Then
                     LabelFormPanel.BackColor = Color.Lime
                 Else
                     LabelFormPanel.BackColor = Color.RoyalBlue
@@ -480,11 +478,11 @@ Partial Public Class frmCalrelinMain
                             WriteLabelPB.BackgroundImageLayout = ImageLayout.Stretch
                     End Select
                     WriteLabelPB.BackgroundImage = Image.FromFile(p.Background)
-                    _barcodeText = p.Background
+                    _background = p.Background
                     ReportGridHelper.ProfileName = BACKDRP_STRETCH_TO_FIT
                 Catch ex As Exception
                     WriteLabelPB.BackgroundImage = Nothing
-                    _barcodeText = String.Empty
+                    _background = String.Empty
                     ReportGridHelper.ProfileName = BACKDRP_NONE
                 End Try
             End If
@@ -496,28 +494,28 @@ Partial Public Class frmCalrelinMain
         ' current path and name are read back from them here. A cancel leaves the current label
         ' and its shown area as they were.
         If lChosen Then
-            _currentFilePath = ToolStripStatusLabel2.Text()
-            _currentFileName = ToolStripStatusLabel4.Text
+            _currentForm = ToolStripStatusLabel2.Text()
+            _currentLabel = ToolStripStatusLabel4.Text
         Else
-            _currentFilePath = lFilePath
-            _currentFileName = lFileName
+            _currentForm = lFilePath
+            _currentLabel = lFileName
             LabelFormPanel.Visible = lLabelShown
         End If
 
-        PrintTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
-        PrintMI.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
-        GraphicsTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+        PrintTSB.Enabled = _currentForm <> String.Empty And _currentForm <> cNoForm
+        PrintMI.Enabled = _currentForm <> String.Empty And _currentForm <> cNoForm
+        GraphicsTSB.Enabled = _currentForm <> String.Empty And _currentForm <> cNoForm
 
         ' A freshly opened label starts with no unsaved changes.
         _fileModified = False
 
-        LoadLabelFromDB(_currentFileName)
+        LoadLabelFromDB(_currentLabel)
 
-        _defaultSaveFolder = LabelContentsRTB.Rtf()
+        _labelRtf = LabelContentsRTB.Rtf()
         Dim lPoint As Point = LabelContentsRTB.GetPositionFromCharIndex(LabelContentsRTB.Text.Length)
 
-        If _currentFileName <> String.Empty And _currentFileName <> cNoForm Then
-            AddRecentFile(_currentFileName)
+        If _currentLabel <> String.Empty And _currentLabel <> cNoForm Then
+            AddRecentFile(_currentLabel)
             DeleteTSB.Enabled = True
             DeleteMenuItem.Enabled = True
         End If

@@ -76,7 +76,7 @@ Partial Public Class frmCalrelinMain
         Dim calibrate As New frmRulerCalibrationForm
 
         calibrate.CalVal = _calibrationValue
-        calibrate.Units = _selectedFontSize
+        calibrate.Units = _units
         ' The calibration and the redraw are applied only when the dialog returns OK.
         If calibrate.ShowDialog = Windows.Forms.DialogResult.OK Then
             _calibrationValue = calibrate.CalVal
@@ -118,7 +118,7 @@ Partial Public Class frmCalrelinMain
         Dim k As Integer = 1
         Dim origin As Short
 
-        If _selectedFontSize = 0 Then
+        If _units = 0 Then
             Dim j As Single
             origin = 22
             ResizeRulers()
@@ -189,7 +189,7 @@ Partial Public Class frmCalrelinMain
         Dim k As Integer = 1
         Dim origin As Short
 
-        If _selectedFontSize = 0 Then
+        If _units = 0 Then
             Dim j As Single
             origin = 23
             ResizeRulers()
@@ -244,22 +244,22 @@ Partial Public Class frmCalrelinMain
 
 
     Private Sub OnVertRulerMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VertRuler.MouseMove
-        Dim ypos As Long
-        If (Me._isLoading) Then
+        Dim xpos As Long
+        If (Me._verticalDragActive) Then
             ' e.X is relative to the ruler, so adding Left converts it to panel coordinates and
             ' subtracting Width puts the ruler's right edge under the pointer. With Left 100,
             ' Width 30 and e.X 20, the ruler moves to 90. It is clamped at 0.
-            ypos = e.X - VertRuler.Width + VertRuler.Left
-            If (ypos < 0) Then
-                ypos = 0
+            xpos = e.X - VertRuler.Width + VertRuler.Left
+            If (xpos < 0) Then
+                xpos = 0
             End If
-            VertRuler.Left = CInt(ypos)
+            VertRuler.Left = CInt(xpos)
         End If
     End Sub
 
     Private Sub OnPanelMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
         Dim ypos As Long
-        If (Me._isLoading) Then
+        If (Me._verticalDragActive) Then
             ypos = e.X + MyBase.AutoScrollPosition.X - VertRuler.Width
             If (ypos < 0) Then
                 ypos = 0
@@ -285,15 +285,15 @@ Partial Public Class frmCalrelinMain
     End Sub
 
     Private Sub OnVertRulerMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VertRuler.MouseDown
-        Me._isLoading = True
+        Me._verticalDragActive = True
     End Sub
 
     Private Sub OnVertRulerMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VertRuler.MouseUp
-        Me._isLoading = False
+        Me._verticalDragActive = False
     End Sub
 
     Private Sub OnPanelMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseUp
-        Me._isLoading = False
+        Me._verticalDragActive = False
         Me._horizontalDragActive = False
     End Sub
 
@@ -304,7 +304,7 @@ Partial Public Class frmCalrelinMain
     Private Sub OnHorzRulerMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HorzRuler.MouseDown
         Me._horizontalDragActive = True
         ' Clearing the vertical drag flag means only one ruler follows the mouse at a time.
-        Me._isLoading = False
+        Me._verticalDragActive = False
     End Sub
 
     Private Sub OnHorzRulerMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HorzRuler.MouseUp
@@ -386,7 +386,7 @@ Partial Public Class frmCalrelinMain
         ' Units are read back from the options file whatever the dialog result was, so the rulers
         ' always match the saved setting.
         Dim locked As Boolean = userfile.ReadOptionsFile
-        _selectedFontSize = userfile.Units
+        _units = userfile.Units
         HorzRuler.Invalidate()
         VertRuler.Invalidate()
         optionform.Dispose()
@@ -400,7 +400,7 @@ Partial Public Class frmCalrelinMain
         Dim fdefault As String = String.Empty
         Dim fontName As String = String.Empty
 
-        If Me._fontSelectorMode = 0 Then
+        If Me._dotMatrix = 0 Then
             If Me._labelFont IsNot Nothing Then
                 FontDialog1.Font = Me._labelFont
             Else
@@ -412,8 +412,8 @@ Partial Public Class frmCalrelinMain
             Try
                 If FontDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     Me._labelFont = FontDialog1.Font
-                    Me._pictureFileName = _labelFont.Name
-                    Me._rulerScale = _labelFont.SizeInPoints
+                    Me._fontName = _labelFont.Name
+                    Me._fontPoints = _labelFont.SizeInPoints
                     LabelContentsRTB.SelectionFont = FontDialog1.Font
                     MarkLabelModified(sender, e)
                 End If
@@ -474,14 +474,14 @@ Partial Public Class frmCalrelinMain
     Private Sub OnFormEditorClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormEditorMI.Click
         Dim frmedtr As New frmFormEditor
 
-        frmedtr.DfltForm = Me._clipboardText
-        frmedtr.CurrForm = Me._currentFilePath
+        frmedtr.DfltForm = Me._defaultForm
+        frmedtr.CurrForm = Me._currentForm
         ' The Using block disposes frmedtr itself, so currentFormChanged is read before the block
         ' ends.
         Using frm As frmFormEditor = frmedtr
             Dim rslt As DialogResult = frm.ShowDialog()
             If frmedtr.currentFormChanged Then
-                PageSetup(Me._currentFileName)
+                PageSetup(Me._currentLabel)
             End If
         End Using
     End Sub

@@ -66,10 +66,10 @@ Partial Public Class frmCalrelinMain
 		' If User pressed CTRL and TAB then implement tabstops
 		If args.Modifiers = Keys.Control And args.KeyCode = Keys.Tab Then
 			' Each Ctrl+Tab flips this flag, so pressing it twice returns to the first state.
-			If _isFormReady Then
-				_isFormReady = False
+			If _tabIntoLabel Then
+				_tabIntoLabel = False
 			Else
-				_isFormReady = True
+				_tabIntoLabel = True
 			End If
 
 		End If
@@ -78,7 +78,7 @@ Partial Public Class frmCalrelinMain
 	End Sub
 	Protected Overrides Function ProcessTabKey(ByVal forward As Boolean) As Boolean
 
-		If _isFormReady Then
+		If _tabIntoLabel Then
 			' If we do not want to do the normal stuff
 			' that occurs when a user presses the Tab key,
 			' return false now.
@@ -145,15 +145,15 @@ Partial Public Class frmCalrelinMain
 
 		UpdateLabelContent(CType(sender, System.Windows.Forms.ToolStripMenuItem).Text)
 		' cNoForm counts as no file, so printing stays off for it, just as for an empty path.
-		PrintTSB.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
-		PrintMI.Enabled = _currentFilePath <> String.Empty And _currentFilePath <> cNoForm
+		PrintTSB.Enabled = _currentForm <> String.Empty And _currentForm <> cNoForm
+		PrintMI.Enabled = _currentForm <> String.Empty And _currentForm <> cNoForm
 
 		SaveTSB.Enabled = False
 		SaveMI.Enabled = False
 
 		' Only real file names go into the recent list.
-		If _currentFileName <> String.Empty And _currentFileName <> cNoForm Then
-			AddRecentFile(_currentFileName)
+		If _currentLabel <> String.Empty And _currentLabel <> cNoForm Then
+			AddRecentFile(_currentLabel)
 		End If
 
 	End Sub
@@ -207,13 +207,13 @@ Partial Public Class frmCalrelinMain
 			End If
 
 			If lastCharPosition.Y + lastLineSize.Height + caretLineSize.Height >= LabelContentsRTB.Height And (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Down) Then
-				_isCalibrated = True
+				_labelFull = True
 			Else
-				_isCalibrated = False
+				_labelFull = False
 			End If
 
-			If Not _isCalibrated Then
-				If _fontSelectorMode = 0 Then
+			If Not _labelFull Then
+				If _dotMatrix = 0 Then
 					LabelFormPanel.BackColor = Color.Lime
 				Else
 					LabelFormPanel.BackColor = Color.RoyalBlue
@@ -226,7 +226,7 @@ Partial Public Class frmCalrelinMain
 			End If
 
 			' The flag only holds for one key press and is worked out again on the next one.
-			_isCalibrated = False
+			_labelFull = False
 		Catch ex As Exception
 		End Try
 	End Sub
@@ -291,7 +291,7 @@ Partial Public Class frmCalrelinMain
 
 	Private Sub ShowMarginCheck(ByVal sender As Object, ByVal e As System.EventArgs) Handles MarginCheckMI.Click
 		Dim printing As New clsPrintingRoutines
-		Using marginForm As New frmPrinterMarginCheck With {.RetVal = printing.CheckPrinterMargins(), .Units = _selectedFontSize}
+		Using marginForm As New frmPrinterMarginCheck With {.RetVal = printing.CheckPrinterMargins(), .Units = _units}
 			marginForm.ShowDialog()
 		End Using
 	End Sub
@@ -301,7 +301,7 @@ Partial Public Class frmCalrelinMain
 	End Sub
 
 	Private Sub PrintLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintTSB.Click, PrintMI.Click
-		Using printForm As New frmPrintNormal With {.CurrentLabel = _currentFileName}
+		Using printForm As New frmPrintNormal With {.CurrentLabel = _currentLabel}
 			printForm.ShowDialog()
 		End Using
 	End Sub
@@ -311,7 +311,7 @@ Partial Public Class frmCalrelinMain
 	''' for that label with the merge set loaded or the quantity in its first row.
 	''' </summary>
 	Private Sub ShowPrintSchedule(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintSchedMI.Click, VPrintSchedMI.Click
-		Using schedule As New frmGridInputField With {.LabelName = _currentFileName}
+		Using schedule As New frmGridInputField With {.LabelName = _currentLabel}
 			schedule.IntfCutRB.Enabled = IsDataInterfaceLicensed()
 			schedule.ShowDialog()
 			' The schedule hides itself, and Mono then leaves this window disabled.

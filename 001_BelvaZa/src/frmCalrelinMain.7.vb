@@ -15,17 +15,17 @@ Partial Public Class frmCalrelinMain
         lLabel.ReadLabel(labelName)
         If lLabel.LabelName = String.Empty Then Exit Sub
 
-        _currentFileName = lLabel.LabelName
-        _currentFilePath = lLabel.LabelForm
-        _fontSelectorMode = lLabel.DotMatrix
-        _copiedLineText = lLabel.FTable1
-        _cutLineText = lLabel.FTable2
-        _pasteBuffer = lLabel.FTable3
-        _variableName = lLabel.FCode1
-        _careSymbolName = lLabel.FCode2
-        _graphicFileName = lLabel.FCode3
-        _labelTitle = lLabel.FFLineSpacing
-        If _fontSelectorMode = 0 Then
+        _currentLabel = lLabel.LabelName
+        _currentForm = lLabel.LabelForm
+        _dotMatrix = lLabel.DotMatrix
+        _fontTable1 = lLabel.FTable1
+        _fontTable2 = lLabel.FTable2
+        _fontTable3 = lLabel.FTable3
+        _fontCode1 = lLabel.FCode1
+        _fontCode2 = lLabel.FCode2
+        _fontCode3 = lLabel.FCode3
+        _lineSpacing = lLabel.FFLineSpacing
+        If _dotMatrix = 0 Then
             LabelFormPanel.BackColor = Color.Lime
         Else
             LabelFormPanel.BackColor = Color.RoyalBlue
@@ -42,15 +42,15 @@ Partial Public Class frmCalrelinMain
                 WriteLabelPB.BackgroundImageLayout = ImageLayout.Stretch
             End If
             WriteLabelPB.BackgroundImage = Image.FromFile(lLabel.Background)
-            _barcodeText = lLabel.Background
+            _background = lLabel.Background
         Catch ex As Exception
             WriteLabelPB.BackgroundImage = Nothing
-            _barcodeText = String.Empty
+            _background = String.Empty
         End Try
 
         LabelFormPanel.Visible = True
-        ToolStripStatusLabel2.Text = _currentFilePath
-        ToolStripStatusLabel4.Text = _currentFileName
+        ToolStripStatusLabel2.Text = _currentForm
+        ToolStripStatusLabel4.Text = _currentLabel
         PrintTSB.Enabled = True
         PrintMI.Enabled = True
         DeleteTSB.Enabled = True
@@ -77,39 +77,39 @@ Partial Public Class frmCalrelinMain
         Dim lLabel As New clsCareLabel
         Dim lIsNew As Boolean
 
-        If _currentFileName = String.Empty Or _currentFileName = cNoForm Then
+        If _currentLabel = String.Empty Or _currentLabel = cNoForm Then
             EditLabel()
             Exit Sub
         End If
 
         ' Reading first keeps a stored label's description and printing choices. A new label
         ' takes the background printing chosen in the new-label dialog.
-        lLabel.ReadLabel(_currentFileName)
+        lLabel.ReadLabel(_currentLabel)
         lIsNew = lLabel.LabelName = String.Empty
         If lIsNew Then lLabel.PrintBackground = ReportGridHelper.ProfileName
         With lLabel
             .RTF_Text = LabelContentsRTB.Rtf
-            .LabelForm = _currentFilePath
-            .DotMatrix = _fontSelectorMode
+            .LabelForm = _currentForm
+            .DotMatrix = _dotMatrix
             ' Slot n's "TABLE1" becomes "TABLE" & n - 1, as the label selector's save renumbers it.
-            .FTable1 = _copiedLineText.Replace("TABLE1", "TABLE0")
-            .FTable2 = _cutLineText
-            .FTable3 = _pasteBuffer.Replace("TABLE1", "TABLE2")
-            .FCode1 = _variableName
-            .FCode2 = _careSymbolName
-            .FCode3 = _graphicFileName
-            .Background = _barcodeText
+            .FTable1 = _fontTable1.Replace("TABLE1", "TABLE0")
+            .FTable2 = _fontTable2
+            .FTable3 = _fontTable3.Replace("TABLE1", "TABLE2")
+            .FCode1 = _fontCode1
+            .FCode2 = _fontCode2
+            .FCode3 = _fontCode3
+            .Background = _background
             If WriteLabelPB.BackgroundImageLayout = ImageLayout.Tile Then
                 .ImageProcess = FF097
             Else
                 .ImageProcess = FF100
             End If
-            .FFLineSpacing = _labelTitle
+            .FFLineSpacing = _lineSpacing
         End With
         If lIsNew Then
-            lLabel.SaveNewLabel(_currentFileName)
+            lLabel.SaveNewLabel(_currentLabel)
         Else
-            lLabel.UpdateLabel(_currentFileName)
+            lLabel.UpdateLabel(_currentLabel)
         End If
         _fileModified = False
     End Sub
@@ -119,12 +119,12 @@ Partial Public Class frmCalrelinMain
     ''' current form and label to the empty marker.
     ''' </summary>
     Private Sub UpdateLabelContent(ByVal labelName As String)
-        If LabelFormPanel.Width > 0 And _currentFilePath <> String.Empty And _currentFilePath <> cNoForm And _fileModified Then
+        If LabelFormPanel.Width > 0 And _currentForm <> String.Empty And _currentForm <> cNoForm And _fileModified Then
             CautionSaveIsRecommended()
         End If
         If labelName = cNoLabel Then
-            _currentFilePath = cNoForm
-            _currentFileName = cNoForm
+            _currentForm = cNoForm
+            _currentLabel = cNoForm
         Else
             LoadLabelFromDB(labelName)
         End If
@@ -140,8 +140,8 @@ Partial Public Class frmCalrelinMain
         Dim lForm As New clsCareForm
 
         lLabel.ReadLabel(labelName)
-        If lLabel.LabelForm <> String.Empty Then _currentFilePath = lLabel.LabelForm
-        If lForm.ReadForm(_currentFilePath) Then
+        If lLabel.LabelForm <> String.Empty Then _currentForm = lLabel.LabelForm
+        If lForm.ReadForm(_currentForm) Then
             Using g As Graphics = Me.CreateGraphics()
                 ReportGridHelper.LayoutPanels(ReportGridHelper.ComputePrintAreas(g, lForm, _calibrationValue), LabelFormPanel, LabelContentsRTB, WriteLabelPB)
             End Using
@@ -161,15 +161,15 @@ Partial Public Class frmCalrelinMain
         Dim lCode As String = "\fs" & CInt(screenFont.SizeInPoints * 2)
         Dim lTable As String = "{\fTABLE1\fnil " & replacement & ";}"
 
-        If _variableName = String.Empty Or _variableName = lCode Then
-            _copiedLineText = lTable
-            _variableName = lCode
-        ElseIf _careSymbolName = String.Empty Or _careSymbolName = lCode Then
-            _cutLineText = lTable
-            _careSymbolName = lCode
+        If _fontCode1 = String.Empty Or _fontCode1 = lCode Then
+            _fontTable1 = lTable
+            _fontCode1 = lCode
+        ElseIf _fontCode2 = String.Empty Or _fontCode2 = lCode Then
+            _fontTable2 = lTable
+            _fontCode2 = lCode
         Else
-            _pasteBuffer = lTable
-            _graphicFileName = lCode
+            _fontTable3 = lTable
+            _fontCode3 = lCode
         End If
         _fileModified = True
         SaveTSB.Enabled = True

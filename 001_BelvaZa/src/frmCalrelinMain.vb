@@ -6,48 +6,48 @@ Partial Public Class frmCalrelinMain
 
     Private _zoomLevel As Integer
     Private _fileModified As Boolean
-    Private _isLoading As Boolean
+    Private _verticalDragActive As Boolean
     Private _horizontalDragActive As Boolean
     Private _calibrationValue As Short
     ''' <summary>
     ''' Unlike the buffers below, the file name and path start as Nothing until a file is opened or
     ''' saved.
     ''' </summary>
-    Private _currentFileName As String
-    Private _currentFilePath As String
+    Private _currentLabel As String
+    Private _currentForm As String
     Private _showRulers As Boolean
     Private _labelFont As Font
-    Private _clipboardText As String
+    Private _defaultForm As String
     ''' <summary>
     ''' These buffers start as String.Empty rather than Nothing, so length checks and concatenation
     ''' work before anything is stored.
     ''' </summary>
-    Private _lineText As String = String.Empty
-    Private _pictureFileName As String
-    Private _selectedFontSize As Short
-    Private _copiedLineText As String = String.Empty
-    Private _cutLineText As String = String.Empty
-    Private _pasteBuffer As String = String.Empty
-    Private _variableName As String = String.Empty
-    Private _careSymbolName As String = String.Empty
-    Private _graphicFileName As String = String.Empty
-    Private _barcodeText As String = String.Empty
-    Private _labelTitle As String
+    Private _defaultLabel As String = String.Empty
+    Private _fontName As String
+    Private _units As Short
+    Private _fontTable1 As String = String.Empty
+    Private _fontTable2 As String = String.Empty
+    Private _fontTable3 As String = String.Empty
+    Private _fontCode1 As String = String.Empty
+    Private _fontCode2 As String = String.Empty
+    Private _fontCode3 As String = String.Empty
+    Private _background As String = String.Empty
+    Private _lineSpacing As String
     ''' <summary>
     ''' This starts True, so the first print request sees the flag set.
     ''' </summary>
     Private _forceNewPrintDialog As Boolean = True
-    Private _pageCount As Integer
-    Private _rulerScale As Single
-    Private _marginLeft As Short
-    Private _marginTop As Short
-    Private _marginRight As Short
+    Private _varAction As Integer
+    Private _fontPoints As Single
+    Private _fontBold As Short
+    Private _fontUnderline As Short
+    Private _fontItalic As Short
     Private _alignmentIndex As Short
     Private _printerName As String
-    Private _fontSelectorMode As Integer
+    Private _dotMatrix As Integer
     Private _careSmallSize As Integer
-    Private _defaultSaveFolder As String
-    Private _isCalibrated As Boolean
+    Private _labelRtf As String
+    Private _labelFull As Boolean
     Private _horizontalOffset As Integer
     Private _careMedSize As Integer
     Private _careLgSize As Integer
@@ -57,9 +57,9 @@ Partial Public Class frmCalrelinMain
     ''' </summary>
     Private _labelContentsBox2 As New RichTextBoxEx
     ''' <summary>
-    ''' This starts True, unlike _isLoading, which starts False.
+    ''' This starts True, so Tab goes into the label text until Ctrl+Tab switches it off.
     ''' </summary>
-    Private _isFormReady As Boolean = True
+    Private _tabIntoLabel As Boolean = True
     Private _components As System.ComponentModel.IContainer
 
     Friend WithEvents HorzRuler As System.Windows.Forms.PictureBox
