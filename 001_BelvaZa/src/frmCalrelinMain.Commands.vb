@@ -20,35 +20,35 @@ Partial Public Class frmCalrelinMain
 		End Try
 	End Sub
 
-	Private Sub InsertTemplate0(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR1ToolStripMenuItem.Click
+	Private Sub InsertVariable1(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR1ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(161945)
 	End Sub
-	Private Sub InsertTemplate1(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR2ToolStripMenuItem.Click
+	Private Sub InsertVariable2(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR2ToolStripMenuItem.Click
 		' Each template item inserts its placeholder at the caret and replaces any selected text.
 		LabelContentsRTB.SelectedText = StringTable.GetString(161958)
 	End Sub
-	Private Sub InsertTemplate2(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR3ToolStripMenuItem.Click
+	Private Sub InsertVariable3(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR3ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(161971)
 	End Sub
-	Private Sub InsertTemplate3(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR4ToolStripMenuItem.Click
+	Private Sub InsertVariable4(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR4ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(161984)
 	End Sub
-	Private Sub InsertTemplate4(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR5ToolStripMenuItem.Click
+	Private Sub InsertVariable5(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR5ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(161997)
 	End Sub
-	Private Sub InsertTemplate5(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR6ToolStripMenuItem.Click
+	Private Sub InsertVariable6(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR6ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(162010)
 	End Sub
-	Private Sub InsertTemplate6(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR7ToolStripMenuItem.Click
+	Private Sub InsertVariable7(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR7ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(162023)
 	End Sub
-	Private Sub InsertTemplate7(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR8ToolStripMenuItem.Click
+	Private Sub InsertVariable8(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR8ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(162036)
 	End Sub
-	Private Sub InsertTemplate8(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR9ToolStripMenuItem.Click
+	Private Sub InsertVariable9(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR9ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(162049)
 	End Sub
-	Private Sub InsertTemplate9(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR10ToolStripMenuItem.Click
+	Private Sub InsertVariable10(ByVal sender As Object, ByVal e As System.EventArgs) Handles VAR10ToolStripMenuItem.Click
 		LabelContentsRTB.SelectedText = StringTable.GetString(162062)
 	End Sub
 
@@ -141,7 +141,7 @@ Partial Public Class frmCalrelinMain
 
 	End Sub
 
-	Private Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.Click, Label2.Click, Label3.Click
+	Private Sub OpenRecentLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.Click, Label2.Click, Label3.Click
 
 		UpdateLabelContent(CType(sender, System.Windows.Forms.ToolStripMenuItem).Text)
 		' cNoForm counts as no file, so printing stays off for it, just as for an empty path.

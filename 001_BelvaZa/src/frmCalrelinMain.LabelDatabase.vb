@@ -78,7 +78,7 @@ Partial Public Class frmCalrelinMain
         Dim lIsNew As Boolean
 
         If _currentLabel = String.Empty Or _currentLabel = cNoForm Then
-            EditLabel()
+            SaveLabelAs()
             Exit Sub
         End If
 

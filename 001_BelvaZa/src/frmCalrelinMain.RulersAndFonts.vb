@@ -385,7 +385,7 @@ Partial Public Class frmCalrelinMain
 
         ' Units are read back from the options file whatever the dialog result was, so the rulers
         ' always match the saved setting.
-        Dim locked As Boolean = userfile.ReadOptionsFile
+        userfile.ReadOptionsFile()
         _units = userfile.Units
         HorzRuler.Invalidate()
         VertRuler.Invalidate()
@@ -432,7 +432,7 @@ Partial Public Class frmCalrelinMain
                 If dlgresult = System.Windows.Forms.DialogResult.OK Then
                     Dim userfile As New clsUserOptionsFile
 
-                    Dim locked As Boolean = userfile.ReadOptionsFile
+                    userfile.ReadOptionsFile()
                     ' A name matching neither printer font 1 nor 2 takes the slot 3 size and
                     ' replacement.
                     If fontName = userfile.PrinterFont1 Then
@@ -464,9 +464,8 @@ Partial Public Class frmCalrelinMain
 #End Region
 #Region "Merge file editor"
     Private Sub OnMergeFileEditorClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MergeFileMI.Click
-        Dim dlgresult As DialogResult
         Using mergeform As New frmMergeFileEditor
-            dlgresult = mergeform.ShowDialog
+            mergeform.ShowDialog()
         End Using
     End Sub
 #End Region
@@ -479,7 +478,7 @@ Partial Public Class frmCalrelinMain
         ' The Using block disposes frmedtr itself, so currentFormChanged is read before the block
         ' ends.
         Using frm As frmFormEditor = frmedtr
-            Dim rslt As DialogResult = frm.ShowDialog()
+            frm.ShowDialog()
             If frmedtr.currentFormChanged Then
                 PageSetup(Me._currentLabel)
             End If

@@ -45,8 +45,8 @@ Partial Public Class frmCalrelinMain
         End If
         _showRulers = True
         HelpProvider1.HelpNamespace = ReportGridHelper.LabelName
-        ' LoadUserOptions as shown always returns 1, which is the value of DialogResult.OK, so
-        ' startup ends here only if that return value changes.
+        ' LoadUserOptions always returns DialogResult.OK, so startup ends here only if that
+        ' return value changes.
         Select Case LoadUserOptions()
             Case Windows.Forms.DialogResult.OK
 
@@ -77,7 +77,7 @@ Partial Public Class frmCalrelinMain
         'Post create set up
         If LabelContentsRTB.Visible Then
             LabelContentsRTB.Top = 0
-            Dim bFocussed As Boolean = LabelContentsRTB.Focus
+            LabelContentsRTB.Focus()
         End If
     End Sub
 
@@ -133,7 +133,7 @@ Partial Public Class frmCalrelinMain
         If Not File.Exists(lOptionsPath) Then
             If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, FONT_DB)) Then
                 Dim lCareFormForms As clsCareForm = New clsCareForm
-                Dim bWasEmpty As Boolean = lCareFormForms.CreateDefaultForms
+                lCareFormForms.CreateDefaultForms()
             End If
         End If
 
@@ -144,7 +144,6 @@ Partial Public Class frmCalrelinMain
 
         ApplyUserOptions(lUserOptions)
 
-        Dim lItem As Integer = 1
         Dim lSMDD As System.Windows.Forms.ToolStripMenuItem = FileToolStripMenuItem
         Dim lIndex As Integer = lSMDD.DropDownItems.IndexOf(Recent)
         Dim lDD As System.Windows.Forms.ToolStripMenuItem = lSMDD.DropDownItems.Item(lIndex)
@@ -170,7 +169,7 @@ Partial Public Class frmCalrelinMain
         End If
 
         lUserOptions = Nothing
-        Return lItem
+        Return Windows.Forms.DialogResult.OK
 
     End Function
 
@@ -289,11 +288,11 @@ Partial Public Class frmCalrelinMain
 
     End Sub
 
-    Private Sub OnEditLabelClick(sender As Object, e As EventArgs) Handles SaveTSB.Click, SaveMI.Click
-        EditLabel()
+    Private Sub OnSaveLabelClick(sender As Object, e As EventArgs) Handles SaveTSB.Click, SaveMI.Click
+        SaveLabelAs()
     End Sub
 
-    Private Sub EditLabel()
+    Private Sub SaveLabelAs()
         Dim lSelector As frmLabelSelector = New frmLabelSelector With {
             .SaveLabel = True,
             .CurrentForm = _currentForm,
