@@ -13,7 +13,7 @@ Public Class DialogNewLabel
     Dim _LabelIsNew As Boolean
 
     Dim _dotMatrix As Integer
-    Dim _dotCal As Integer
+    Dim _calVal As Integer
     Dim _background As String
     Dim _lineSpacing As Integer
     Dim _rtfText As String
@@ -51,7 +51,7 @@ Public Class DialogNewLabel
     End Property
     Public WriteOnly Property CalVal() As Integer
         Set(ByVal value As Integer)
-            _dotCal = value
+            _calVal = value
         End Set
     End Property
     Public ReadOnly Property DotMatrix() As Integer
@@ -90,7 +90,7 @@ Public Class DialogNewLabel
         End If
     End Sub
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Dim frmMessage As String
+        Dim missingNameMessage As String
 
 
         Dim rectArr(2) As Rectangle
@@ -102,16 +102,16 @@ Public Class DialogNewLabel
         If Trim(ComboNewForm.Text) = String.Empty Or Trim(TextBoxLabelName.Text) = String.Empty Then
 
             If Trim(ComboNewForm.Text) = String.Empty And Trim(TextBoxLabelName.Text) = String.Empty Then
-                frmMessage = "Podaj nazwę etykiety i formatki!"
+                missingNameMessage = "Podaj nazwę etykiety i formatki!"
             ElseIf Trim(ComboNewForm.Text) = String.Empty Then
 
-                frmMessage = "Podaj nazwę formatki!"
+                missingNameMessage = "Podaj nazwę formatki!"
             Else
-                frmMessage = "Podaj nazwę etykiety!"
+                missingNameMessage = "Podaj nazwę etykiety!"
             End If
 
-            Dim DialogResult As System.Windows.Forms.DialogResult = MessageBox.Show( _
-            frmMessage, "Nowa etykieta", _
+            MessageBox.Show( _
+            missingNameMessage, "Nowa etykieta", _
            MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             rectArr = Nothing
@@ -129,9 +129,7 @@ Public Class DialogNewLabel
             ' Otherwise the user is warned and the dialog stays open without storing anything.
             If optionsFile.PrinterFont1 = String.Empty Or optionsFile.PrinterFont1 = My.Resources.defaultprinterfont Or _
             ReportGridHelper.StatusText = String.Empty Or ReportGridHelper.StatusText = My.Resources.defaultprinterfont Then
-                Dim ikona As MsgBoxResult
-
-                ikona = MsgBox("Drukarka domyślna nie ustawiona. Dalsza praca może przynieść błędne wyniki!", MsgBoxStyle.Critical, _
+                MsgBox("Drukarka domyślna nie ustawiona. Dalsza praca może przynieść błędne wyniki!", MsgBoxStyle.Critical, _
                     "Etykiety - Ostrzeżenie!")
                 Exit Sub
             End If
@@ -149,7 +147,7 @@ Public Class DialogNewLabel
                     If thisLabel.LabelName IsNot Nothing Then
                         If thisLabel.LabelName <> String.Empty Then
 
-                            Dim DialogResult As System.Windows.Forms.DialogResult = MessageBox.Show( _
+                            MessageBox.Show( _
                            My.Resources.DialogNewLabelMsgBox0, My.Resources.DialogNewLabelMsgBox1, _
                            MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -169,7 +167,7 @@ Public Class DialogNewLabel
                     ' Index 0 sizes the whole form panel. Index 1 sizes both the text box and the
                     ' picture box drawn over it.
                     Using g As Graphics = Me.CreateGraphics
-                        rectArr = ReportGridHelper.ComputePrintAreas(g, thisForm, _dotCal)
+                        rectArr = ReportGridHelper.ComputePrintAreas(g, thisForm, _calVal)
                     End Using
 
                     With My.Forms.frmCalrelinMain.LabelFormPanel
@@ -233,7 +231,7 @@ Public Class DialogNewLabel
                 Catch NullRefE As NullReferenceException
 
                     rectArr = Nothing
-                    Dim DialogResult As System.Windows.Forms.DialogResult = MessageBox.Show( _
+                    MessageBox.Show( _
                        My.Resources.DialogNewLabelMsgBox2, vbCrLf, _
                        MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
@@ -267,11 +265,11 @@ Public Class DialogNewLabel
 
         _LabelIsNew = True
         If RadioButton6LPI.Checked Then
-            ' Line spacing grows by twice _dotCal. With _dotCal = 10, 6 LPI gives 240 + 20 = 260
+            ' Line spacing grows by twice _calVal. With _calVal = 10, 6 LPI gives 240 + 20 = 260
             ' and 8 LPI gives 180 + 20 = 200.
-            _lineSpacing = 240 + (2 * _dotCal)
+            _lineSpacing = 240 + (2 * _calVal)
         Else
-            _lineSpacing = 180 + (2 * _dotCal)
+            _lineSpacing = 180 + (2 * _calVal)
         End If
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -288,9 +286,7 @@ Public Class DialogNewLabel
 
     Private Sub DialogNewLabel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim option_file As New clsUserOptionsFile
-        Dim result As Boolean
-
-        result = option_file.ReadOptionsFile()
+        option_file.ReadOptionsFile()
         Dim defaultform As String = option_file.DefaultForm
 
         ReportGridHelper.FillComboBox(ComboNewForm, 0, defaultform)
@@ -319,10 +315,7 @@ Public Class DialogNewLabel
         End If
 
     End Sub
-    ''' <summary>
-    ''' This handles SelectedValueChanged, despite its name.
-    ''' </summary>
-    Private Sub ComboNewForm_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboNewForm.SelectedValueChanged
+    Private Sub ComboNewForm_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboNewForm.SelectedValueChanged
 
 
         If Trim(ComboNewForm.Text) = String.Empty Or Trim(TextBoxLabelName.Text) = String.Empty Then
@@ -336,7 +329,7 @@ Public Class DialogNewLabel
     ''' <summary>
     ''' This stores the untrimmed text. OK overwrites it with the trimmed name.
     ''' </summary>
-    Private Sub ComboNewForm_SelectedInfexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboNewForm.SelectedIndexChanged
+    Private Sub ComboNewForm_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboNewForm.SelectedIndexChanged
 
 
         CurrentForm = ComboNewForm.Text
@@ -367,7 +360,6 @@ Public Class DialogNewLabel
 
                 ' The whole file is read as text and its path is shown in Label4. It is only
                 ' applied to RtfText when OK succeeds.
-                ReadRtf = My.Computer.FileSystem.ReadAllText(.FileName)
                 ReadRtf = My.Computer.FileSystem.ReadAllText(.FileName)
                 Label4.Text = .FileName
                 Label4.Visible = True

@@ -4,7 +4,7 @@ Public Class frmLabelSelector
     Inherits System.Windows.Forms.Form
     Dim CalledByRoutine As String = String.Empty
     Dim ContentsChanged As Boolean
-    Dim ReloadComboBox As Boolean
+    Dim CopyPending As Boolean
     Public Property RtfText() As String
         Get
             Return mvarrtftext
@@ -202,7 +202,7 @@ Public Class frmLabelSelector
         ' when it sets both to 0.
         PanelPreview.Controls.Add(PreviewPB)
         PreviewPB.Controls.Add(PreviewRTB)
-        Dim OK As Boolean = UserValues.ReadOptionsFile()
+        UserValues.ReadOptionsFile()
         ' Starting with the cancel tag means only ButtonOK_Click makes FormClosing save.
         Me.Tag = FF109
     End Sub
@@ -278,8 +278,7 @@ Public Class frmLabelSelector
                 BackgroundTB.Text = Background
                 ' The form's own BackgroundImageLayout defaults to Tile in Windows Forms, so
                 ' BITileRB is checked unless the caller changed it.
-                Dim x As ImageLayout = Me.BackgroundImageLayout
-                If x = ImageLayout.Tile Then
+                If Me.BackgroundImageLayout = ImageLayout.Tile Then
                     Me.BITileRB.Checked = True
                 Else
                     Me.BIStretchRB.Checked = True
@@ -315,29 +314,28 @@ Public Class frmLabelSelector
 
 
     Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripButton.Click, SaveToolStripMenuItem.Click
-        Dim Tag As String = FF105
+        Dim itemTag As String = FF105
         Try
             ' Both controls wired to this handler are ToolStripItems, so this cast throws and the
             ' Tag is read in the Catch.
-            Tag = CType(sender, MenuItem).Tag
+            itemTag = CType(sender, MenuItem).Tag
         Catch ex As InvalidCastException
-            Tag = CType(sender, ToolStripItem).Tag
+            itemTag = CType(sender, ToolStripItem).Tag
         End Try
-        If Tag = FF108 Then
+        If itemTag = FF108 Then
             If LabelFormName.Text = String.Empty Or LabelFormName.Text = FF103 Then
-                Dim ResponseMSG As DialogResult
-                ResponseMSG = MessageBox.Show(FF110, FF087, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(FF110, FF087, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
             ' No copy is pending, so the label is saved in place under its current name.
-            If Not ReloadComboBox Then
-                Dim OK As Boolean = ResaveLabel()
+            If Not CopyPending Then
+                ResaveLabel()
                 Exit Sub
             End If
             ' A copy started by CopyToolStripButton_Click is saved under the new name, and the
             ' list is refilled.
             Call SaveAndReloadCombo()
-            ReloadComboBox = False
+            CopyPending = False
         End If
     End Sub
 
@@ -347,14 +345,14 @@ Public Class frmLabelSelector
     ''' </summary>
     Private Sub SaveAndReloadCombo()
         If Not LabelInList() Then
-            Dim OK As Boolean = ResaveLabel()
+            ResaveLabel()
         End If
         ComboBox1.Items.Clear()
         ReportGridHelper.FillComboBox(ComboBox1, 1, CurrentLabel)
         TextBoxNewLabel.Text = String.Empty
         TextBoxNewLabel.Visible = False
         ComboBox1.Visible = True
-        ReloadComboBox = False
+        CopyPending = False
         ContentsChanged = False
     End Sub
 
@@ -377,7 +375,7 @@ Public Class frmLabelSelector
     ''' UpdateLabel or SaveNewLabel return.
     ''' </summary>
     Private Function ResaveLabel() As Boolean
-        Dim LLName As String
+        Dim saveName As String
         Dim Lbl As New clsCareLabel
         Lbl.LabelDescr = TextBoxDescription.Text
         Lbl.RTF_Text = RtfText
@@ -403,17 +401,17 @@ Public Class frmLabelSelector
         End If
         Lbl.FFLineSpacing = FFLineSpacing
         If ComboBox1.Visible = True Then
-            LLName = Trim(CurrentLabel)
+            saveName = Trim(CurrentLabel)
         Else
-            LLName = Trim(TextBoxNewLabel.Text)
+            saveName = Trim(TextBoxNewLabel.Text)
         End If
-        ' The branch is chosen by TextBoxNewLabel.Text, not by LLName.
+        ' The branch is chosen by TextBoxNewLabel.Text, not by saveName.
         ' ComboBox1_SelectedIndexChanged copies CurrentLabel, the label whose fields are shown, into
         ' TextBoxNewLabel so that this check sees that name.
         If LabelInList() Then
-            Dim OK As Boolean = Lbl.UpdateLabel(LLName)
+            Lbl.UpdateLabel(saveName)
         Else
-            Dim OK As Boolean = Lbl.SaveNewLabel(LLName)
+            Lbl.SaveNewLabel(saveName)
         End If
         Lbl = Nothing
         ContentsChanged = False
@@ -440,19 +438,19 @@ Public Class frmLabelSelector
     ''' Loads the selected label into the dialog and the preview. It does nothing in save mode.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        Dim p2 As System.Drawing.Point
+        Dim panelLocation As System.Drawing.Point
         Dim ErrorOccurred(3) As String
         Dim NewFP As New clsCareForm
         Dim LabelDefn As New clsCareLabel
         Dim g As Graphics = Me.CreateGraphics
         If Not SaveLabel Then
-            ReloadComboBox = False
+            CopyPending = False
             If ContentsChanged Then
                 TextBoxNewLabel.Text = CurrentLabel
                 Dim ResponseMSG As MsgBoxResult
                 ResponseMSG = MsgBox(LocalizedResources.ChangesNotSaved, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Changes Not Saved")
-                If ResponseMSG = Windows.Forms.DialogResult.Yes Then
-                    Dim OK As Boolean = ResaveLabel()
+                If ResponseMSG = MsgBoxResult.Yes Then
+                    ResaveLabel()
                 End If
             End If
             TextBoxNewLabel.Text = ComboBox1.Text
@@ -491,9 +489,8 @@ Public Class frmLabelSelector
                 Dim Bounds(2) As Rectangle
 
                 Try
-                    Dim s As String = LabelDefn.ImageProcess
                     ' Only FF097 selects Tile; every other value selects Stretch.
-                    If s = FF097 Then
+                    If LabelDefn.ImageProcess = FF097 Then
                         BITileRB.Checked = True
                     Else
                         BIStretchRB.Checked = True
@@ -508,8 +505,7 @@ Public Class frmLabelSelector
                 End Try
                 Try
                     'Get Form printing specification
-                    Dim rcf_found As Boolean
-                    rcf_found = NewFP.ReadForm(LabelFormName.Text)
+                    NewFP.ReadForm(LabelFormName.Text)
                     If String.Compare(NewFP.FlName, String.Empty, False) = 0 Then
                         Dim LabelSB As New System.Text.StringBuilder
                         LabelSB.Append(FF106)
@@ -546,8 +542,8 @@ Public Class frmLabelSelector
                         PreviewRTB.Top = 0
                         ' Centres the panel in GroupBox2. For example, a 288 wide panel in the 413
                         ' wide group box gives 62.5, which is stored as 62.
-                        p2.X = (GroupBox2.Width - PanelPreview.Width) / 2 : p2.Y = PanelPreview.Top
-                        PanelPreview.Location = p2
+                        panelLocation.X = (GroupBox2.Width - PanelPreview.Width) / 2 : panelLocation.Y = PanelPreview.Top
+                        PanelPreview.Location = panelLocation
                         PreviewRTB.Invalidate()
                     End If
 
@@ -592,26 +588,24 @@ Public Class frmLabelSelector
         Dim Lbl As New clsCareLabel
         Dim ResponseMSG As MsgBoxResult
         ResponseMSG = MsgBox(LabelReally, MsgBoxStyle.YesNo + MsgBoxStyle.Question, BlankString)
-        Dim s As String = String.Empty
-        If ResponseMSG = Windows.Forms.DialogResult.Yes Then
-            Dim OK As Boolean
+        If ResponseMSG = MsgBoxResult.Yes Then
             ' The result of DeleteLabel is not checked. The dialog is reset to the FF103 entry
             ' either way.
-            OK = Lbl.DeleteLabel(ComboBox1.Text)
+            Lbl.DeleteLabel(ComboBox1.Text)
             CurrentLabel = FF103
             ReportGridHelper.FillComboBox(ComboBox1, 1, CurrentLabel)
             ComboBox1.Text = CurrentLabel
-            TextBoxDescription.Text = s
-            LabelFormName.Text = s
-            LabelFormHeight.Text = s
-            LabelFormWidth.Text = s
+            TextBoxDescription.Text = String.Empty
+            LabelFormName.Text = String.Empty
+            LabelFormHeight.Text = String.Empty
+            LabelFormWidth.Text = String.Empty
             PanelPreview.Visible = False
             ContentsChanged = False
         End If
     End Sub
 
     Private Sub CopyToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripButton.Click, CopyToolStripMenuItem.Click
-        ' Copy needs a real label selected. It switches to name entry, and ReloadComboBox routes
+        ' Copy needs a real label selected. It switches to name entry, and CopyPending routes
         ' the next save through SaveAndReloadCombo.
         If ComboBox1.Text <> FF103 And ComboBox1.Text <> String.Empty Then
             TextBoxNewLabel.Text = FF101
@@ -619,7 +613,7 @@ Public Class frmLabelSelector
             TextBoxNewLabel.Visible = True
             TextBoxNewLabel.Focus()
             TextBoxNewLabel.SelectAll()
-            ReloadComboBox = True
+            CopyPending = True
         End If
 
     End Sub
@@ -664,11 +658,11 @@ Public Class frmLabelSelector
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim FileStr As New OpenFileDialog
-        FileStr.InitialDirectory = ReportGridHelper.FormName
-        FileStr.Filter = FF042
-        If FileStr.ShowDialog = Windows.Forms.DialogResult.OK Then
-            BackgroundTB.Text = FileStr.FileName
+        Dim openDialog As New OpenFileDialog
+        openDialog.InitialDirectory = ReportGridHelper.FormName
+        openDialog.Filter = FF042
+        If openDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            BackgroundTB.Text = openDialog.FileName
         End If
         ' This runs even when the file dialog was cancelled, reloading the image from whatever
         ' text is in the box. The layout follows ReportGridHelper.PrinterName, which
@@ -684,7 +678,7 @@ Public Class frmLabelSelector
         Catch ex As Exception
             PreviewPB.BackgroundImage = Nothing
         End Try
-        FileStr.Dispose()
+        openDialog.Dispose()
     End Sub
 
     Private Sub BackgroundTB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgroundTB.TextChanged
@@ -705,16 +699,15 @@ Public Class frmLabelSelector
         Dim PrintValues(10) As String
         Dim PrintRtn As New clsPrintingRoutines
         Merge1.Name = TempName
-        Dim Ok As Boolean
         ' Removes any "Preview" merge file left from an earlier run before writing a fresh one.
-        Ok = Merge1.DeleteMergeFile(TempName, ReportGridHelper.SelectedItem)
-        Ok = Merge1.SaveNewMergeFileBase(ReportGridHelper.SelectedItem)
+        Merge1.DeleteMergeFile(TempName, ReportGridHelper.SelectedItem)
+        Merge1.SaveNewMergeFileBase(ReportGridHelper.SelectedItem)
         Merge1.Qty = 1
         ' Ten empty values fill slots 0 to 9. Slot 10 of PrintValues stays Nothing.
         For I As Integer = 0 To 9
             PrintValues(I) = String.Empty
         Next
-        Ok = Merge1.SaveNewMergefileLine(PrintValues, 0, ReportGridHelper.SelectedItem)
+        Merge1.SaveNewMergefileLine(PrintValues, 0, ReportGridHelper.SelectedItem)
         PrintRtn.CurrentLabel = ComboBox1.Text
         PrintRtn.MergeName = "Preview"
 
@@ -745,12 +738,12 @@ Public Class frmLabelSelector
             End If
             ' In save mode this overrides the Cancel set above, so no prompt is shown.
             If ButtonOK.Text = FF104 Then ResponseMSG = MsgBoxResult.Yes
-            If ResponseMSG = Windows.Forms.DialogResult.Yes Then
-                If Not ReloadComboBox Then
-                    Dim OK As Boolean = ResaveLabel()
+            If ResponseMSG = MsgBoxResult.Yes Then
+                If Not CopyPending Then
+                    ResaveLabel()
                 Else
                     Call SaveAndReloadCombo()
-                    ReloadComboBox = False
+                    CopyPending = False
                 End If
                 'Security issue make sure user is going to pass value back
                 If CalledByRoutine <> FF137 Then
@@ -758,8 +751,7 @@ Public Class frmLabelSelector
                     Dim NewFP As New clsCareForm
 
                     Try
-                        Dim Ok As Boolean
-                        Ok = NewFP.ReadForm(LabelFormName.Text)
+                        NewFP.ReadForm(LabelFormName.Text)
                         Bounds = ReportGridHelper.ComputePrintAreas(Me.CreateGraphics, NewFP, mvarcalval)
                         Call ReportGridHelper.LayoutPanels(Bounds, frmCalrelinMain.LabelFormPanel, frmCalrelinMain.LabelContentsRTB, frmCalrelinMain.WriteLabelPB)
                         frmCalrelinMain.LabelContentsRTB.Rtf = RtfText
