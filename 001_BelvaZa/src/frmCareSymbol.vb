@@ -10,13 +10,13 @@ Public Class frmCareSymbol
     ''' </summary>
     Dim mergedImage As Image
     ''' <summary>
-    ''' harvestImage is the checked-size variant of the symbol last selected in the tree.
+    ''' sizedSymbolImage is the checked-size variant of the symbol last selected in the tree.
     ''' </summary>
-    Dim harvestImage As Image
+    Dim sizedSymbolImage As Image
     ''' <summary>
-    ''' tagArray has one slot per symbol that can be appended, five in all.
+    ''' symbolLocations has one slot per symbol that can be appended, five in all.
     ''' </summary>
-    Dim tagArray() As String = {"", "", "", "", ""}
+    Dim symbolLocations() As String = {"", "", "", "", ""}
     Dim mRtfString As String
     Dim mLineSpacing As Integer
 
@@ -73,31 +73,28 @@ Public Class frmCareSymbol
 
     ''' <summary>
     ''' The preview always gets the large variant, which CSPreview stretches to fit. The variant for
-    ''' the checked size goes to harvestImage, and that is what the add handler appends to the
+    ''' the checked size goes to sizedSymbolImage, and that is what the add handler appends to the
     ''' strip.
     ''' </summary>
     Private Function CareImageSize(ByVal iconL As Image, ByVal iconM As Image, _
                                 ByVal iconS As Image) As Image
-        Dim CareIcon As Image
-        CareIcon = iconL
-
         If RadioButtonLg.Checked = True Then
-            harvestImage = iconL
+            sizedSymbolImage = iconL
         ElseIf RadioButtonMed.Checked = True Then
-            harvestImage = iconM
+            sizedSymbolImage = iconM
         Else 'RadioButtonSmall.Checked = True Then
-            harvestImage = iconS
+            sizedSymbolImage = iconS
         End If
 
-        Return CareIcon
+        Return iconL
     End Function
 
     Private Sub CSTree_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles CSTree.AfterSelect
         ' Category nodes carry no Tag and Natural Drying has an empty one. VB compares Nothing as
-        ' an empty string, so selecting either leaves the preview and harvestImage as they were.
+        ' an empty string, so selecting either leaves the preview and sizedSymbolImage as they were.
         If CSTree.SelectedNode.Tag <> String.Empty Then
             ' The preview is cleared first, so a Tag with no matching Case leaves it blank.
-            ' harvestImage is only set inside a matched Case, so it still holds the last matched
+            ' sizedSymbolImage is only set inside a matched Case, so it still holds the last matched
             ' symbol.
             CSPreview.Image = Nothing
 
@@ -431,7 +428,7 @@ Public Class frmCareSymbol
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         'copy the selected symbol to PictureBoxCSHorz
         Dim gMgr As New clsGraphicsManipulation
         Dim cnt As Int16
@@ -444,10 +441,10 @@ Public Class frmCareSymbol
         RadioButtonLg.Enabled = False
         RadioButtonMed.Enabled = False
         RadioButtonSmall.Enabled = False
-        ' The limit of five matches the five slots in tagArray. PictureCount indexes that array,
+        ' The limit of five matches the five slots in symbolLocations. PictureCount indexes that array,
         ' so it must stay below 5 when used.
         If PictureCount < 5 Then
-            tagArray(PictureCount) = CSPreview.ImageLocation
+            symbolLocations(PictureCount) = CSPreview.ImageLocation
             PictureCount += 1
             cnt = 0
 
@@ -455,11 +452,11 @@ Public Class frmCareSymbol
             ' of the current strip, and the result replaces mergedImage.
             If mergedImage IsNot Nothing Then
                 tmpImage = CType(mergedImage.Clone, Image)
-                mergedImage = gMgr.MergeImages(tmpImage, harvestImage, cnt)
+                mergedImage = gMgr.MergeImages(tmpImage, sizedSymbolImage, cnt)
             Else
-                ' If nothing is selected, harvestImage is Nothing, so the strip stays empty and
+                ' If nothing is selected, sizedSymbolImage is Nothing, so the strip stays empty and
                 ' nothing is drawn below.
-                mergedImage = harvestImage
+                mergedImage = sizedSymbolImage
             End If
 
             If mergedImage IsNot Nothing Then
@@ -489,22 +486,21 @@ Public Class frmCareSymbol
             End If  'merged image not nothing
         Else
             ' A sixth add is refused and the strip and its count are kept unchanged.
-            Dim dlgRslt As DialogResult
-            dlgRslt = MessageBox.Show("You can combine at most five care symbols.",
+            MessageBox.Show("You can combine at most five care symbols.",
                 "Care Symbols", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If 'PictureCount
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this runs on every size change and on Button4.Click. CheckedChanged fires
-    ''' for both the old and the new radio button, but clearing twice gives the same empty strip.
+    ''' This also runs on every size change. CheckedChanged fires for both the old and the new radio
+    ''' button, but clearing twice gives the same empty strip.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonLg.CheckedChanged, RadioButtonMed.CheckedChanged, RadioButtonSmall.CheckedChanged, Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonLg.CheckedChanged, RadioButtonMed.CheckedChanged, RadioButtonSmall.CheckedChanged, Button4.Click
         'reset preview graphics
         CSPreview.Image = Nothing
         ' Cleared so a symbol must be chosen again from the tree before it can be appended at the
         ' new size.
-        harvestImage = Nothing
+        sizedSymbolImage = Nothing
         ' The on-screen strip goes back to the blank image together with the merged image, so the
         ' display and the count of zero agree.
         PictureBoxCSHorz.Image = LocalizedResources.BlankImage
@@ -516,10 +512,9 @@ Public Class frmCareSymbol
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles Button1.Click. It scales the strip for the label editor,
-    ''' builds the RTF, and closes the form.
+    ''' Scales the strip for the label editor, builds the RTF, and closes the form.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim imgScale As Single
         Dim gMgr As New clsGraphicsManipulation
         Dim tmpbmp As Bitmap

@@ -7,10 +7,10 @@ Public Class frmPicturePanel
     Private FormatString As String = "General Number"
 
     Private PicFileName As String
-    Private HorizPictureDirectory As String
+    Private PictureFolder As String
     Private MultiplierWidth As Double
     Private MultiplierHeight As Double
-    Private CurrentUnits As Double
+    Private UnitsPerInch As Double
 
     Private myUserOptionsFile As New clsUserOptionsFile
 
@@ -22,14 +22,14 @@ Public Class frmPicturePanel
         AddHandler Microsoft.Win32.SystemEvents.UserPreferenceChanged, AddressOf SystemEvents_UserPreferenceChanged
         Me.Font = SystemFonts.IconTitleFont
 
-        ' The return value is not used; Units is read whether or not the file was read.
-        Dim rv As Boolean = myUserOptionsFile.ReadOptionsFile
-        ' CurrentUnits turns inches into the display unit: 0 is inches (1), 1 is centimetres
+        ' Units is read whether or not the file was read.
+        myUserOptionsFile.ReadOptionsFile()
+        ' UnitsPerInch turns inches into the display unit: 0 is inches (1), 1 is centimetres
         ' (2.54), 2 is millimetres (25.4). Any other value leaves it at 0.
         Select Case myUserOptionsFile.Units
-            Case 0 : CurrentUnits = 1
-            Case 1 : CurrentUnits = 2.54
-            Case 2 : CurrentUnits = 25.4
+            Case enumUnits.Inches : UnitsPerInch = 1
+            Case enumUnits.Centimeters : UnitsPerInch = 2.54
+            Case enumUnits.Millimeters : UnitsPerInch = 25.4
         End Select
 
     End Sub
@@ -43,7 +43,7 @@ Public Class frmPicturePanel
     End Sub
     Public WriteOnly Property PictureDirectory() As String
         Set(ByVal value As String)
-            HorizPictureDirectory = value
+            PictureFolder = value
         End Set
     End Property
     Public Function ShowForm() As DialogResult
@@ -56,15 +56,15 @@ Public Class frmPicturePanel
         ' Size is pixels divided by the image's dots per inch, times the unit factor. For example,
         ' 300 px at 96 dpi in centimetres gives 2.54 * 300 / 96 = 7.94. The horizontal resolution
         ' is used for height too.
-        ImageHeight.Text = (CurrentUnits * ImageRawHeight / ReportGridHelper.CurrentPage).ToString("0.00")
-        ImageWidth.Text = (CurrentUnits * ImageRawWidth / ReportGridHelper.CurrentPage).ToString("0.00")
+        ImageHeight.Text = (UnitsPerInch * ImageRawHeight / ReportGridHelper.CurrentPage).ToString("0.00")
+        ImageWidth.Text = (UnitsPerInch * ImageRawWidth / ReportGridHelper.CurrentPage).ToString("0.00")
 
     End Sub
     Private Sub ButtonGetImage_Click(sender As System.Object, e As System.EventArgs) Handles ButtonGetImage.Click
         ' This local dialog hides the designer's OpenFileDialog1 and is disposed at the end of the
         ' handler.
         Dim OpenFileDialog1 As New OpenFileDialog
-        OpenFileDialog1.InitialDirectory = HorizPictureDirectory
+        OpenFileDialog1.InitialDirectory = PictureFolder
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
             Try
@@ -108,13 +108,13 @@ Public Class frmPicturePanel
     Private Function CalculateMultiplier(asWhich As String) As Double
         Try
             Dim myImage As Image = Image.FromFile(PicFileName)
-            Dim Height As Single = myImage.Height
-            Dim Width As Single = myImage.Width
+            Dim imageHeight As Single = myImage.Height
+            Dim imageWidth As Single = myImage.Width
             Select Case asWhich
                 Case "vert"
-                    Return Height / Width
+                    Return imageHeight / imageWidth
                 Case Else
-                    Return Width / Height
+                    Return imageWidth / imageHeight
             End Select
 
         Catch ex As Exception
@@ -190,19 +190,19 @@ Public Class frmPicturePanel
             Dim myimage As Image = System.Drawing.Image.FromFile(PicFileName)
 
             Dim myBitmap As New Bitmap(myimage.Width, myimage.Height)
-            Dim newtg As Graphics
+            Dim bitmapGraphics As Graphics
             Try
                 GPx.gCContext = My.Forms.frmCalrelinMain.LabelContentsRTB.CreateGraphics
-                newtg = System.Drawing.Graphics.FromImage(myBitmap)
-                GPx.gContext = newtg
+                bitmapGraphics = System.Drawing.Graphics.FromImage(myBitmap)
+                GPx.gContext = bitmapGraphics
 
                 If RadioButtonSpecified.Checked Then
                     Try
-                        ' The CurrentUnits divisions cancel, so this is typed size over shown
+                        ' The UnitsPerInch divisions cancel, so this is typed size over shown
                         ' size. For example, 2.50 typed against 5.00 shown gives 0.5. Actual size
                         ' leaves both factors at 1.
-                        ScaledWidth = CSng(CDbl(ImageNewWidth.Text) / CurrentUnits) / CSng(CDbl(ImageWidth.Text) / CurrentUnits)
-                        ScaledHeight = CSng(CDbl(ImageNewHeight.Text) / CurrentUnits) / CSng(CDbl(ImageHeight.Text) / CurrentUnits)
+                        ScaledWidth = CSng(CDbl(ImageNewWidth.Text) / UnitsPerInch) / CSng(CDbl(ImageWidth.Text) / UnitsPerInch)
+                        ScaledHeight = CSng(CDbl(ImageNewHeight.Text) / UnitsPerInch) / CSng(CDbl(ImageHeight.Text) / UnitsPerInch)
                     Catch castex As InvalidCastException
                         Dim res As DialogResult = MessageBox.Show("The new image must be a number" _
                                                               & vbCrLf & vbCrLf & "Sorry for the inconvenience.", _
@@ -219,13 +219,13 @@ Public Class frmPicturePanel
 
                 ' This replaces the current selection in the editor with the picture's RTF.
                 My.Forms.frmCalrelinMain.LabelContentsRTB.SelectedRtf = ResultRTF
-                newtg.Dispose()
+                bitmapGraphics.Dispose()
                 GPx = Nothing
                 newimg.Dispose()
 
             Finally
                 If myBitmap IsNot Nothing Then
-                    DirectCast(myBitmap, IDisposable).Dispose()
+                    myBitmap.Dispose()
                 End If
             End Try
 
