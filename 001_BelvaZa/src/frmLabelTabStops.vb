@@ -25,9 +25,9 @@ Public Class frmLabelTabStops
     ' ************************************************************************************
     Private Sub OKBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKBTN.Click
         ' Set up Variables
-        Dim Effects(8) As Integer                                               ' Char effects
+        Dim TabStops(8) As Integer                                              ' Tab stops
         Dim Values(8) As String                                                 ' Data values
-        Dim Limit As Integer                                                    ' Upper array limit
+        Dim TabCount As Integer                                                 ' Stops read
         Dim index As Integer                                                    ' Array index
 
         Dim sbTabs As New System.Text.StringBuilder()
@@ -47,10 +47,10 @@ Public Class frmLabelTabStops
                     If CDbl(Values(index)) <> 0 Then                            ' Value is not zero
                         ' The value is rounded to an Integer, and a value too large for Integer
                         ' throws, which ends the scan.
-                        Effects(index) = Val(Values(index))                     ' Hold data
+                        TabStops(index) = Val(Values(index))                    ' Hold data
                         ' Entries are stored without gaps because the scan stops at the first
-                        ' blank or zero, so Limit is the count read.
-                        Limit = Limit + 1                                       ' bump limit
+                        ' blank or zero, so TabCount is the count read.
+                        TabCount = TabCount + 1                                 ' count it
                     Else                                                        ' Otherwise
                         Exit For                                                ' End
                     End If
@@ -58,8 +58,7 @@ Public Class frmLabelTabStops
                     ' Only non-blank text is rejected; entries after the first blank or zero are
                     ' never checked.
                     If Values(index) <> String.Empty Then
-                        Dim response As MsgBoxResult                                    ' Yes, No, Cancel
-                        response = MsgBox("Invalid Data Entered.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Data Value Error") ' Warn User
+                        MsgBox("Invalid Data Entered.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Data Value Error") ' Warn User
                         ' Leaving without Close keeps the dialog open so the entry can be
                         ' corrected.
                         Exit Sub
@@ -76,14 +75,14 @@ Public Class frmLabelTabStops
         sbTabs = Nothing
 
         ' With no entries the text box is left untouched.
-        If Limit = 0 Then
+        If TabCount = 0 Then
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Else
-            ReDim Preserve Effects(Limit - 1)
+            ReDim Preserve TabStops(TabCount - 1)
             ' RTB must be set by the caller before OK is clicked with entries. Selecting all
             ' applies the tabs to every paragraph.
             Me.RTB.SelectAll()
-            Me.RTB.SelectionTabs = Effects
+            Me.RTB.SelectionTabs = TabStops
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
         Me.Close()

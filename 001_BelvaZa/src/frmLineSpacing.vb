@@ -57,21 +57,18 @@ Public Class frmLineSpacing
         Dim TempRes As String = _AdjRtf
         Dim ReturnStr As String
         Dim SearchLoc As Integer = 1
-        Dim i, n As Integer
-        Dim sb As New System.Text.StringBuilder
+        Dim i As Integer
         Dim OrigRtfBegin As String = String.Empty
         Dim OrigRtfEnd As String = String.Empty
         Dim NewRtfBegin As String
         ' NumericUpDown1 runs from 0 to 990, so this value is 0 to -990; a setting of 20 writes
         ' "\sa-20".
-        Dim AddSingleSpace As Integer = Convert.ToInt32(NumericUpDown1.Value) * -1
+        Dim SpaceAfter As Integer = Convert.ToInt32(NumericUpDown1.Value) * -1
 
-        SearchLoc = 1
-
-        If AddSingleSpace > 0 Then AddSingleSpace *= -1 'Iff increment (pos) value, convert to -1340 from 1340 (1/15th inch).
+        If SpaceAfter > 0 Then SpaceAfter *= -1 'Iff increment (pos) value, convert to -1340 from 1340 (1/15th inch).
 
         'Begin main While loop 
-        If AddSingleSpace <> 0 Then
+        If SpaceAfter <> 0 Then
             While SearchLoc > 0
 
                 ' IndexOf returns -1 once no match is left, which ends the loop. The search starts
@@ -84,15 +81,13 @@ Public Class frmLineSpacing
                     ' Walks from the "r" of "\par" up to the next space or line break, so the
                     ' new spacing command lands after that run.
                     Do While TempRes.Substring(i, 1) <> " " And Asc(TempRes.Substring(i, 1)) <> 13 And Asc(TempRes.Substring(i, 1)) <> 10
-                        sb.Append(TempRes.Substring(i, 1))
-                        n = n + 1
                         i = i + 1
                     Loop
 
                     'Reconstruct Add Blank Line after file:
                     OrigRtfBegin = TempRes.Substring(0, i)
                     OrigRtfEnd = TempRes.Substring(i)
-                    NewRtfBegin = "\sa" + Format(AddSingleSpace, "#0")
+                    NewRtfBegin = "\sa" + Format(SpaceAfter, "#0")
 
                     OrigRtfBegin += NewRtfBegin
 
