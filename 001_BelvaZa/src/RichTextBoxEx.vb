@@ -15,17 +15,17 @@ Public Class RichTextBoxEx
     End Structure
     <StructLayout(LayoutKind.Sequential)> _
     Private Structure NativeRect
-        Public Right As Integer
         Public Left As Integer
-        Public Bottom As Integer
         Public Top As Integer
+        Public Right As Integer
+        Public Bottom As Integer
     End Structure
     <StructLayout(LayoutKind.Sequential)> _
     Private Structure FormatRangeData
         Public Hdc As IntPtr
         Public HdcTarget As IntPtr
+        Public RenderRect As NativeRect
         Public PageRect As NativeRect
-        Public PrintRect As NativeRect
         Public Range As CharRange
     End Structure
 
@@ -106,9 +106,9 @@ ByVal wParam As Int32, ByVal lParam As IntPtr) As Int32
     End Property
 
     ''' <summary>
-    ''' rcA is the print rectangle and rcB the page rectangle, each indexed top, bottom, left,
-    ''' right as the printing routine fills them; NativeRect's field order turns that into the
-    ''' native left, top, right, bottom. Both need at least four elements. When measureOnly is
+    ''' printableArea is the page's printable area and labelArea the label to render into, each
+    ''' indexed top, bottom, left, right as the printing routine fills them. Both need at least
+    ''' four elements. When measureOnly is
     ''' set, wParam 0 measures without drawing. The result is the first character that did not fit, which the caller passes
     ''' as the next charFrom for the following page.
     ''' </summary>
@@ -116,7 +116,7 @@ ByVal wParam As Int32, ByVal lParam As IntPtr) As Int32
        ByVal measureOnly As Boolean, _
        ByVal e As System.Drawing.Printing.PrintPageEventArgs, _
        ByVal charFrom As Integer, ByVal charTo As Integer, _
-       ByVal rcA() As Integer, ByVal rcB() As Integer _
+       ByVal printableArea() As Integer, ByVal labelArea() As Integer _
        ) As Object
         Dim fr As FormatRangeData
         fr.Range.Min = charFrom
@@ -135,17 +135,17 @@ ByVal wParam As Int32, ByVal lParam As IntPtr) As Int32
         ' Rendering and measuring on the same printer DC keeps line breaks consistent with the
         ' printed output.
         fr.HdcTarget = hdc
-        fr.PageRect.Top = rcB(1)
-        fr.PageRect.Bottom = rcB(3)
-        fr.PageRect.Left = rcB(0)
-        fr.PageRect.Right = rcB(2)
+        fr.RenderRect.Bottom = labelArea(1)
+        fr.RenderRect.Right = labelArea(3)
+        fr.RenderRect.Top = labelArea(0)
+        fr.RenderRect.Left = labelArea(2)
 
 
         '.set page print rect
-        fr.PrintRect.Top = rcA(1)
-        fr.PrintRect.Bottom = rcA(3)
-        fr.PrintRect.Left = rcA(0)
-        fr.PrintRect.Right = rcA(2)
+        fr.PageRect.Bottom = printableArea(1)
+        fr.PageRect.Right = printableArea(3)
+        fr.PageRect.Top = printableArea(0)
+        fr.PageRect.Left = printableArea(2)
 
         Dim lParam As IntPtr
         Dim wParam As Integer
@@ -265,10 +265,10 @@ ByVal wParam As Int32, ByVal lParam As IntPtr) As Int32
         cf.Mask = Convert.ToUInt32(mask)
         cf.Effects = Convert.ToUInt32(effect)
 
-        Dim wpar As IntPtr = Marshal.AllocCoTaskMem(Marshal.SizeOf(cf))
-        Marshal.StructureToPtr(cf, wpar, False)
+        Dim charFormatPtr As IntPtr = Marshal.AllocCoTaskMem(Marshal.SizeOf(cf))
+        Marshal.StructureToPtr(cf, charFormatPtr, False)
 
-        If SendMessage(Handle, EM_SETCHARFORMAT, SCF_SELECTION, wpar) = 0 Then
+        If SendMessage(Handle, EM_SETCHARFORMAT, SCF_SELECTION, charFormatPtr) = 0 Then
             ' SEND failed
             Return True
         Else
