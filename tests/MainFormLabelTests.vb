@@ -71,7 +71,7 @@ Public Class MainFormLabelTests
         NewDataFolder()
         Dim form As frmCalrelinMain = EditedLabel("SHIRT", "text")
         form.Label2.Text = cNoLabel
-        Member(form, "UpdateMenuState", form.Label2, EventArgs.Empty)
+        Member(form, "OpenRecentLabel", form.Label2, EventArgs.Empty)
         Assert.Equal(cNoForm, Member(form, "_currentLabel"))
         Assert.Equal(cNoForm, Member(form, "_currentForm"))
         Assert.False(form.PrintTSB.Enabled)

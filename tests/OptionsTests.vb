@@ -8,7 +8,7 @@ Public Class OptionsTests
 
     ''' <summary>Writes an options file as the program does (new file, then update) holding a calibration and a recent label.</summary>
     Private Shared Sub WriteOptions(root As String)
-        Dim opts As New clsUserOptionsFile With {.CalVal = 5, .VarCount = 4, .Units = 1, .Label1 = "Shirt"}
+        Dim opts As New clsUserOptionsFile With {.CalVal = 5, .VarCount = 4, .Units = 1, .RecentLabel1 = "Shirt"}
         opts.WriteNewOptionsFile()
         opts.UpdateOptionsFile()
     End Sub
@@ -20,7 +20,7 @@ Public Class OptionsTests
         opts.WriteNewOptionsFile()
         opts.ReadOptionsFile()
         ReportGridHelper.MergeFilePath = root
-        opts.CalVal = 5 : opts.VarCount = 4 : opts.Label1 = "Shirt" : opts.FromCut = "C7" : opts.ISelect = 1
+        opts.CalVal = 5 : opts.VarCount = 4 : opts.RecentLabel1 = "Shirt" : opts.FromCut = "C7" : opts.ISelect = 1
         opts.UpdateOptionsFile()
         opts.UpdateSelections()
 
@@ -28,7 +28,7 @@ Public Class OptionsTests
         Assert.True(back.ReadOptionsFile())
         Assert.Equal(root, ReportGridHelper.MergeFilePath)
         Assert.Equal({5, 4, 1}, {back.CalVal, back.VarCount, back.ISelect})
-        Assert.Equal({"Shirt", "C7"}, {back.Label1, back.FromCut})
+        Assert.Equal({"Shirt", "C7"}, {back.RecentLabel1, back.FromCut})
     End Sub
 
     <Fact>
@@ -54,7 +54,7 @@ Public Class OptionsTests
         Assert.True(back.ReadOptionsFile())
         Assert.Equal(typed, ReportGridHelper.MergeFilePath)
         Assert.Equal({7, 12, 2, 5}, {back.VarCount, back.CareMed, CInt(back.Units), CInt(back.CalVal)})
-        Assert.Equal("Shirt", back.Label1)
+        Assert.Equal("Shirt", back.RecentLabel1)
         Assert.EndsWith("<!--user-->", File.ReadAllText(Path.Combine(typed, "Form_Template.xml")))
     End Sub
 
@@ -105,6 +105,6 @@ Public Class OptionsTests
         Dim back As New clsUserOptionsFile
         Assert.True(back.ReadOptionsFile())
         Assert.Equal({-3, 4, 1}, {CInt(back.CalVal), back.VarCount, CInt(back.Units)})
-        Assert.Equal("Shirt", back.Label1)
+        Assert.Equal("Shirt", back.RecentLabel1)
     End Sub
 End Class

@@ -6,67 +6,67 @@ Imports App.Reporting
 Public Class clsUserOptionsFile
     'Properties and procedures to hold and access values stored in Options File
     '  The procedures will write a brand new file as necessary
-    Dim _FName As String
-    Dim _FPt As Single
-    Dim _FSt1 As Short
-    Dim _FSt2 As Short
-    Dim _FSt3 As Short
+    Dim _FontName As String
+    Dim _FontPoints As Single
+    Dim _FontBold As Short
+    Dim _FontItalic As Short
+    Dim _FontUnderline As Short
     Dim _Just As Short
-    Dim _Sys As Short
-    Dim _DF As String
-    Dim _DL As String
-    Dim _FOrL As Integer
-    Dim _Cs As Integer
-    Dim _Cm As Integer
-    Dim _Cl As Integer
-    Dim _VC As Integer
-    Dim _VA As Integer
-    Dim _FC As Integer
-    Dim _PrnName As String
-    Dim _Dot As String
-    Dim _BarPts As Single
-    Dim _BarFnt As String
-    Dim _PrnFnt1 As String
-    Dim _ScrnFnt1 As String
-    Dim _FntRep1 As String
-    Dim _ScrnPts1 As Single
-    Dim _PrnFnt2 As String
-    Dim _FntRep2 As String
-    Dim _ScrnPts2 As Single
-    Dim _PrnFnt3 As String
-    Dim _FntRep3 As String
-    Dim _ScrnPts3 As Single
-    Dim _Calib As Short
-    Dim _IntEnb As Integer
-    Dim _IntAuth As Integer
-    Dim _IntUID As String
-    Dim _IntPW As String
-    Dim _IntSvr As String
-    Dim _IntDB As String
-    Dim _intExt As Integer
-    Dim _intQty As Integer
-    Dim _PrntBy As Integer
-    Dim _FRt As String
-    Dim _ToRt As String
-    Dim _DTy As Integer
-    Dim _FDt As String
-    Dim _ToDt As String
-    Dim _FrmCut As String
+    Dim _Units As Short
+    Dim _DefaultForm As String
+    Dim _DefaultLabel As String
+    Dim _FormOrLabel As Integer
+    Dim _CareSmall As Integer
+    Dim _CareMed As Integer
+    Dim _CareLg As Integer
+    Dim _VarCount As Integer
+    Dim _VarAction As Integer
+    Dim _FormChange As Integer
+    Dim _PrinterName As String
+    Dim _DotMatrix As String
+    Dim _BarcodePoints As Single
+    Dim _BarcodeFont As String
+    Dim _PrinterFont1 As String
+    Dim _ScreenFont1 As String
+    Dim _FontReplacement1 As String
+    Dim _ScreenPoints1 As Single
+    Dim _PrinterFont2 As String
+    Dim _FontReplacement2 As String
+    Dim _ScreenPoints2 As Single
+    Dim _PrinterFont3 As String
+    Dim _FontReplacement3 As String
+    Dim _ScreenPoints3 As Single
+    Dim _CalVal As Short
+    Dim _IntfEnabled As Integer
+    Dim _IntfAuth As Integer
+    Dim _IntfUid As String
+    Dim _IntfPass As String
+    Dim _IntfServer As String
+    Dim _IntfDB As String
+    Dim _IntfExtra As Integer
+    Dim _IntfQty As Integer
+    Dim _PrintBy As Integer
+    Dim _FromRout As String
+    Dim _ToRout As String
+    Dim _DateType As Integer
+    Dim _FromDate As String
+    Dim _ToDate As String
+    Dim _FromCut As String
     Dim _ToCut As String
-    Dim _FrmSub As String
+    Dim _FromSub As String
     Dim _ToSub As String
-    Dim _FrmSty As String
-    Dim _ToSty As String
-    Dim _Excld As Integer
-    Dim _ISel As Integer
-    Dim _lbl1 As String
-    Dim _lbl2 As String
-    Dim _lbl3 As String
+    Dim _FromStyle As String
+    Dim _ToStyle As String
+    Dim _OptExclude As Integer
+    Dim _ISelect As Integer
+    Dim _RecentLabel1 As String
+    Dim _RecentLabel2 As String
+    Dim _RecentLabel3 As String
 
     Public Sub New()
         FontName = "" : FontPoints = 0 : FontBold = 0 : FontItalic = 0 : FontUnderline = 0 : Just = 0 : Units = 0 : DefaultForm = "" : DefaultLabel = ""
         PrinterName = "" : BarcodePoints = 0 : BarcodeFont = "" : PrinterFont1 = "" : ScreenFont1 = "" : ScreenPoints1 = 0 : PrinterFont2 = "" : ScreenPoints2 = 0 : PrinterFont3 = "" : ScreenPoints3 = 0 : CalVal = 0
-        Label1 = "No Recent Files" : Label2 = "No Recent Files" : Label3 = "No Recent Files"
+        RecentLabel1 = "No Recent Files" : RecentLabel2 = "No Recent Files" : RecentLabel3 = "No Recent Files"
     End Sub
     Public Function WriteNewOptionsFile() As Boolean
         Dim doc As XDocument = New XDocument(New XDeclaration("1.0", "", Nothing))
@@ -78,7 +78,7 @@ Public Class clsUserOptionsFile
             My.Computer.FileSystem.CreateDirectory(CStr(ReportGridHelper.SelectedItem))
             My.Computer.FileSystem.WriteAllText(ReportGridHelper.ReportTitle, doc.ToString(), False)
         Catch ex As Exception
-            Dim Msg As MsgBoxResult = MsgBox("Write Failed:", MsgBoxStyle.Critical, "Options File")
+            MsgBox("Write Failed:", MsgBoxStyle.Critical, "Options File")
         End Try
     End Function
     Public Function UpdateOptionsFile() As Boolean
@@ -132,7 +132,7 @@ Public Class clsUserOptionsFile
                 AllRecords.Elements("Interface").Elements("IntAuth").Value = CStr(IntfAuth)
                 If IntfUid Is Nothing Then IntfUid = ""
                 AllRecords.Elements("Interface").Elements("IntUID").Value = IntfUid
-                AllRecords.Elements("Interface").Elements("IntPW").Value = HashBack(IntfPass)
+                AllRecords.Elements("Interface").Elements("IntPW").Value = Encrypt(IntfPass)
                 If IntfServer Is Nothing Then IntfServer = ""
                 AllRecords.Elements("Interface").Elements("IntSvr").Value = IntfServer
                 If IntfDB Is Nothing Then IntfDB = ""
@@ -140,14 +140,14 @@ Public Class clsUserOptionsFile
                 AllRecords.Elements("Interface").Elements("IntExt").Value = CStr(IntfExtra)
                 AllRecords.Elements("Interface").Elements("IntQty").Value = CStr(IntfQty)
                 AllRecords.Elements("Interface").Elements("PrntBy").Value = CStr(PrintBy)
-                AllRecords.Elements("ReportsFile").Elements("RFile1").Value = Label1
-                AllRecords.Elements("ReportsFile").Elements("RFile2").Value = Label2
-                AllRecords.Elements("ReportsFile").Elements("RFile3").Value = Label3
+                AllRecords.Elements("ReportsFile").Elements("RFile1").Value = RecentLabel1
+                AllRecords.Elements("ReportsFile").Elements("RFile2").Value = RecentLabel2
+                AllRecords.Elements("ReportsFile").Elements("RFile3").Value = RecentLabel3
                 doc.Save(ReportGridHelper.ReportTitle)
                 doc = Nothing
             End If
         Catch ex As InvalidCastException
-            Dim Msg As MsgBoxResult = MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
+            MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
             Exit Try
         Catch ex As FileNotFoundException
         End Try
@@ -182,7 +182,7 @@ Public Class clsUserOptionsFile
             doc.Save(ReportGridHelper.ReportTitle)
             doc = Nothing
         Catch ex As InvalidCastException
-            Dim Msg As MsgBoxResult = MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
+            MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
             Exit Try
         Catch ex As FileNotFoundException
         End Try
@@ -199,33 +199,32 @@ Public Class clsUserOptionsFile
                 Return False
             End If
             For Each rc As XElement In AllRecords
-                AllRecords.Elements("RFile1").Value = Label1
+                AllRecords.Elements("RFile1").Value = RecentLabel1
                 If AllRecords.Elements("RFile1").Value Is Nothing Then
                     rc.Add(el)
-                    AllRecords.Elements("RFile1").Value = Label1
+                    AllRecords.Elements("RFile1").Value = RecentLabel1
                 End If
-                AllRecords.Elements("RFile2").Value = Label2
+                AllRecords.Elements("RFile2").Value = RecentLabel2
                 If AllRecords.Elements("RFile2").Value Is Nothing Then
                     rc.Add(el2)
-                    AllRecords.Elements("RFile2").Value = Label2
+                    AllRecords.Elements("RFile2").Value = RecentLabel2
                 End If
-                AllRecords.Elements("RFile3").Value = Label3
+                AllRecords.Elements("RFile3").Value = RecentLabel3
                 If AllRecords.Elements("RFile3").Value Is Nothing Then
                     rc.Add(el3)
-                    AllRecords.Elements("RFile3").Value = Label3
+                    AllRecords.Elements("RFile3").Value = RecentLabel3
                 End If
             Next
             doc.Save(ReportGridHelper.ReportTitle)
             doc = Nothing
         Catch ex As InvalidCastException
-            Dim Msg As MsgBoxResult = MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
+            MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
             Exit Try
         Catch ex As FileNotFoundException
         End Try
         Return True
     End Function
     Public Function ReadOptionsFile() As Boolean
-        Dim RegEx As New StringBuilder
         Try
             Dim AllRecords = From rc In XDocument.Load(ReportGridHelper.ReportTitle).Elements("Options") Select rc
 
@@ -283,9 +282,9 @@ Public Class clsUserOptionsFile
             ToStyle = AllRecords.Elements("Report").Elements("ToStyle").Value
             OptExclude = CInt(AllRecords.Elements("Report").Elements("OptionalFields").Value)
             ISelect = CInt(AllRecords.Elements("Report").Elements("IsSelect").Value)
-            Label1 = AllRecords.Elements("ReportsFile").Elements("RFile1").Value
-            Label2 = AllRecords.Elements("ReportsFile").Elements("RFile2").Value
-            Label3 = AllRecords.Elements("ReportsFile").Elements("RFile3").Value
+            RecentLabel1 = AllRecords.Elements("ReportsFile").Elements("RFile1").Value
+            RecentLabel2 = AllRecords.Elements("ReportsFile").Elements("RFile2").Value
+            RecentLabel3 = AllRecords.Elements("ReportsFile").Elements("RFile3").Value
             Try
                 IntfQty = CInt(AllRecords.Elements("Interface").Elements("IntQty").Value)
             Catch ex As InvalidCastException
@@ -299,16 +298,16 @@ Public Class clsUserOptionsFile
         Catch ex As FileNotFoundException
         End Try
     End Function
-    Private Shared Function HashBack(ByVal valuetoHash As String) As String
+    Private Shared Function Encrypt(ByVal valueToEncrypt As String) As String
         Try
-            Dim byte_valuetoHash As Byte() = Encoding.UTF8.GetBytes(valuetoHash)
+            Dim byte_valueToEncrypt As Byte() = Encoding.UTF8.GetBytes(valueToEncrypt)
             Dim byte_HashVal As Byte() = Encoding.UTF8.GetBytes(CrpHashValue("ENCRYPTION_PASSPHRASE"))
             Dim byte_iniVector As Byte() = {50, 199, 10, 159, 132, 55, 236, 189, 51, 243, 244, 91, 17, 136, 39, 230}
             Using rija As New RijndaelManaged()
                 Using MStream As New MemoryStream()
                     Dim ICT As ICryptoTransform = rija.CreateEncryptor(byte_HashVal, byte_iniVector)
-                    Dim cstream As New CryptoStream(DirectCast(MStream, Stream), ICT, CryptoStreamMode.Write)
-                    cstream.Write(byte_valuetoHash, 0, byte_valuetoHash.Length)
+                    Dim cstream As New CryptoStream(MStream, ICT, CryptoStreamMode.Write)
+                    cstream.Write(byte_valueToEncrypt, 0, byte_valueToEncrypt.Length)
                     cstream.FlushFinalBlock()
                     Dim returnVal As String = Convert.ToBase64String(MStream.ToArray())
                     MStream.Close()
@@ -330,7 +329,7 @@ Public Class clsUserOptionsFile
             Using rija As New RijndaelManaged()
                 Using MStream As New MemoryStream(byte_valuetoDecrypt)
                     Dim ICT As ICryptoTransform = rija.CreateDecryptor(byte_HashVal, byte_iniVector)
-                    Dim cstream As New CryptoStream(DirectCast(MStream, Stream), ICT, CryptoStreamMode.Read)
+                    Dim cstream As New CryptoStream(MStream, ICT, CryptoStreamMode.Read)
                     cstream.Read(byte_decval, 0, byte_decval.Length)
                     MStream.Close()
                     cstream.Close()
@@ -354,42 +353,42 @@ Public Class clsUserOptionsFile
 #Region "Options File Properties"
     Public Property FontName() As String
         Get
-            Return _FName
+            Return _FontName
         End Get
         Set(ByVal value As String)
-            _FName = value
+            _FontName = value
         End Set
     End Property
     Public Property FontPoints() As Single
         Get
-            Return _FPt
+            Return _FontPoints
         End Get
         Set(ByVal value As Single)
-            _FPt = value
+            _FontPoints = value
         End Set
     End Property
     Public Property FontBold() As Short
         Get
-            Return _FSt1
+            Return _FontBold
         End Get
         Set(ByVal value As Short)
-            _FSt1 = value
+            _FontBold = value
         End Set
     End Property
     Public Property FontItalic() As Short
         Get
-            Return _FSt2
+            Return _FontItalic
         End Get
         Set(ByVal value As Short)
-            _FSt2 = value
+            _FontItalic = value
         End Set
     End Property
     Public Property FontUnderline() As Short
         Get
-            Return _FSt3
+            Return _FontUnderline
         End Get
         Set(ByVal value As Short)
-            _FSt3 = value
+            _FontUnderline = value
         End Set
     End Property
     Public Property Just() As Short
@@ -402,322 +401,322 @@ Public Class clsUserOptionsFile
     End Property
     Public Property Units() As Short
         Get
-            Return _Sys
+            Return _Units
         End Get
         Set(ByVal value As Short)
-            _Sys = value
+            _Units = value
         End Set
     End Property
     Public Property DefaultForm() As String
         Get
-            Return _DF
+            Return _DefaultForm
         End Get
         Set(ByVal value As String)
-            _DF = value
+            _DefaultForm = value
         End Set
     End Property
     Public Property DefaultLabel() As String
         Get
-            Return _DL
+            Return _DefaultLabel
         End Get
         Set(ByVal value As String)
-            _DL = value
+            _DefaultLabel = value
         End Set
     End Property
     Public Property FormOrLabel() As Integer
         Get
-            Return _FOrL
+            Return _FormOrLabel
         End Get
         Set(ByVal value As Integer)
-            _FOrL = value
+            _FormOrLabel = value
         End Set
     End Property
     Public Property CareSmall() As Integer
         Get
-            Return _Cs
+            Return _CareSmall
         End Get
         Set(ByVal value As Integer)
-            _Cs = value
+            _CareSmall = value
         End Set
     End Property
     Public Property CareMed() As Integer
         Get
-            Return _Cm
+            Return _CareMed
         End Get
         Set(ByVal value As Integer)
-            _Cm = value
+            _CareMed = value
         End Set
     End Property
     Public Property CareLg() As Integer
         Get
-            Return _Cl
+            Return _CareLg
         End Get
         Set(ByVal value As Integer)
-            _Cl = value
+            _CareLg = value
         End Set
     End Property
     Public Property VarCount() As Integer
         Get
-            Return _VC
+            Return _VarCount
         End Get
         Set(ByVal value As Integer)
-            _VC = value
+            _VarCount = value
         End Set
     End Property
     Public Property VarAction() As Integer
         Get
-            Return _VA
+            Return _VarAction
         End Get
         Set(ByVal value As Integer)
-            _VA = value
+            _VarAction = value
         End Set
     End Property
     Public Property FormChange() As Integer
         Get
-            Return _FC
+            Return _FormChange
         End Get
         Set(ByVal value As Integer)
-            _FC = value
+            _FormChange = value
         End Set
     End Property
     Public Property PrinterName() As String
         Get
-            Return _PrnName
+            Return _PrinterName
         End Get
         Set(ByVal value As String)
-            _PrnName = value
+            _PrinterName = value
         End Set
     End Property
     Public Property DotMatrix() As String
         Get
-            Return _Dot
+            Return _DotMatrix
         End Get
         Set(ByVal value As String)
-            _Dot = value
+            _DotMatrix = value
         End Set
     End Property
     Public Property BarcodePoints() As Single
         Get
-            Return _BarPts
+            Return _BarcodePoints
         End Get
         Set(ByVal value As Single)
-            _BarPts = value
+            _BarcodePoints = value
         End Set
     End Property
     Public Property BarcodeFont() As String
         Get
-            Return _BarFnt
+            Return _BarcodeFont
         End Get
         Set(ByVal value As String)
-            _BarFnt = value
+            _BarcodeFont = value
         End Set
     End Property
     Public Property PrinterFont1() As String
         Get
-            Return _PrnFnt1
+            Return _PrinterFont1
         End Get
         Set(ByVal value As String)
-            _PrnFnt1 = value
+            _PrinterFont1 = value
         End Set
     End Property
     Public Property ScreenFont1() As String
         Get
-            Return _ScrnFnt1
+            Return _ScreenFont1
         End Get
         Set(ByVal value As String)
-            _ScrnFnt1 = value
+            _ScreenFont1 = value
         End Set
     End Property
     Public Property FontReplacement1() As String
         Get
-            Return _FntRep1
+            Return _FontReplacement1
         End Get
         Set(ByVal value As String)
-            _FntRep1 = value
+            _FontReplacement1 = value
         End Set
     End Property
     Public Property ScreenPoints1() As Single
         Get
-            Return _ScrnPts1
+            Return _ScreenPoints1
         End Get
         Set(ByVal value As Single)
-            _ScrnPts1 = value
+            _ScreenPoints1 = value
         End Set
     End Property
     Public Property PrinterFont2() As String
         Get
-            Return _PrnFnt2
+            Return _PrinterFont2
         End Get
         Set(ByVal value As String)
-            _PrnFnt2 = value
+            _PrinterFont2 = value
         End Set
     End Property
     Public Property FontReplacement2() As String
         Get
-            Return _FntRep2
+            Return _FontReplacement2
         End Get
         Set(ByVal value As String)
-            _FntRep2 = value
+            _FontReplacement2 = value
         End Set
     End Property
     Public Property ScreenPoints2() As Single
         Get
-            Return _ScrnPts2
+            Return _ScreenPoints2
         End Get
         Set(ByVal value As Single)
-            _ScrnPts2 = value
+            _ScreenPoints2 = value
         End Set
     End Property
     Public Property PrinterFont3() As String
         Get
-            Return _PrnFnt3
+            Return _PrinterFont3
         End Get
         Set(ByVal value As String)
-            _PrnFnt3 = value
+            _PrinterFont3 = value
         End Set
     End Property
     Public Property FontReplacement3() As String
         Get
-            Return _FntRep3
+            Return _FontReplacement3
         End Get
         Set(ByVal value As String)
-            _FntRep3 = value
+            _FontReplacement3 = value
         End Set
     End Property
     Public Property ScreenPoints3() As Single
         Get
-            Return _ScrnPts3
+            Return _ScreenPoints3
         End Get
         Set(ByVal value As Single)
-            _ScrnPts3 = value
+            _ScreenPoints3 = value
         End Set
     End Property
     Public Property CalVal() As Short
         Get
-            Return _Calib
+            Return _CalVal
         End Get
         Set(ByVal value As Short)
-            _Calib = value
+            _CalVal = value
         End Set
     End Property
     Public Property IntfEnabled() As Integer
         Get
-            Return _IntEnb
+            Return _IntfEnabled
         End Get
         Set(ByVal value As Integer)
-            _IntEnb = value
+            _IntfEnabled = value
         End Set
     End Property
     Public Property IntfAuth() As Integer
         Get
-            Return _IntAuth
+            Return _IntfAuth
         End Get
         Set(ByVal value As Integer)
-            _IntAuth = value
+            _IntfAuth = value
         End Set
     End Property
     Public Property IntfUid() As String
         Get
-            Return _IntUID
+            Return _IntfUid
         End Get
         Set(ByVal value As String)
-            _IntUID = value
+            _IntfUid = value
         End Set
     End Property
     Public Property IntfPass() As String
         Get
-            Return _IntPW
+            Return _IntfPass
         End Get
         Set(ByVal value As String)
-            _IntPW = value
+            _IntfPass = value
         End Set
     End Property
     Public Property IntfServer() As String
         Get
-            Return _IntSvr
+            Return _IntfServer
         End Get
         Set(ByVal value As String)
-            _IntSvr = value
+            _IntfServer = value
         End Set
     End Property
     Public Property IntfDB() As String
         Get
-            Return _IntDB
+            Return _IntfDB
         End Get
         Set(ByVal value As String)
-            _IntDB = value
+            _IntfDB = value
         End Set
     End Property
     Public Property IntfExtra() As Integer
         Get
-            Return _intExt
+            Return _IntfExtra
         End Get
         Set(ByVal value As Integer)
-            _intExt = value
+            _IntfExtra = value
         End Set
     End Property
     Public Property IntfQty() As Integer
         Get
-            Return _intQty
+            Return _IntfQty
         End Get
         Set(ByVal value As Integer)
-            _intQty = value
+            _IntfQty = value
         End Set
     End Property
     Public Property PrintBy() As Integer
         Get
-            Return _PrntBy
+            Return _PrintBy
         End Get
         Set(ByVal value As Integer)
-            _PrntBy = value
+            _PrintBy = value
         End Set
     End Property
     Public Property FromRout() As String
         Get
-            Return _FRt
+            Return _FromRout
         End Get
         Set(ByVal value As String)
-            _FRt = value
+            _FromRout = value
         End Set
     End Property
     Public Property ToRout() As String
         Get
-            Return _ToRt
+            Return _ToRout
         End Get
         Set(ByVal value As String)
-            _ToRt = value
+            _ToRout = value
         End Set
     End Property
     Public Property DateType() As Integer
         Get
-            Return _DTy
+            Return _DateType
         End Get
         Set(ByVal value As Integer)
-            _DTy = value
+            _DateType = value
         End Set
     End Property
     Public Property FromDate() As String
         Get
-            Return _FDt
+            Return _FromDate
         End Get
         Set(ByVal value As String)
-            _FDt = value
+            _FromDate = value
         End Set
     End Property
     Public Property ToDate() As String
         Get
-            Return _ToDt
+            Return _ToDate
         End Get
         Set(ByVal value As String)
-            _ToDt = value
+            _ToDate = value
         End Set
     End Property
     Public Property FromCut() As String
         Get
-            Return _FrmCut
+            Return _FromCut
         End Get
         Set(ByVal value As String)
-            _FrmCut = value
+            _FromCut = value
         End Set
     End Property
     Public Property ToCut() As String
@@ -730,10 +729,10 @@ Public Class clsUserOptionsFile
     End Property
     Public Property FromSub() As String
         Get
-            Return _FrmSub
+            Return _FromSub
         End Get
         Set(ByVal value As String)
-            _FrmSub = value
+            _FromSub = value
         End Set
     End Property
     Public Property ToSub() As String
@@ -746,58 +745,58 @@ Public Class clsUserOptionsFile
     End Property
     Public Property FromStyle() As String
         Get
-            Return _FrmSty
+            Return _FromStyle
         End Get
         Set(ByVal value As String)
-            _FrmSty = value
+            _FromStyle = value
         End Set
     End Property
     Public Property ToStyle() As String
         Get
-            Return _ToSty
+            Return _ToStyle
         End Get
         Set(ByVal value As String)
-            _ToSty = value
+            _ToStyle = value
         End Set
     End Property
     Public Property OptExclude() As Integer
         Get
-            Return _Excld
+            Return _OptExclude
         End Get
         Set(ByVal value As Integer)
-            _Excld = value
+            _OptExclude = value
         End Set
     End Property
     Public Property ISelect() As Integer
         Get
-            Return _ISel
+            Return _ISelect
         End Get
         Set(ByVal value As Integer)
-            _ISel = value
+            _ISelect = value
         End Set
     End Property
-    Public Property Label1() As String
+    Public Property RecentLabel1() As String
         Get
-            Return _lbl1
+            Return _RecentLabel1
         End Get
         Set(ByVal value As String)
-            _lbl1 = value
+            _RecentLabel1 = value
         End Set
     End Property
-    Public Property Label2() As String
+    Public Property RecentLabel2() As String
         Get
-            Return _lbl2
+            Return _RecentLabel2
         End Get
         Set(ByVal value As String)
-            _lbl2 = value
+            _RecentLabel2 = value
         End Set
     End Property
-    Public Property Label3() As String
+    Public Property RecentLabel3() As String
         Get
-            Return _lbl3
+            Return _RecentLabel3
         End Get
         Set(ByVal value As String)
-            _lbl3 = value
+            _RecentLabel3 = value
         End Set
     End Property
 #End Region

@@ -23,47 +23,47 @@ Partial Public Class frmCalrelinMain
         If Trim(recentfile) <> String.Empty Then
             locked = rfile.ReadOptionsFile
             changed = True
-            If rfile.Label1 = "<EMPTY LIST>" Then
-                rfile.Label1 = recentfile
+            If rfile.RecentLabel1 = "<EMPTY LIST>" Then
+                rfile.RecentLabel1 = recentfile
                 changed = False
-            ElseIf recentfile = rfile.Label1 Then
+            ElseIf recentfile = rfile.RecentLabel1 Then
                 Exit Sub
             End If
             If changed Then
-                If rfile.Label2 = "<EMPTY LIST>" Then
-                    templ = rfile.Label1
-                    rfile.Label1 = recentfile
-                    rfile.Label2 = templ
+                If rfile.RecentLabel2 = "<EMPTY LIST>" Then
+                    templ = rfile.RecentLabel1
+                    rfile.RecentLabel1 = recentfile
+                    rfile.RecentLabel2 = templ
                     changed = False
-                ElseIf recentfile = rfile.Label2 Then
-                    templ = rfile.Label1
-                    rfile.Label1 = recentfile
-                    rfile.Label2 = templ
+                ElseIf recentfile = rfile.RecentLabel2 Then
+                    templ = rfile.RecentLabel1
+                    rfile.RecentLabel1 = recentfile
+                    rfile.RecentLabel2 = templ
                     changed = False
                 End If
             End If
             If changed Then
-                rfile.Label3 = rfile.Label2
-                rfile.Label2 = rfile.Label1
-                rfile.Label1 = recentfile
+                rfile.RecentLabel3 = rfile.RecentLabel2
+                rfile.RecentLabel2 = rfile.RecentLabel1
+                rfile.RecentLabel1 = recentfile
             End If
 
             With FileToolStripMenuItem
                 idx = .DropDownItems.IndexOf(Recent)
                 With CType(.DropDownItems(idx), System.Windows.Forms.ToolStripMenuItem)
                     idx = .DropDownItems.IndexOf(Label1)
-                    .DropDownItems(idx).Text = rfile.Label1
+                    .DropDownItems(idx).Text = rfile.RecentLabel1
                     idx = .DropDownItems.IndexOf(Label2)
-                    If rfile.Label2 Is Nothing Then
-                        rfile.Label2 = "<EMPTY LIST>"
+                    If rfile.RecentLabel2 Is Nothing Then
+                        rfile.RecentLabel2 = "<EMPTY LIST>"
                     Else
-                        .DropDownItems(idx).Text = rfile.Label2
+                        .DropDownItems(idx).Text = rfile.RecentLabel2
                     End If
                     idx = .DropDownItems.IndexOf(Label3)
-                    If rfile.Label3 Is Nothing Then
-                        rfile.Label3 = "<EMPTY LIST>"
+                    If rfile.RecentLabel3 Is Nothing Then
+                        rfile.RecentLabel3 = "<EMPTY LIST>"
                     Else
-                        .DropDownItems(idx).Text = rfile.Label3
+                        .DropDownItems(idx).Text = rfile.RecentLabel3
                     End If
                     locked = rfile.UpdateRecent
                 End With

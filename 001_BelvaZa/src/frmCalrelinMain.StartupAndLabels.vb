@@ -150,22 +150,22 @@ Partial Public Class frmCalrelinMain
         lIndex = lDD.DropDownItems.IndexOf(Label1)
         ' Recent must be in the File menu, and Label1 to Label3 must be in Recent. Otherwise
         ' IndexOf returns -1 and the Item lookup throws. An unset entry shows cNoLabel.
-        If lUserOptions.Label1 Is Nothing Then
+        If lUserOptions.RecentLabel1 Is Nothing Then
             lDD.DropDownItems.Item(lIndex).Text = cNoLabel
         Else
-            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.Label1
+            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.RecentLabel1
         End If
         lIndex = lDD.DropDownItems.IndexOf(Label2)
-        If lUserOptions.Label2 Is Nothing Then
+        If lUserOptions.RecentLabel2 Is Nothing Then
             lDD.DropDownItems.Item(lIndex).Text = cNoLabel
         Else
-            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.Label2
+            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.RecentLabel2
         End If
         lIndex = lDD.DropDownItems.IndexOf(Label3)
-        If lUserOptions.Label3 Is Nothing Then
+        If lUserOptions.RecentLabel3 Is Nothing Then
             lDD.DropDownItems.Item(lIndex).Text = cNoLabel
         Else
-            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.Label3
+            lDD.DropDownItems.Item(lIndex).Text = lUserOptions.RecentLabel3
         End If
 
         lUserOptions = Nothing

@@ -277,7 +277,7 @@ Partial Public Class frmOptionsScreen
              .DefaultForm = _lookupTextOne, _
              .DefaultLabel = _lookupTextTwo, _
              .CalVal = UserFile.CalVal, .BarcodeFont = UserFile.BarcodeFont, .BarcodePoints = UserFile.BarcodePoints, _
-             .Label1 = UserFile.Label1, .Label2 = UserFile.Label2, .Label3 = UserFile.Label3 _
+             .RecentLabel1 = UserFile.RecentLabel1, .RecentLabel2 = UserFile.RecentLabel2, .RecentLabel3 = UserFile.RecentLabel3 _
             }
             If RadioButtonForm.Checked Then
                 updateoptions.FormOrLabel = 0
