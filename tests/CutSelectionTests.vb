@@ -32,11 +32,11 @@ Public Class CutSelectionTests
         opts.WriteNewOptionsFile()
         opts.UpdateOptionsFile()
         ' Issue 8: a new file leaves these numbers empty (CInt("") throws) and UpdateSelections misses two.
-        Dim doc As XDocument = XDocument.Load(ReportGridHelper.ReportTitle)
+        Dim doc As XDocument = XDocument.Load(ReportGridHelper.OptionsFilePath)
         For Each name As String In {"DTy", "OptionalFields", "IsSelect"}
             doc.Root.Element("Report").Element(name).Value = "0"
         Next
-        doc.Save(ReportGridHelper.ReportTitle)
+        doc.Save(ReportGridHelper.OptionsFilePath)
         Dim frm As New frmIntfCut
         frm.Show()
         frm.ExcludeCKB.Checked = False
@@ -55,8 +55,8 @@ Public Class CutSelectionTests
             frm.ToRoutingTB.Text = "9"
             Assert.Equal({"1001 A ST1 120", "1003  ST3 30"}, LoadCuts(frm))
             frm.OKBTN.PerformClick()
-            Assert.Equal({"1001 A ST1 120", "1003  ST3 30", Nothing}, ReportGridHelper.PageLabels.Take(3))
-            Assert.Equal("AB", XDocument.Load(ReportGridHelper.ReportTitle).Root.Element("Report").Element("FromRout").Value)
+            Assert.Equal({"1001 A ST1 120", "1003  ST3 30", Nothing}, ReportGridHelper.SelectedCuts.Take(3))
+            Assert.Equal("AB", XDocument.Load(ReportGridHelper.OptionsFilePath).Root.Element("Report").Element("FromRout").Value)
         End Using
     End Sub
 

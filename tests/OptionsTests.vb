@@ -19,14 +19,14 @@ Public Class OptionsTests
         Dim opts As New clsUserOptionsFile
         opts.WriteNewOptionsFile()
         opts.ReadOptionsFile()
-        ReportGridHelper.MergeFilePath = root
+        ReportGridHelper.LabelsFormsPath = root
         opts.CalVal = 5 : opts.VarCount = 4 : opts.RecentLabel1 = "Shirt" : opts.FromCut = "C7" : opts.ISelect = 1
         opts.UpdateOptionsFile()
         opts.UpdateSelections()
 
         Dim back As New clsUserOptionsFile
         Assert.True(back.ReadOptionsFile())
-        Assert.Equal(root, ReportGridHelper.MergeFilePath)
+        Assert.Equal(root, ReportGridHelper.LabelsFormsPath)
         Assert.Equal({5, 4, 1}, {back.CalVal, back.VarCount, back.ISelect})
         Assert.Equal({"Shirt", "C7"}, {back.RecentLabel1, back.FromCut})
     End Sub
@@ -52,7 +52,7 @@ Public Class OptionsTests
 
         Dim back As New clsUserOptionsFile
         Assert.True(back.ReadOptionsFile())
-        Assert.Equal(typed, ReportGridHelper.MergeFilePath)
+        Assert.Equal(typed, ReportGridHelper.LabelsFormsPath)
         Assert.Equal({7, 12, 2, 5}, {back.VarCount, back.CareMed, CInt(back.Units), CInt(back.CalVal)})
         Assert.Equal("Shirt", back.RecentLabel1)
         Assert.EndsWith("<!--user-->", File.ReadAllText(Path.Combine(typed, "Form_Template.xml")))

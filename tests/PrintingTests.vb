@@ -8,10 +8,10 @@ Public Class PrintingTests
     ''' <summary>Saves merge set "M" in the data folder; each row is its quantity and then Var0, Var1, ...</summary>
     Private Shared Sub SaveMerge(ParamArray rows As String()())
         Dim merge As New MergeFile With {.Name = "M", .Description = "Test set"}
-        merge.SaveNewMergeFileBase(CStr(ReportGridHelper.SelectedItem))
+        merge.SaveNewMergeFileBase(CStr(ReportGridHelper.DataRootPath))
         For i As Integer = 0 To rows.Length - 1
             merge.Qty = CInt(rows(i)(0))
-            merge.SaveNewMergefileLine(rows(i).Skip(1).Concat(Enumerable.Repeat("", 10)).Take(10).ToArray(), i, CStr(ReportGridHelper.SelectedItem))
+            merge.SaveNewMergefileLine(rows(i).Skip(1).Concat(Enumerable.Repeat("", 10)).Take(10).ToArray(), i, CStr(ReportGridHelper.DataRootPath))
         Next
     End Sub
 

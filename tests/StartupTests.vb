@@ -11,10 +11,10 @@ Public Class StartupTests
         Dim rootPath As MethodInfo = GetType(frmCalrelinMain).GetMethod("GetDataRootPath", BindingFlags.NonPublic Or BindingFlags.Static)
         Dim root As String = CStr(rootPath.Invoke(Nothing, Nothing))
         Directory.CreateDirectory(root)
-        ReportGridHelper.SelectedItem = root
-        ReportGridHelper.ReportTitle = Path.Combine(root, "Options.xml")
-        ReportGridHelper.MergeFilePath = Path.Combine(root, "Labels")
-        Directory.CreateDirectory(ReportGridHelper.MergeFilePath)
+        ReportGridHelper.DataRootPath = root
+        ReportGridHelper.OptionsFilePath = Path.Combine(root, "Options.xml")
+        ReportGridHelper.LabelsFormsPath = Path.Combine(root, "Labels")
+        Directory.CreateDirectory(ReportGridHelper.LabelsFormsPath)
         Dim sheets As New clsCareForm
         sheets.CreateDefaultForms()
         Dim options As New clsUserOptionsFile

@@ -12,9 +12,9 @@ Module TestData
     Function NewDataFolder() As String
         Dim root As String = Path.Combine(Path.GetTempPath(), "belvaza-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(root)
-        ReportGridHelper.SelectedItem = root
-        ReportGridHelper.ReportTitle = Path.Combine(root, "Options.xml")
-        ReportGridHelper.MergeFilePath = root
+        ReportGridHelper.DataRootPath = root
+        ReportGridHelper.OptionsFilePath = Path.Combine(root, "Options.xml")
+        ReportGridHelper.LabelsFormsPath = root
         Dim forms As New clsCareForm
         forms.CreateDefaultForms()
         Return root

@@ -4,7 +4,7 @@ Public Class DialogNewLabel
     ''' <summary>
     ''' The path is combined once, when the dialog is created.
     ''' </summary>
-    Dim SectionFilePath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, My.Resources.SectionDir)
+    Dim SectionFilePath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, My.Resources.SectionDir)
 
     Dim ReadRtf As String
     Dim _CurrentForm As String
@@ -125,10 +125,10 @@ Public Class DialogNewLabel
             Dim optionsFile As New clsUserOptionsFile
             optionsFile.ReadOptionsFile()
 
-            ' Dot-matrix labels need a printer font and status text other than the default.
+            ' Dot-matrix labels need a printer font and screen font other than the default.
             ' Otherwise the user is warned and the dialog stays open without storing anything.
             If optionsFile.PrinterFont1 = String.Empty Or optionsFile.PrinterFont1 = My.Resources.defaultprinterfont Or _
-            ReportGridHelper.StatusText = String.Empty Or ReportGridHelper.StatusText = My.Resources.defaultprinterfont Then
+            ReportGridHelper.ScreenFontName = String.Empty Or ReportGridHelper.ScreenFontName = My.Resources.defaultprinterfont Then
                 MsgBox("Drukarka domyślna nie ustawiona. Dalsza praca może przynieść błędne wyniki!", MsgBoxStyle.Critical, _
                     "Etykiety - Ostrzeżenie!")
                 Exit Sub
@@ -248,16 +248,16 @@ Public Class DialogNewLabel
         End If
 
         If BackgroundCB.Checked = True Then
-            ReportGridHelper.ProfileName = My.Resources.str1
+            ReportGridHelper.PrintBackgroundCode = My.Resources.str1
         Else
-            ReportGridHelper.ProfileName = My.Resources.str0
+            ReportGridHelper.PrintBackgroundCode = My.Resources.str0
         End If
 
-        ' If neither placement button is checked, PrinterName keeps its earlier value.
+        ' If neither placement button is checked, BackgroundLayoutCode keeps its earlier value.
         If BITileRB.Checked = True Then
-            ReportGridHelper.PrinterName = My.Resources.str1
+            ReportGridHelper.BackgroundLayoutCode = My.Resources.str1
         ElseIf BIStretchRB.Checked Then
-            ReportGridHelper.PrinterName = My.Resources.str0
+            ReportGridHelper.BackgroundLayoutCode = My.Resources.str0
         End If
         rectArr = Nothing
 
@@ -371,7 +371,7 @@ Public Class DialogNewLabel
 
     Private Sub BackgroundBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgroundBTN.Click
         Dim OFD As New OpenFileDialog
-        OFD.InitialDirectory = ReportGridHelper.FormName
+        OFD.InitialDirectory = ReportGridHelper.GraphicFilesPath
         OFD.Filter = My.Resources.NewLabelDialogBox5
         If OFD.ShowDialog = Windows.Forms.DialogResult.OK Then
 

@@ -18,7 +18,7 @@ Public Class TransparentRTB : Inherits RichTextBox
 
         MyBase.WndProc(m)
 
-        If Not Parent Is Nothing And App.Reporting.ReportGridHelper.IsDirty = False Then
+        If Not Parent Is Nothing And App.Reporting.ReportGridHelper.PreviewKeyPressed = False Then
             ' &H102 is WM_CHAR; the parent repaints after typing so the see-through background
             ' stays current.
             If m.Msg = &H102 Then Parent.Invalidate()

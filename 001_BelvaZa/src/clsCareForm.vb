@@ -173,13 +173,13 @@ Public Class clsCareForm
 #End Region
 
     ''' <summary>
-    ''' Sets mXmlDoc to Form_Template.xml inside ReportGridHelper.MergeFilePath. If CombinePath
+    ''' Sets mXmlDoc to Form_Template.xml inside ReportGridHelper.LabelsFormsPath. If CombinePath
     ''' throws ArgumentNullException, the bare file name is used instead, which resolves against the
     ''' current working directory.
     ''' </summary>
     Public Sub SetDataPath()
         Try
-            mXmlDoc = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, "Form_Template.xml")
+            mXmlDoc = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, "Form_Template.xml")
         Catch exNull As ArgumentNullException
             ' The fallback path is relative, so which file is used depends on the directory the
             ' program was started from.

@@ -18,8 +18,8 @@ Public Class clsCareLabel
         m_Background = String.Empty
         m_PrintBackground = String.Empty
         ' The file path is worked out once here, so a later change to
-        ' ReportGridHelper.MergeFilePath does not move this instance's file.
-        m_SrcLabelFilePath = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, clsCareGlobalsAndFunctions.LabelFileName)
+        ' ReportGridHelper.LabelsFormsPath does not move this instance's file.
+        m_SrcLabelFilePath = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, clsCareGlobalsAndFunctions.LabelFileName)
 
     End Sub
     Private m_LabelName As String
@@ -138,9 +138,9 @@ Public Class clsCareLabel
         End Get
         Set(ByVal value As String)
             m_PrintBackground = value
-            ' Setting this property also changes ReportGridHelper.ProfileName, which is shared
+            ' Setting this property also changes ReportGridHelper.PrintBackgroundCode, which is shared
             ' state beyond this label.
-            ReportGridHelper.ProfileName = value
+            ReportGridHelper.PrintBackgroundCode = value
         End Set
     End Property
     Private m_ImageProcess As String
@@ -409,7 +409,7 @@ Public Class clsCareLabel
                 ' empty-string default.
                 Background = LabelFile.Elements("Background").Value
                 ' Writes the field directly, so loading a label does not change
-                ' ReportGridHelper.ProfileName.
+                ' ReportGridHelper.PrintBackgroundCode.
                 m_PrintBackground = LabelFile.Elements("PrintBackground").Value
                 ImageProcess = LabelFile.Elements("ImageProcess").Value
                 FFLineSpacing = LabelFile.Elements("FineLineSpacing").Value

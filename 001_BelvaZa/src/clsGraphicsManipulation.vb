@@ -149,16 +149,16 @@ Public Class clsGraphicsManipulation
     Private Function PictString(ByVal _image As Image) As String
         Dim _myrtfimageheader As StringBuilder = New StringBuilder()
         ' gContext must be set before this call, since its DPI is read here.
-        ReportGridHelper.PageCount = _gdicontext.DpiX
-        ReportGridHelper.CopyCount = _gdicontext.DpiY
+        ReportGridHelper.ScreenDpiX = _gdicontext.DpiX
+        ReportGridHelper.ScreenDpiY = _gdicontext.DpiY
 
         Dim _imageWidth As Integer = _image.Width
         Dim _imageHeight As Integer = _image.Height
-        ' The goal size is in twips: 1440 * pixels / CurrentPage, so 200 pixels at 96 gives
-        ' 3000. ResizeImage sets CurrentPage to the image's horizontal resolution. If
-        ' CurrentPage is zero, the quotient is infinite and the conversion to Integer throws.
-        Dim _imageWidthInHMM As Integer = TWIPS_PER_INCH * _imageWidth / ReportGridHelper.CurrentPage
-        Dim _imageHeightInHMM As Integer = TWIPS_PER_INCH * _imageHeight / ReportGridHelper.CurrentPage
+        ' The goal size is in twips: 1440 * pixels / ImageDpi, so 200 pixels at 96 gives
+        ' 3000. ResizeImage sets ImageDpi to the image's horizontal resolution. If
+        ' ImageDpi is zero, the quotient is infinite and the conversion to Integer throws.
+        Dim _imageWidthInHMM As Integer = TWIPS_PER_INCH * _imageWidth / ReportGridHelper.ImageDpi
+        Dim _imageHeightInHMM As Integer = TWIPS_PER_INCH * _imageHeight / ReportGridHelper.ImageDpi
 
         Dim _mypict As StringBuilder = _myrtfimageheader.Append("{\pict\wmetafile8")
         _myrtfimageheader.Append("\picw")
@@ -317,7 +317,7 @@ Public Class clsGraphicsManipulation
             End If
             ' This sets the divisor that PictString later uses for the twips size, so it must
             ' run before the image is inserted.
-            ReportGridHelper.CurrentPage = oldImage.HorizontalResolution
+            ReportGridHelper.ImageDpi = oldImage.HorizontalResolution
             ' The product is rounded by CInt, so a factor that drops a side below half a pixel
             ' yields zero and the Bitmap constructor throws ArgumentException. A negative
             ' factor does the same.

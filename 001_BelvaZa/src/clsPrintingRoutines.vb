@@ -99,7 +99,7 @@ Public Class clsPrintingRoutines
         _LabelIdx = 0
         ' Total labels to print; printing stops when _MergeWork reaches it, so zero gives a
         ' single blank page.
-        _LabelsWanted = _MergeFile.CountLabels(_CurrentMerge, ReportGridHelper.SelectedItem)
+        _LabelsWanted = _MergeFile.CountLabels(_CurrentMerge, ReportGridHelper.DataRootPath)
         _LabelRows = _MergeFile.LabelRowCount
         _MergeWork = 0
 
@@ -262,7 +262,7 @@ Public Class clsPrintingRoutines
         End If
 
         ' Copies wanted for the current merge row; _LabelCount counts up to it.
-        _MergeRecs = _MergeFile.CountLabels(_CurrentMerge, _LabelIdx, ReportGridHelper.SelectedItem)
+        _MergeRecs = _MergeFile.CountLabels(_CurrentMerge, _LabelIdx, ReportGridHelper.DataRootPath)
 
         _RTBString = _PrintedText
         ' replace merge codes with actual data values
@@ -398,7 +398,7 @@ Public Class clsPrintingRoutines
                     _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _PrintedText, _LabelIdx)
                 End If
 
-                _MergeRecs = _MergeFile.CountLabels(_MergeFile.Name, _LabelIdx, ReportGridHelper.SelectedItem)
+                _MergeRecs = _MergeFile.CountLabels(_MergeFile.Name, _LabelIdx, ReportGridHelper.DataRootPath)
                 _LabelCount = 0
 
                 ' Action 1 starts the next merge row at the start of the next line of labels.
@@ -544,7 +544,7 @@ Public Class clsPrintingRoutines
             result = String.Empty
         End If
         ' Loads merge row tok; Var(0) to Var(9) fill the ten placeholders in order.
-        mfile.ReadMergeFileLine(_CurrentMerge, tok, ReportGridHelper.SelectedItem)
+        mfile.ReadMergeFileLine(_CurrentMerge, tok, ReportGridHelper.DataRootPath)
         result = rtftext
 
         Try

@@ -73,25 +73,25 @@ Public Class clsUserOptionsFile
         doc.Add(New XElement("Options", New XElement("ReportsFile", New XElement("rFname", ""), New XElement("rFsize", ""), New XElement("RFile1", ""), New XElement("RFile2", ""), New XElement("RFile3", "")), New XElement("Font", New XElement("Name", ""), New XElement("Points", "0"), New XElement("Bold", "0"), New XElement("Italic", "0"), New XElement("underline", "0")), New XElement("Defaults", New XElement("Justification", "0"), New XElement("TheoUnits", "0"), New XElement("Name", ""), New XElement("DfltLbl", ""), New XElement("FormsOrLabels", "0"), New XElement("CareSmall", "0"), New XElement("CareMed", "0"), New XElement("CareLg", "0"), New XElement("VarAction", "0"), New XElement("VarCount", "0"), New XElement("FormChange", "0")), New XElement("Printer", New XElement("Name", ""), New XElement("DotMat", ""), New XElement("BarcodeFont", ""), New XElement("BarCodePts", "0"), New XElement("PrntFnt1", ""), New XElement("FntRep", ""), New XElement("ScrnPts", "0"), New XElement("ScrnFnt1", ""), New XElement("PrntFnt2", ""), New XElement("FntRep2", ""), New XElement("ScrnPts2", "0"), New XElement("PrntFnt3", ""), New XElement("FntRep3", ""), New XElement("ScrnPts3", "0")), New XElement("Calibration", New XElement("CalVal", "0")), New XElement("Interface", New XElement("IntEnb", "0"), New XElement("IntAuth", "0"), New XElement("IntUID", ""), New XElement("IntPW", ""), New XElement("IntSvr", ""), New XElement("IntDB", ""), New XElement("IntExt", "0"), New XElement("IntQty", "0"), New XElement("PrntBy", "0")), New XElement("Report", New XElement("FromRout", ""), New XElement("ToRout", ""), New XElement("DTy", "0"), New XElement("FDt", ""), New XElement("ToDt", ""), New XElement("FrmCut", ""), New XElement("ToCut", ""), New XElement("FromSub", ""), New XElement("ToSub", ""), New XElement("FromStyle", ""), New XElement("ToStyle", ""), New XElement("OptionalFields", "0"), New XElement("IsSelect", "0"))))
         Try
             'Overwrites the file if one exists, otherwise creates a new file.
-            My.Computer.FileSystem.WriteAllText(ReportGridHelper.ReportTitle, doc.ToString(), False)
+            My.Computer.FileSystem.WriteAllText(ReportGridHelper.OptionsFilePath, doc.ToString(), False)
         Catch ex As DirectoryNotFoundException
-            My.Computer.FileSystem.CreateDirectory(CStr(ReportGridHelper.SelectedItem))
-            My.Computer.FileSystem.WriteAllText(ReportGridHelper.ReportTitle, doc.ToString(), False)
+            My.Computer.FileSystem.CreateDirectory(CStr(ReportGridHelper.DataRootPath))
+            My.Computer.FileSystem.WriteAllText(ReportGridHelper.OptionsFilePath, doc.ToString(), False)
         Catch ex As Exception
             MsgBox("Write Failed:", MsgBoxStyle.Critical, "Options File")
         End Try
     End Function
     Public Function UpdateOptionsFile() As Boolean
         Try
-            Dim doc As XDocument = XDocument.Load(ReportGridHelper.ReportTitle)
+            Dim doc As XDocument = XDocument.Load(ReportGridHelper.OptionsFilePath)
             Dim AllRecords = From rc In doc.Elements("Options") Select rc
             If AllRecords Is Nothing Then
                 Return False
             End If
-            If ReportGridHelper.FormName Is Nothing Then ReportGridHelper.FormName = String.Empty
-            If ReportGridHelper.MergeFilePath <> "" And Not String.IsNullOrEmpty(ReportGridHelper.MergeFilePath) Then
-                AllRecords.Elements("ReportsFile").Elements("rFname").Value = ReportGridHelper.MergeFilePath
-                AllRecords.Elements("ReportsFile").Elements("rFsize").Value = ReportGridHelper.FormName
+            If ReportGridHelper.GraphicFilesPath Is Nothing Then ReportGridHelper.GraphicFilesPath = String.Empty
+            If ReportGridHelper.LabelsFormsPath <> "" And Not String.IsNullOrEmpty(ReportGridHelper.LabelsFormsPath) Then
+                AllRecords.Elements("ReportsFile").Elements("rFname").Value = ReportGridHelper.LabelsFormsPath
+                AllRecords.Elements("ReportsFile").Elements("rFsize").Value = ReportGridHelper.GraphicFilesPath
                 AllRecords.Elements("Font").Elements("Name").Value = FontName
                 AllRecords.Elements("Font").Elements("Points").Value = CStr(FontPoints)
                 AllRecords.Elements("Font").Elements("Bold").Value = CStr(FontBold)
@@ -143,7 +143,7 @@ Public Class clsUserOptionsFile
                 AllRecords.Elements("ReportsFile").Elements("RFile1").Value = RecentLabel1
                 AllRecords.Elements("ReportsFile").Elements("RFile2").Value = RecentLabel2
                 AllRecords.Elements("ReportsFile").Elements("RFile3").Value = RecentLabel3
-                doc.Save(ReportGridHelper.ReportTitle)
+                doc.Save(ReportGridHelper.OptionsFilePath)
                 doc = Nothing
             End If
         Catch ex As InvalidCastException
@@ -155,14 +155,14 @@ Public Class clsUserOptionsFile
     End Function
     Public Function UpdateSelections() As Boolean
         Try
-            Dim doc As XDocument = XDocument.Load(ReportGridHelper.ReportTitle)
+            Dim doc As XDocument = XDocument.Load(ReportGridHelper.OptionsFilePath)
             Dim AllRecords = From rc In doc.Elements("Options") Select rc
 
             If AllRecords Is Nothing Then
                 Return False
             End If
 
-            If ReportGridHelper.MergeFilePath <> "" And ReportGridHelper.MergeFilePath <> Nothing Then
+            If ReportGridHelper.LabelsFormsPath <> "" And ReportGridHelper.LabelsFormsPath <> Nothing Then
                 With AllRecords.Elements("Report")
                     .Elements("FromRout").Value = FromRout
                     .Elements("ToRout").Value = ToRout
@@ -179,7 +179,7 @@ Public Class clsUserOptionsFile
                     .Elements("IsSelect").Value = CStr(ISelect)
                 End With
             End If
-            doc.Save(ReportGridHelper.ReportTitle)
+            doc.Save(ReportGridHelper.OptionsFilePath)
             doc = Nothing
         Catch ex As InvalidCastException
             MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
@@ -193,7 +193,7 @@ Public Class clsUserOptionsFile
         Dim el2 As New XElement("RFile2")
         Dim el3 As New XElement("RFile3")
         Try
-            Dim doc As XDocument = XDocument.Load(ReportGridHelper.ReportTitle)
+            Dim doc As XDocument = XDocument.Load(ReportGridHelper.OptionsFilePath)
             Dim AllRecords = From rc In doc.Elements("Options").Elements("ReportsFile") Select rc
             If AllRecords Is Nothing Then
                 Return False
@@ -215,7 +215,7 @@ Public Class clsUserOptionsFile
                     AllRecords.Elements("RFile3").Value = RecentLabel3
                 End If
             Next
-            doc.Save(ReportGridHelper.ReportTitle)
+            doc.Save(ReportGridHelper.OptionsFilePath)
             doc = Nothing
         Catch ex As InvalidCastException
             MsgBox("Unknown Options File Contents Encountered:" & Chr(13) & "Recovery Attempted" & Chr(13) & Chr(13) & "Please Contact Evroren Technical Support", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Options File (UPDT)")
@@ -226,10 +226,10 @@ Public Class clsUserOptionsFile
     End Function
     Public Function ReadOptionsFile() As Boolean
         Try
-            Dim AllRecords = From rc In XDocument.Load(ReportGridHelper.ReportTitle).Elements("Options") Select rc
+            Dim AllRecords = From rc In XDocument.Load(ReportGridHelper.OptionsFilePath).Elements("Options") Select rc
 
-            ReportGridHelper.MergeFilePath = AllRecords.Elements("ReportsFile").Elements("rFname").Value
-            ReportGridHelper.FormName = AllRecords.Elements("ReportsFile").Elements("rFsize").Value
+            ReportGridHelper.LabelsFormsPath = AllRecords.Elements("ReportsFile").Elements("rFname").Value
+            ReportGridHelper.GraphicFilesPath = AllRecords.Elements("ReportsFile").Elements("rFsize").Value
             FontName = AllRecords.Elements("Font").Elements("Name").Value
             FontPoints = CSng(AllRecords.Elements("Font").Elements("Points").Value)
             FontBold = CShort(AllRecords.Elements("Font").Elements("Bold").Value)
@@ -253,7 +253,7 @@ Public Class clsUserOptionsFile
             PrinterFont1 = AllRecords.Elements("Printer").Elements("PrntFnt1").Value
             FontReplacement1 = AllRecords.Elements("Printer").Elements("FntRep").Value
             ScreenPoints1 = CSng(AllRecords.Elements("Printer").Elements("ScrnPts").Value)
-            ScreenFont1 = AllRecords.Elements("Printer").Elements("ScrnFnt1").Value : ReportGridHelper.StatusText = ScreenFont1
+            ScreenFont1 = AllRecords.Elements("Printer").Elements("ScrnFnt1").Value : ReportGridHelper.ScreenFontName = ScreenFont1
             PrinterFont2 = AllRecords.Elements("Printer").Elements("PrntFnt2").Value
             FontReplacement2 = AllRecords.Elements("Printer").Elements("FntRep2").Value
             ScreenPoints2 = CSng(AllRecords.Elements("Printer").Elements("ScrnPts2").Value)
@@ -291,7 +291,7 @@ Public Class clsUserOptionsFile
                 IntfQty = 0
             End Try
             AllRecords = Nothing
-            If ReportGridHelper.MergeFilePath <> String.Empty And ReportGridHelper.MergeFilePath <> "No Recent File" Then
+            If ReportGridHelper.LabelsFormsPath <> String.Empty And ReportGridHelper.LabelsFormsPath <> "No Recent File" Then
                 ReadOptionsFile = True
             End If
         Catch ex As InvalidOperationException

@@ -53,7 +53,7 @@ Partial Public Class frmCalrelinMain
 	End Sub
 
 	Private Sub ShowHelpTopic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTSB.Click, HelpMI.Click
-		Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, "AboutCalrelin.htm")
+		Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, "AboutCalrelin.htm")
 	End Sub
 
 	' This code is from the following MS Article:
@@ -270,7 +270,7 @@ Partial Public Class frmCalrelinMain
 
 	Private Sub InsertPicture(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureTSB.Click, PictureToolStripMenuItem.Click
 		' The picture panel inserts the chosen image into the label by itself.
-		Using pictureForm As New frmPicturePanel With {.PictureDirectory = ReportGridHelper.FormName}
+		Using pictureForm As New frmPicturePanel With {.PictureDirectory = ReportGridHelper.GraphicFilesPath}
 			pictureForm.ShowForm()
 		End Using
 	End Sub

@@ -86,7 +86,7 @@ Partial Public Class frmCalrelinMain
         ' takes the background printing chosen in the new-label dialog.
         lLabel.ReadLabel(_currentLabel)
         lIsNew = lLabel.LabelName = String.Empty
-        If lIsNew Then lLabel.PrintBackground = ReportGridHelper.ProfileName
+        If lIsNew Then lLabel.PrintBackground = ReportGridHelper.PrintBackgroundCode
         With lLabel
             .RTF_Text = LabelContentsRTB.Rtf
             .LabelForm = _currentForm

@@ -426,9 +426,9 @@ Partial Public Class frmCalrelinMain
             dlgresult = listform.ShowDialog()
             fontName = listform.fontSelected
             listform.Dispose()
-            ' Requires OK and a non-empty ReportGridHelper.StatusText, since that text becomes the
+            ' Requires OK and a non-empty ReportGridHelper.ScreenFontName, since that text becomes the
             ' font family name.
-            If dlgresult = Windows.Forms.DialogResult.OK And ReportGridHelper.StatusText <> String.Empty Then
+            If dlgresult = Windows.Forms.DialogResult.OK And ReportGridHelper.ScreenFontName <> String.Empty Then
                 If dlgresult = System.Windows.Forms.DialogResult.OK Then
                     Dim userfile As New clsUserOptionsFile
 
@@ -447,7 +447,7 @@ Partial Public Class frmCalrelinMain
                     End If
                     ' The Font constructor rejects a size of zero or less, so the matching
                     ' ScreenPoints value must be positive.
-                    Me._labelFont = New Font(ReportGridHelper.StatusText, fcount, FontStyle.Regular)
+                    Me._labelFont = New Font(ReportGridHelper.ScreenFontName, fcount, FontStyle.Regular)
                     userfile = Nothing
                 End If
                 ' With no content yet, the font is set for the whole control; otherwise only the

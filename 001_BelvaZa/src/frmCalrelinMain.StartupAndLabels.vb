@@ -15,19 +15,19 @@ Partial Public Class frmCalrelinMain
     Private Sub OnMainFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
 
         'Get the Path to My Documents
-        ReportGridHelper.LabelName = New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)).FullName
-        ReportGridHelper.SelectedItem = GetDataRootPath()
+        ReportGridHelper.HelpFilePath = New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)).FullName
+        ReportGridHelper.DataRootPath = GetDataRootPath()
 
-        ReportGridHelper.ReportTitle = My.Computer.FileSystem.CombinePath(CStr(ReportGridHelper.SelectedItem), "Options.xml")
+        ReportGridHelper.OptionsFilePath = My.Computer.FileSystem.CombinePath(CStr(ReportGridHelper.DataRootPath), "Options.xml")
 
-        ' LabelName held the My Documents path until now. From here on it is the help file path
+        ' HelpFilePath held the My Documents path until now. From here on it is the help file path
         ' given to HelpProvider1.
-        ReportGridHelper.LabelName = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelName, "Careform Adv.chm")
+        ReportGridHelper.HelpFilePath = My.Computer.FileSystem.CombinePath(ReportGridHelper.HelpFilePath, "Careform Adv.chm")
 
         Text = "Careform Advanced v1.63"
         ' A missing Options.xml is treated as a first run: choose the path, create the default
         ' forms, then set the options. Cancelling the path dialog ends the program.
-        If Not File.Exists(ReportGridHelper.ReportTitle) Then
+        If Not File.Exists(ReportGridHelper.OptionsFilePath) Then
             Using fIP As New frmInitialPath
                 ' The splash screen runs on its own thread, so it is disposed through Invoke, and
                 ' this happens before the dialog opens.
@@ -44,7 +44,7 @@ Partial Public Class frmCalrelinMain
             End Using
         End If
         _showRulers = True
-        HelpProvider1.HelpNamespace = ReportGridHelper.LabelName
+        HelpProvider1.HelpNamespace = ReportGridHelper.HelpFilePath
         ' LoadUserOptions always returns DialogResult.OK, so startup ends here only if that
         ' return value changes.
         Select Case LoadUserOptions()
@@ -56,11 +56,11 @@ Partial Public Class frmCalrelinMain
 
         ' Without FONT_DB, OK recreates the folder and default forms and continues, while Cancel
         ' ends the program.
-        If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, (FONT_DB))) Then
+        If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, (FONT_DB))) Then
             If (My.Application.SplashScreen IsNot Nothing) Then My.Application.SplashScreen.Invoke(New DisposeAction(AddressOf My.Application.SplashScreen.Dispose))
             Dim sb As StringBuilder = New StringBuilder
             sb.Append("Could not find " & FONT_DB & "in the Directory ")
-            sb.Append(ReportGridHelper.MergeFilePath)
+            sb.Append(ReportGridHelper.LabelsFormsPath)
             sb.Append(vbCrLf & vbCrLf)
             sb.Append("Copy " & FONT_DB & " into the Directory and Re-Start CareForm. Otherwise, this program will terminate")
             Select Case MsgBox(sb.ToString, MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "CaerForm Cannot Find Data File")
@@ -85,7 +85,7 @@ Partial Public Class frmCalrelinMain
     Private Sub EnsureDefaultForms()
         ' CreateDirectory also creates missing parent folders and does nothing if the folder
         ' exists, so repeated calls are harmless.
-        System.IO.Directory.CreateDirectory(ReportGridHelper.MergeFilePath)
+        System.IO.Directory.CreateDirectory(ReportGridHelper.LabelsFormsPath)
         Dim lCareFormLabels As clsCareForm = New clsCareForm
         lCareFormLabels.CreateDefaultForms()
     End Sub
@@ -123,7 +123,7 @@ Partial Public Class frmCalrelinMain
 
         Dim lOptionsPath As String
         If lUserOptions.ReadOptionsFile Then
-            lOptionsPath = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, FONT_DB)
+            lOptionsPath = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, FONT_DB)
         Else
             lOptionsPath = String.Empty
         End If
@@ -131,7 +131,7 @@ Partial Public Class frmCalrelinMain
         ' When the options file cannot be read the path is empty and File.Exists returns False for
         ' it. The inner check then still creates the default forms if FONT_DB is missing.
         If Not File.Exists(lOptionsPath) Then
-            If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, FONT_DB)) Then
+            If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, FONT_DB)) Then
                 Dim lCareFormForms As clsCareForm = New clsCareForm
                 lCareFormForms.CreateDefaultForms()
             End If
@@ -217,8 +217,8 @@ Partial Public Class frmCalrelinMain
             Dim fontFamilies() As FontFamily = lFontList.Families
 
             ' Visual Basic treats Nothing as an empty string in this comparison, so an empty
-            ' MergeFilePath also skips the sizing.
-            If ReportGridHelper.MergeFilePath <> Nothing And ReportGridHelper.MergeFilePath <> cNoForm Then
+            ' LabelsFormsPath also skips the sizing.
+            If ReportGridHelper.LabelsFormsPath <> Nothing And ReportGridHelper.LabelsFormsPath <> cNoForm Then
                 If cF.ReadForm(_defaultForm) Then
                     Using g As Graphics = Me.CreateGraphics()
                         r = ReportGridHelper.ComputePrintAreas(g, cF, _calibrationValue)
@@ -405,7 +405,7 @@ Partial Public Class frmCalrelinMain
         Dim lLabelShown As Boolean = LabelFormPanel.Visible
         Dim lFileName As String = _currentLabel
         Dim lFilePath As String = _currentForm
-        Dim lSystemPath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.MergeFilePath, THUMBDB)
+        Dim lSystemPath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, THUMBDB)
         Dim lFileExists As Boolean
 
         _showRulers = False
@@ -470,7 +470,7 @@ Partial Public Class frmCalrelinMain
                 ToolStripStatusLabel4.Text = p.CurrentLabel
 
                 Try
-                    Select Case ReportGridHelper.PrinterName
+                    Select Case ReportGridHelper.BackgroundLayoutCode
                         Case BACKDRP_STRETCH_TO_FIT
                             WriteLabelPB.BackgroundImageLayout = ImageLayout.Tile
                         Case Else
@@ -478,11 +478,11 @@ Partial Public Class frmCalrelinMain
                     End Select
                     WriteLabelPB.BackgroundImage = Image.FromFile(p.Background)
                     _background = p.Background
-                    ReportGridHelper.ProfileName = BACKDRP_STRETCH_TO_FIT
+                    ReportGridHelper.PrintBackgroundCode = BACKDRP_STRETCH_TO_FIT
                 Catch ex As Exception
                     WriteLabelPB.BackgroundImage = Nothing
                     _background = String.Empty
-                    ReportGridHelper.ProfileName = BACKDRP_NONE
+                    ReportGridHelper.PrintBackgroundCode = BACKDRP_NONE
                 End Try
             End If
 

@@ -542,7 +542,7 @@ Public Class frmCareSymbol
             g = Graphics.FromImage(tmpbmp)
             gMgr.gContext = g
 
-            ReportGridHelper.CurrentPage = 300
+            ReportGridHelper.ImageDpi = 300
             ' RtfString receives the image as rich text for the label editor.
             mRtfString = gMgr.InsertImage(tmpbmp)
 

@@ -41,7 +41,7 @@ Public Class frmInitialPath
             Exit Sub
         End If
 
-        ReportGridHelper.MergeFilePath = _filePath
+        ReportGridHelper.LabelsFormsPath = _filePath
         ' Setting DialogResult closes the modal dialog with OK.
         DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
@@ -64,7 +64,7 @@ Public Class frmInitialPath
             ' A trailing backslash is added, so "C:\Docs" becomes "C:\Docs\".
             TextBox1.Text = test.FullName & "\"
             Dim test2 As New System.IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.MyPictures))
-            ReportGridHelper.FormName = test2.FullName & "\"
+            ReportGridHelper.GraphicFilesPath = test2.FullName & "\"
             Me.TopLevel = True
 
         Catch ex As Exception

@@ -28,9 +28,9 @@ Public Class frmIntfCut
         AddHandler Microsoft.Win32.SystemEvents.UserPreferenceChanged, AddressOf SystemEvents_UserPreferenceChanged
         Me.Font = SystemFonts.IconTitleFont
 
-        ' DataPath is taken once, when the form is built. Later changes to SelectedItem are not
+        ' DataPath is taken once, when the form is built. Later changes to DataRootPath are not
         ' seen by this form.
-        objIntf.DataPath = CStr(ReportGridHelper.SelectedItem)
+        objIntf.DataPath = CStr(ReportGridHelper.DataRootPath)
 
     End Sub
     '############################################################################################
@@ -39,7 +39,7 @@ Public Class frmIntfCut
     Private Sub frmIntfCut_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim opts As New clsUserOptionsFile
 
-        HelpProvider1.HelpNamespace = ReportGridHelper.LabelName
+        HelpProvider1.HelpNamespace = ReportGridHelper.HelpFilePath
 
         Dim OK As Boolean = opts.ReadOptionsFile
 
@@ -131,14 +131,14 @@ Public Class frmIntfCut
 
         ' New String(100) gives 101 slots, 0 to 100. The loops below stop at 100 entries, so slot
         ' 100 is left as Nothing.
-        ReportGridHelper.PageLabels = New String(100) {}
+        ReportGridHelper.SelectedCuts = New String(100) {}
 
         If SingleCutRB.Checked Then
 
             ' In All Cuts mode the list has SelectionMode None, so SelectedItems is empty there.
             ' That is why the other branch reads CutText directly.
             For Each itm In SelectCutsLB.SelectedItems  'For Each cut selected in the list box...
-                ReportGridHelper.PageLabels(ctr) = itm
+                ReportGridHelper.SelectedCuts(ctr) = itm
                 ctr += 1
 
                 If ctr = 100 Then
@@ -152,7 +152,7 @@ Public Class frmIntfCut
 
             ' Slots are copied as they stand, blanks included, until 100 entries are written.
             For idx = 0 To 499
-                ReportGridHelper.PageLabels(ctr) = CutText(idx)
+                ReportGridHelper.SelectedCuts(ctr) = CutText(idx)
                 ctr += 1
 
                 If ctr = 100 Then
@@ -166,7 +166,7 @@ Public Class frmIntfCut
                 Dim valnum As MsgBoxResult = MsgBox("To much data for one station report " & vbCrLf & _
                               "TOO MUCH DATA?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Care Production Interface")
 
-                ' Answering No leaves the dialog open without saving the options. PageLabels keeps
+                ' Answering No leaves the dialog open without saving the options. SelectedCuts keeps
                 ' the list just built.
                 If valnum = MsgBoxResult.No Then
                     Exit Sub
@@ -180,7 +180,7 @@ Public Class frmIntfCut
 
         Dim Opts As New clsUserOptionsFile
 
-        HelpProvider1.HelpNamespace = ReportGridHelper.LabelName
+        HelpProvider1.HelpNamespace = ReportGridHelper.HelpFilePath
 
         ' The file is read before the screen values are assigned, so the screen values replace the
         ' stored ones for every field set below.
@@ -306,7 +306,7 @@ Public Class frmIntfCut
     Private Sub CnxBTN_Click(sender As Object, e As EventArgs) Handles CnxBTN.Click
 
         ' Cancel hands back 101 empty slots, so the caller sees no cuts chosen.
-        ReportGridHelper.PageLabels = New String(100) {}
+        ReportGridHelper.SelectedCuts = New String(100) {}
 
         Me.Close()
 

@@ -217,7 +217,7 @@ Public Class frmLabelSelector
             Dim ResponseMSG As MsgBoxResult
             ResponseMSG = MsgBox(gv.DemoMsg, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Demo Version")
         End If
-        Me.HelpProvider1.HelpNamespace = ReportGridHelper.LabelName
+        Me.HelpProvider1.HelpNamespace = ReportGridHelper.HelpFilePath
         If CurrentLabel Is Nothing And SaveLabel Then
             ComboBox1.Visible = False
             TextBoxNewLabel.Visible = True
@@ -259,11 +259,11 @@ Public Class frmLabelSelector
                 LabelDescription.Text = Lbl.LabelDescr
                 If Lbl.PrintBackground = FF097 Then
                     Me.BackgroundPrintCB.Checked = True
-                    ReportGridHelper.ProfileName = FF097
+                    ReportGridHelper.PrintBackgroundCode = FF097
                     mvarPrintBackground = FF097
                 Else
                     Me.BackgroundPrintCB.Checked = False
-                    ReportGridHelper.ProfileName = FF098
+                    ReportGridHelper.PrintBackgroundCode = FF098
                     mvarPrintBackground = FF098
                 End If
 
@@ -654,21 +654,21 @@ Public Class frmLabelSelector
     End Sub
 
     Private Sub HelpToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click, HelpToolStripButton.Click
-        Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, "1800")
+        Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, "1800")
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim openDialog As New OpenFileDialog
-        openDialog.InitialDirectory = ReportGridHelper.FormName
+        openDialog.InitialDirectory = ReportGridHelper.GraphicFilesPath
         openDialog.Filter = FF042
         If openDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             BackgroundTB.Text = openDialog.FileName
         End If
         ' This runs even when the file dialog was cancelled, reloading the image from whatever
-        ' text is in the box. The layout follows ReportGridHelper.PrinterName, which
+        ' text is in the box. The layout follows ReportGridHelper.BackgroundLayoutCode, which
         ' BIStretchRB_CheckedChanged sets.
         Try
-            Select Case ReportGridHelper.PrinterName
+            Select Case ReportGridHelper.BackgroundLayoutCode
                 Case FF097 ' Tiled
                     PreviewPB.BackgroundImageLayout = ImageLayout.Tile
                 Case Else
@@ -700,14 +700,14 @@ Public Class frmLabelSelector
         Dim PrintRtn As New clsPrintingRoutines
         Merge1.Name = TempName
         ' Removes any "Preview" merge file left from an earlier run before writing a fresh one.
-        Merge1.DeleteMergeFile(TempName, ReportGridHelper.SelectedItem)
-        Merge1.SaveNewMergeFileBase(ReportGridHelper.SelectedItem)
+        Merge1.DeleteMergeFile(TempName, ReportGridHelper.DataRootPath)
+        Merge1.SaveNewMergeFileBase(ReportGridHelper.DataRootPath)
         Merge1.Qty = 1
         ' Ten empty values fill slots 0 to 9. Slot 10 of PrintValues stays Nothing.
         For I As Integer = 0 To 9
             PrintValues(I) = String.Empty
         Next
-        Merge1.SaveNewMergefileLine(PrintValues, 0, ReportGridHelper.SelectedItem)
+        Merge1.SaveNewMergefileLine(PrintValues, 0, ReportGridHelper.DataRootPath)
         PrintRtn.CurrentLabel = ComboBox1.Text
         PrintRtn.MergeName = "Preview"
 
@@ -717,7 +717,7 @@ Public Class frmLabelSelector
         End Using
 
         ' The temporary merge file is removed once printing returns.
-        Merge1.DeleteMergeFile("Preview", ReportGridHelper.SelectedItem)
+        Merge1.DeleteMergeFile("Preview", ReportGridHelper.DataRootPath)
         Merge1 = Nothing
         PrintRtn = Nothing
     End Sub
@@ -774,16 +774,16 @@ Public Class frmLabelSelector
                     frmCalrelinMain.LabelFormPanel.Visible = True
                     frmCalrelinMain.AdjLinSpMI.Enabled = True
                     If BackgroundPrintCB.Checked = True Then
-                        ReportGridHelper.ProfileName = FF097
+                        ReportGridHelper.PrintBackgroundCode = FF097
                     Else
-                        ReportGridHelper.ProfileName = FF098
+                        ReportGridHelper.PrintBackgroundCode = FF098
                     End If
                 End If
                 ContentsChanged = False
             End If
         End If
         ' Cleared on every close path, including the one that sets Tag to FF109.
-        ReportGridHelper.IsDirty = False
+        ReportGridHelper.PreviewKeyPressed = False
     End Sub
 
     Private Sub BIStretchRB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BIStretchRB.CheckedChanged, BITileRB.CheckedChanged
@@ -794,16 +794,16 @@ Public Class frmLabelSelector
             Select Case rb.Text
                 Case FF103
                     .BackgroundImageLayout = ImageLayout.Center
-                    ReportGridHelper.PrinterName = FF098
+                    ReportGridHelper.BackgroundLayoutCode = FF098
                 Case "Tile"
                     .BackgroundImageLayout = ImageLayout.Tile
-                    ReportGridHelper.PrinterName = FF097
+                    ReportGridHelper.BackgroundLayoutCode = FF097
                 Case "Stretch"
                     .BackgroundImageLayout = ImageLayout.Stretch
-                    ReportGridHelper.PrinterName = FF100
+                    ReportGridHelper.BackgroundLayoutCode = FF100
                 Case FF101
                     .BackgroundImageLayout = ImageLayout.Zoom
-                    ReportGridHelper.PrinterName = FF101
+                    ReportGridHelper.BackgroundLayoutCode = FF101
             End Select
         End With
 
@@ -817,10 +817,10 @@ Public Class frmLabelSelector
 
 
     Private Sub PreviewRTB_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PreviewRTB.KeyPress
-        ' The preview ignores keystrokes, but a key press still sets ReportGridHelper.IsDirty,
+        ' The preview ignores keystrokes, but a key press still sets ReportGridHelper.PreviewKeyPressed,
         ' which FormClosing clears.
         e.Handled = True
-        ReportGridHelper.IsDirty = True
+        ReportGridHelper.PreviewKeyPressed = True
     End Sub
 
     Private Sub PreviewRTB_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PreviewRTB.KeyDown

@@ -31,12 +31,12 @@ Public Class frmMergeFileEditor
         ' Read as frmPrintNormal loads a set: the base, the row count, then each row.
         Dim thisMerge As New MergeFile
         Dim setName As String = MergeFileCB.Text
-        thisMerge.ReadMergeFileBase(setName, ReportGridHelper.MergeFilePath)
-        thisMerge.CountLabels(setName, ReportGridHelper.MergeFilePath)
+        thisMerge.ReadMergeFileBase(setName, ReportGridHelper.LabelsFormsPath)
+        thisMerge.CountLabels(setName, ReportGridHelper.LabelsFormsPath)
         ClearGrid()
         TextBoxDescr.Text = thisMerge.Description
         For j As Integer = 0 To thisMerge.LabelRowCount - 1
-            thisMerge.ReadMergeFileLine(setName, j, ReportGridHelper.MergeFilePath)
+            thisMerge.ReadMergeFileLine(setName, j, ReportGridHelper.LabelsFormsPath)
             ' As text, so that the cell takes any typed quantity and Save can refuse a bad one.
             MergeGrid.Rows(j).Cells(0).Value = CStr(thisMerge.Qty)
             For k As Integer = 0 To 9
@@ -83,14 +83,14 @@ Public Class frmMergeFileEditor
         Dim strVars(10) As String
         thisMerge.Name = setName
         thisMerge.Description = TextBoxDescr.Text
-        MergeFile.DeleteMergeFile(setName, ReportGridHelper.MergeFilePath)
-        If thisMerge.SaveNewMergeFileBase(ReportGridHelper.MergeFilePath) Then
+        MergeFile.DeleteMergeFile(setName, ReportGridHelper.LabelsFormsPath)
+        If thisMerge.SaveNewMergeFileBase(ReportGridHelper.LabelsFormsPath) Then
             For j As Integer = 0 To rowCount - 1
                 thisMerge.Qty = Val(MergeGrid.Rows(j).Cells(0).Value)
                 For k As Integer = 0 To 9
                     strVars(k) = CStr(MergeGrid.Rows(j).Cells(k + 1).Value)
                 Next
-                thisMerge.SaveNewMergefileLine(strVars, j, ReportGridHelper.MergeFilePath)
+                thisMerge.SaveNewMergefileLine(strVars, j, ReportGridHelper.LabelsFormsPath)
             Next
         End If
         MName = setName
@@ -101,7 +101,7 @@ Public Class frmMergeFileEditor
         Dim setName As String = Trim(MergeFileCB.Text)
         If Not MergeFileCB.Items.Contains(setName) Then Exit Sub
         If MsgBox("Delete " & setName & "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Me.Text) = MsgBoxResult.Yes Then
-            MergeFile.DeleteMergeFile(setName, ReportGridHelper.MergeFilePath)
+            MergeFile.DeleteMergeFile(setName, ReportGridHelper.LabelsFormsPath)
             NewBTN_Click(sender, e)
             ReportGridHelper.FillComboBox(MergeFileCB, 2, "")
         End If

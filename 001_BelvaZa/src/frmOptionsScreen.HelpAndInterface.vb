@@ -7,15 +7,15 @@ Partial Public Class frmOptionsScreen
         ' Indexes 0 to 4 each open their own help topic; any other tab index shows no help.
         Select Case TabControl1.SelectedIndex
             Case 0
-                Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, Topic180075)
+                Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, Topic180075)
             Case 1
-                Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, Topic180104)
+                Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, Topic180104)
             Case 2
-                Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, Topic180133)
+                Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, Topic180133)
             Case 3
-                Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, Topic180162)
+                Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, Topic180162)
             Case 4
-                Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, Topic180191)
+                Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, Topic180191)
         End Select
     End Sub
 
@@ -58,13 +58,13 @@ Partial Public Class frmOptionsScreen
     End Sub
 
     Private Sub SaveGraphicFilesPath(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxGraphicFiles.TextChanged
-        ' This runs on every keystroke, so ReportGridHelper.FormName follows the text box as it is
+        ' This runs on every keystroke, so ReportGridHelper.GraphicFilesPath follows the text box as it is
         ' typed.
-        ReportGridHelper.FormName = TextBoxGraphicFiles.Text
+        ReportGridHelper.GraphicFilesPath = TextBoxGraphicFiles.Text
     End Sub
 
     Private Sub ShowGeneralHelp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
-        Help.ShowHelp(Me, ReportGridHelper.LabelName)
+        Help.ShowHelp(Me, ReportGridHelper.HelpFilePath)
     End Sub
 
     Private Sub ToggleSqlAuthFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SQLAuthRB.CheckedChanged

@@ -32,8 +32,8 @@ Partial Public Class frmOptionsScreen
         ' End Using disposes the key object even when a call inside throws.
         Using GaiaObject As New clsSentinelKey
             Dim lObject As New clsSentinelKeysLicense
-            _stringSettingOne = ReportGridHelper.MergeFilePath
-            _stringSettingTwo = ReportGridHelper.FormName
+            _stringSettingOne = ReportGridHelper.LabelsFormsPath
+            _stringSettingTwo = ReportGridHelper.GraphicFilesPath
             LoadOptions()
             LabelFont.Text = _lookupTextThree
             _dataTabPage = TabControl1.TabPages(4)
@@ -129,9 +129,9 @@ Partial Public Class frmOptionsScreen
         MaskedTextCareMed.Text = Format(_intSettingTwo, MaskedTextCareMed.Mask)
         MaskedTextCareLg.Text = Format(_intSettingThree, MaskedTextCareLg.Mask)
         NumericUpDown1.Value = _intSettingFive
-        ' With no merge file path, PanelPath is brought to the front instead of filling the form
-        ' combo.
-        If ReportGridHelper.MergeFilePath = "" Or ReportGridHelper.MergeFilePath Is Nothing Then
+        ' With no labels and forms folder, PanelPath is brought to the front instead of filling the
+        ' form combo.
+        If ReportGridHelper.LabelsFormsPath = "" Or ReportGridHelper.LabelsFormsPath Is Nothing Then
             PanelPath.BringToFront()
         Else
             PopulateFormFontCombo()
@@ -156,7 +156,7 @@ Partial Public Class frmOptionsScreen
             Dim i As Integer = ListBox2.Items.Add(_itemHint)
             ListBox1.Items.Remove(_itemHint)
         End If
-        ComboBoxScreenFont.Text = ReportGridHelper.StatusText
+        ComboBoxScreenFont.Text = ReportGridHelper.ScreenFontName
         ' The substitution fields are cleared once the controls hold them. Saving rebuilds them
         ' from ListBox2.
         ResetOptionValues()
@@ -184,8 +184,8 @@ Partial Public Class frmOptionsScreen
     End Sub
 
     Private Sub PopulateFormFontCombo()
-        If Not String.IsNullOrEmpty(ReportGridHelper.MergeFilePath) Then
-            If ReportGridHelper.MergeFilePath <> "" Then
+        If Not String.IsNullOrEmpty(ReportGridHelper.LabelsFormsPath) Then
+            If ReportGridHelper.LabelsFormsPath <> "" Then
                 ComboBoxForm.Items.Clear()
                 ' Forms use mode 0 with the default form, and labels use mode 1 with the default
                 ' label.
@@ -260,7 +260,7 @@ Partial Public Class frmOptionsScreen
                 Next i
             End If
 
-            ReportGridHelper.StatusText = ComboBoxScreenFont.Text
+            ReportGridHelper.ScreenFontName = ComboBoxScreenFont.Text
 
             ' Units and justification are saved from _shortSettingOne and _shortSettingTwo, not
             ' from the values loaded earlier.
@@ -295,7 +295,7 @@ Partial Public Class frmOptionsScreen
             updateoptions.PrinterFont1 = _pageNote
             updateoptions.FontReplacement1 = _pageFooter
             updateoptions.ScreenPoints1 = CSng(ExtractNumber(_pageNote))
-            updateoptions.ScreenFont1 = ReportGridHelper.StatusText
+            updateoptions.ScreenFont1 = ReportGridHelper.ScreenFontName
             updateoptions.PrinterFont2 = _stringSettingEleven
             updateoptions.FontReplacement2 = _captionText
             updateoptions.ScreenPoints2 = CSng(ExtractNumber(_stringSettingEleven))
@@ -323,9 +323,9 @@ Partial Public Class frmOptionsScreen
                 updateoptions.IntfQty = 0
             End Try
 
-            ' A new options file is written first only when none exists at ReportTitle. Both paths
+            ' A new options file is written first only when none exists at OptionsFilePath. Both paths
             ' then update it.
-            If Not IO.File.Exists(ReportGridHelper.ReportTitle) Then
+            If Not IO.File.Exists(ReportGridHelper.OptionsFilePath) Then
                 updateoptions.WriteNewOptionsFile()
             End If
             updateoptions.UpdateOptionsFile()

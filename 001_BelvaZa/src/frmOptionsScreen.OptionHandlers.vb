@@ -80,7 +80,7 @@ Partial Public Class frmOptionsScreen
             ' The size is lowered before the first measurement, so the largest size returned is
             ' 39.975.
             FontVal = CSng(FontVal - 0.025)
-            NewFont = New Font(ReportGridHelper.StatusText, FontVal, FontStyle.Regular, GraphicsUnit.Point)
+            NewFont = New Font(ReportGridHelper.ScreenFontName, FontVal, FontStyle.Regular, GraphicsUnit.Point)
             ' The test font is set on the label only for this pass; TestFont holds the original so
             ' it can be put back after measuring.
             CalcSizeLabel.Font = NewFont
@@ -101,10 +101,10 @@ Partial Public Class frmOptionsScreen
     Private UserFile As New clsUserOptionsFile
     Private Sub LoadOptions()
         Try
-            If File.Exists(ReportGridHelper.ReportTitle) Then
+            If File.Exists(ReportGridHelper.OptionsFilePath) Then
                 Dim FileRead As Boolean = UserFile.ReadOptionsFile()
-                TextBoxLabelsForms.Text = ReportGridHelper.MergeFilePath
-                TextBoxGraphicFiles.Text = ReportGridHelper.FormName
+                TextBoxLabelsForms.Text = ReportGridHelper.LabelsFormsPath
+                TextBoxGraphicFiles.Text = ReportGridHelper.GraphicFilesPath
                 _lookupTextThree = UserFile.FontName
                 LabelFont.Text = _lookupTextThree
                 _floatSettingOne = UserFile.FontPoints
@@ -249,10 +249,10 @@ Partial Public Class frmOptionsScreen
     Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub ValidateGraphicFolder(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxGraphicFiles.Leave
-        ' Directory.Exists returns False for an empty path, so an empty box also clears FormName.
+        ' Directory.Exists returns False for an empty path, so an empty box also clears GraphicFilesPath.
         If Not Directory.Exists(TextBoxGraphicFiles.Text) Then
             Dim result As MsgBoxResult = MsgBox("Form & Label Directory needs to be included in Preference Options", MsgBoxStyle.Exclamation, "Directory Missing")
-            ReportGridHelper.FormName = ""
+            ReportGridHelper.GraphicFilesPath = ""
             TextBoxGraphicFiles.Text = ""
 
         End If
@@ -366,11 +366,12 @@ Partial Public Class frmOptionsScreen
     End Sub
 
     Private Sub OnBrowseLabelsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowseData.Click
-        ' Only a chosen folder replaces the box and the merge path; Cancel leaves both as they were.
+        ' Only a chosen folder replaces the box and the labels and forms folder; Cancel leaves both
+        ' as they were.
         Dim Result As DialogResult = FolderBrowserDialog1.ShowDialog
         If Result = DialogResult.OK Then
             TextBoxLabelsForms.Text = FolderBrowserDialog1.SelectedPath
-            ReportGridHelper.MergeFilePath = TextBoxLabelsForms.Text
+            ReportGridHelper.LabelsFormsPath = TextBoxLabelsForms.Text
         End If
 
     End Sub
@@ -406,8 +407,8 @@ Partial Public Class frmOptionsScreen
     Private Sub OnOkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, ExitToolStripMenuItem.Click
         ' Tag is set before Close so the folder check in OnTagValidate no longer runs.
         Me.Tag = Button2.Tag
-        ReportGridHelper.MergeFilePath = _stringSettingOne
-        ReportGridHelper.FormName = _stringSettingTwo
+        ReportGridHelper.LabelsFormsPath = _stringSettingOne
+        ReportGridHelper.GraphicFilesPath = _stringSettingTwo
         Me.Close()
 
     End Sub
@@ -550,22 +551,22 @@ Partial Public Class frmOptionsScreen
             CreateFolder = True
         Else
             Result = MsgBoxResult.Ok
-            ReportGridHelper.MergeFilePath = LabelsFolder
+            ReportGridHelper.LabelsFormsPath = LabelsFolder
         End If
 
         If Result = MsgBoxResult.Ok And CreateFolder Then
-            ReportGridHelper.MergeFilePath = LabelsFolder
+            ReportGridHelper.LabelsFormsPath = LabelsFolder
             Try
                 Dim DefaultForms As New clsCareForm
                 ' CreateDirectory does nothing if the folder already exists. It returns the full
                 ' path, which replaces the typed one.
-                ReportGridHelper.MergeFilePath = Directory.CreateDirectory(ReportGridHelper.MergeFilePath).FullName
+                ReportGridHelper.LabelsFormsPath = Directory.CreateDirectory(ReportGridHelper.LabelsFormsPath).FullName
                 Dim CreateResult As Object = DefaultForms.CreateDefaultForms()
                 PopulateFormFontCombo()
             Catch ex As IOException
                 ' On an IO failure the path is cleared and Cancel is returned, so the caller sees
                 ' that nothing was created.
-                ReportGridHelper.MergeFilePath = ""
+                ReportGridHelper.LabelsFormsPath = ""
                 MessageBox.Show("", "Directory Missing", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Result = MsgBoxResult.Cancel
             End Try

@@ -56,8 +56,8 @@ Public Class frmPicturePanel
         ' Size is pixels divided by the image's dots per inch, times the unit factor. For example,
         ' 300 px at 96 dpi in centimetres gives 2.54 * 300 / 96 = 7.94. The horizontal resolution
         ' is used for height too.
-        ImageHeight.Text = (UnitsPerInch * ImageRawHeight / ReportGridHelper.CurrentPage).ToString("0.00")
-        ImageWidth.Text = (UnitsPerInch * ImageRawWidth / ReportGridHelper.CurrentPage).ToString("0.00")
+        ImageHeight.Text = (UnitsPerInch * ImageRawHeight / ReportGridHelper.ImageDpi).ToString("0.00")
+        ImageWidth.Text = (UnitsPerInch * ImageRawWidth / ReportGridHelper.ImageDpi).ToString("0.00")
 
     End Sub
     Private Sub ButtonGetImage_Click(sender As System.Object, e As System.EventArgs) Handles ButtonGetImage.Click
@@ -72,7 +72,7 @@ Public Class frmPicturePanel
                 PicFileName = OpenFileDialog1.FileName
                 ' This must be set before GetUnscaledDim, which divides by it. The resolution is
                 ' rounded to a whole number here.
-                ReportGridHelper.CurrentPage = CInt(PictureBox1.Image.HorizontalResolution)
+                ReportGridHelper.ImageDpi = CInt(PictureBox1.Image.HorizontalResolution)
                 GetUnscaledDim()
                 ImageNewHeight.Enabled = True
                 ImageNewWidth.Enabled = True

@@ -108,14 +108,14 @@ Public Class frmPrintNormal
         Call klearDataGridViewPrintNormal()
         If selectedMerge <> "LastPrintJob" Then
             ' load new merge file for printing label
-            Dim bResetVarlog As Boolean = thisMerge.ReadMergeFileBase(selectedMerge, ReportGridHelper.MergeFilePath) 'read new base file
-            Dim iCount As Integer = thisMerge.CountLabels(selectedMerge, ReportGridHelper.MergeFilePath) 'check data base
+            Dim bResetVarlog As Boolean = thisMerge.ReadMergeFileBase(selectedMerge, ReportGridHelper.LabelsFormsPath) 'read new base file
+            Dim iCount As Integer = thisMerge.CountLabels(selectedMerge, ReportGridHelper.LabelsFormsPath) 'check data base
             l_count = thisMerge.LabelRowCount
         Else
-            ' The last job is read from the SelectedItem folder, the same place PrintMI_Click
-            ' saves it, while named merges come from MergeFilePath.
-            Dim bResetVarlog As Boolean = thisMerge.ReadMergeFileBase(selectedMerge, CStr(ReportGridHelper.SelectedItem)) 'read new base file
-            Dim iCount As Integer = thisMerge.CountLabels(selectedMerge, CStr(ReportGridHelper.SelectedItem)) 'check data base
+            ' The last job is read from the DataRootPath folder, the same place PrintMI_Click
+            ' saves it, while named merges come from LabelsFormsPath.
+            Dim bResetVarlog As Boolean = thisMerge.ReadMergeFileBase(selectedMerge, CStr(ReportGridHelper.DataRootPath)) 'read new base file
+            Dim iCount As Integer = thisMerge.CountLabels(selectedMerge, CStr(ReportGridHelper.DataRootPath)) 'check data base
             l_count = thisMerge.LabelRowCount
         End If
 
@@ -126,9 +126,9 @@ Public Class frmPrintNormal
         While j < l_count And blnReadMerge 'stop at the first row without data
             blnReadMerge = False
             If selectedMerge <> "LastPrintJob" Then
-                thisMerge.ReadMergeFileLine(selectedMerge, j, ReportGridHelper.MergeFilePath)
+                thisMerge.ReadMergeFileLine(selectedMerge, j, ReportGridHelper.LabelsFormsPath)
             Else
-                thisMerge.ReadMergeFileLine(selectedMerge, j, CStr(ReportGridHelper.SelectedItem))
+                thisMerge.ReadMergeFileLine(selectedMerge, j, CStr(ReportGridHelper.DataRootPath))
             End If
             DataGridViewPrintNormal.Rows(j).Cells(0).Value = thisMerge.Qty
             DataGridViewPrintNormal.Rows(j).Cells(1).Value = thisMerge.Var(0)
@@ -301,8 +301,8 @@ Public Class frmPrintNormal
         thisMerge.Name = "LastPrintJob"
         ' The previous last job is deleted and rebuilt, so LastPrintJob always matches the grid as
         ' it was last printed or previewed.
-        Dim bDeleted As Boolean = MergeFile.DeleteMergeFile("LastPrintJob", CStr(ReportGridHelper.SelectedItem))
-        bSaved = thisMerge.SaveNewMergeFileBase(CStr(ReportGridHelper.SelectedItem))
+        Dim bDeleted As Boolean = MergeFile.DeleteMergeFile("LastPrintJob", CStr(ReportGridHelper.DataRootPath))
+        bSaved = thisMerge.SaveNewMergeFileBase(CStr(ReportGridHelper.DataRootPath))
         ' Moving the current cell commits a pending edit, so the loop below reads the typed value
         ' rather than the old one.
         If DataGridViewPrintNormal.IsCurrentRowDirty Then
@@ -339,7 +339,7 @@ Public Class frmPrintNormal
                 strVars(8) = CStr(.Cells(9).Value)
                 strVars(9) = CStr(.Cells(10).Value)
             End With
-            Dim bLineSaved As Boolean = thisMerge.SaveNewMergefileLine(strVars, iRow, CStr(ReportGridHelper.SelectedItem))
+            Dim bLineSaved As Boolean = thisMerge.SaveNewMergefileLine(strVars, iRow, CStr(ReportGridHelper.DataRootPath))
             iRow += 1
             bSaved = True
         End While
@@ -385,7 +385,7 @@ Public Class frmPrintNormal
     End Sub
 
     Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTSB.Click
-        Help.ShowHelp(Me, ReportGridHelper.LabelName, HelpNavigator.Topic, "frmPrintNormal.htm")
+        Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, "frmPrintNormal.htm")
     End Sub
 
     ''' <summary>
@@ -424,6 +424,6 @@ Public Class frmPrintNormal
     End Sub
 
     Private Sub HelpMI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMI.Click
-        Help.ShowHelp(Me, ReportGridHelper.LabelName)
+        Help.ShowHelp(Me, ReportGridHelper.HelpFilePath)
     End Sub
 End Class

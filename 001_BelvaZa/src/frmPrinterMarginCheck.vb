@@ -28,7 +28,7 @@ Public Class frmPrinterMarginCheck
         InitializeComponent()
         AddHandler Microsoft.Win32.SystemEvents.UserPreferenceChanged, AddressOf SystemEvents_UserPreferenceChanged
         Me.Font = System.Drawing.SystemFonts.IconTitleFont
-        Me.HelpProvider1.HelpNamespace = Global.App.Reporting.ReportGridHelper.LabelName
+        Me.HelpProvider1.HelpNamespace = Global.App.Reporting.ReportGridHelper.HelpFilePath
         'Add any initialization after the InitializeComponent() call.
         Dim fileUnits As clsUserOptionsFile
         fileUnits = New clsUserOptionsFile

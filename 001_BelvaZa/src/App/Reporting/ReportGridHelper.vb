@@ -4,28 +4,28 @@ Module ReportGridHelper
     Public Const NegativeSeed As Long = _
         -1544223379, LimitValue As Long = &HE233, GapSmall As Long = &H2A, _
         GapMedium As Long = &H2B, ScreenMargin As Integer = &H70
-    Public CurrentPage, PageCount, CopyCount As Integer
+    Public ImageDpi, ScreenDpiX, ScreenDpiY As Integer
     Public ShowPreview As Boolean = False
     Public PrintUnits As Short
 
 #Region "Printing support"
-    Friend MergeFilePath As String
-    Friend FormName As String
-    Friend SelectedItem As Object
-    Friend ReportTitle As String
-    Friend LabelName As String
-    Friend ProfileName As String
+    Friend LabelsFormsPath As String
+    Friend GraphicFilesPath As String
+    Friend DataRootPath As Object
+    Friend OptionsFilePath As String
+    Friend HelpFilePath As String
+    Friend PrintBackgroundCode As String
 
     'Files Things
-    Friend PrinterName As String
-    Friend IsDirty As Boolean
+    Friend BackgroundLayoutCode As String
+    Friend PreviewKeyPressed As Boolean
 
     'Merge things
-    Friend StatusText As String
+    Friend ScreenFontName As String
     Friend IsPrinting As Boolean
 
     Friend IsLoaded As Boolean
-    Friend PageLabels(100) As String
+    Friend SelectedCuts(100) As String
     Friend CellBuffer(100, 10) As Object 'Stores the copied row
     Friend PrinterDialog As New PrintDialog
 #End Region
@@ -119,7 +119,7 @@ Module ReportGridHelper
                 Dim careLabel As New clsCareLabel
                 items = careLabel.GetLabelsList()
             Case 2
-                items = MergeFile.GetMergeList(MergeFilePath)
+                items = MergeFile.GetMergeList(LabelsFormsPath)
             Case Else
                 Dim careForm As New clsCareForm
                 items = careForm.GetFormsList()
