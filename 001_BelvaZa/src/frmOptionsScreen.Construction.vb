@@ -16,7 +16,7 @@ Partial Public Class frmOptionsScreen
         ' Adds one name per installed font family; the list holds names only, so a selection has
         ' to be turned back into a family by name.
         For Each family As FontFamily In FontFamily.Families
-            Dim index As Integer = ComboBoxScreenFont.Items.Add(family.Name)
+            ComboBoxScreenFont.Items.Add(family.Name)
         Next
     End Sub
 
@@ -41,43 +41,43 @@ Partial Public Class frmOptionsScreen
 #Region "Properties"
     'Required by the Windows Form Designer
 
-    Dim _lookupTextOne As String = ""
-    Dim _lookupTextTwo As String = ""
-    Dim _lookupTextThree As String = ""
+    Dim _defaultForm As String = ""
+    Dim _defaultLabel As String = ""
+    Dim _fontName As String = ""
 
-    Dim _fontStyleIndex As Short = 0
-    Dim _intSettingOne As Integer = 100
-    Dim _intSettingTwo As Integer = 100
-    Dim _intSettingThree As Integer = 100
-    Dim _floatSettingOne As Single = 0
+    Dim _units As Short = 0
+    Dim _careSmall As Integer = 100
+    Dim _careMed As Integer = 100
+    Dim _careLg As Integer = 100
+    Dim _fontPoints As Single = 0
 
     Dim _boldFlag As Short = 0
-    Dim _alignmentMode As Short = 0
-    Dim _borderStyle As Short = 0
-    Dim _shortSettingSeven As Short = 0
+    Dim _underlineFlag As Short = 0
+    Dim _italicFlag As Short = 0
+    Dim _justification As Short = 0
 
-    Dim _lookupTextFour As String = ""
+    Dim _printerName As String = ""
 
-    Dim _pageTitle As String = String.Empty
-    Dim _pageNote As String = String.Empty
-    Dim _pageFooter As String = String.Empty
-    Dim _floatSettingTwo As Single = 0
+    Dim _dotMatrixPrinter As String = String.Empty
+    Dim _printerFont1 As String = String.Empty
+    Dim _fontReplacement1 As String = String.Empty
+    Dim _screenPoints1 As Single = 0
 
-    Dim _headerText As String = String.Empty
-    Dim _stringSettingEleven As String = String.Empty
-    Dim _captionText As String = String.Empty
-    Dim _floatSettingThree As Single = 0
+    Dim _screenFont1 As String = String.Empty
+    Dim _printerFont2 As String = String.Empty
+    Dim _fontReplacement2 As String = String.Empty
+    Dim _screenPoints2 As Single = 0
 
-    Dim _itemLabel As String = String.Empty
-    Dim _itemHint As String = String.Empty
-    Dim _itemTooltip As String = String.Empty
-    Dim _floatSettingFour As Single = 0
+    Dim _screenFont2 As String = String.Empty
+    Dim _printerFont3 As String = String.Empty
+    Dim _fontReplacement3 As String = String.Empty
+    Dim _screenPoints3 As Single = 0
 
-    Dim _rowLabel As String = String.Empty
-    Dim _rowHint As String = String.Empty
-    Dim _rowNote As String = String.Empty
-    Dim _rowCaption As String = String.Empty
-    Dim _rowFooter As String = String.Empty
+    Dim _screenFont3 As String = String.Empty
+    Dim _intfUid As String = String.Empty
+    Dim _intfPass As String = String.Empty
+    Dim _intfServer As String = String.Empty
+    Dim _intfDB As String = String.Empty
 #End Region
 
 End Class

@@ -19,9 +19,8 @@ Partial Public Class frmOptionsScreen
         End Select
     End Sub
 
-    Private Sub ShowCurrentDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click
-        Dim blah As System.Windows.Forms.DialogResult
-        blah = frmSplashScreen1.ShowDialog
+    Private Sub ShowAboutBox(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click
+        frmSplashScreen1.ShowDialog()
     End Sub
 
     ''' <summary>
@@ -38,23 +37,23 @@ Partial Public Class frmOptionsScreen
 
     Private Sub SyncUnderlineFlag(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxUnderline.CheckedChanged
         If CheckBoxUnderline.Checked = True Then
-            _alignmentMode = 1
+            _underlineFlag = 1
         Else
-            _alignmentMode = 0
+            _underlineFlag = 0
         End If
     End Sub
 
     Private Sub SyncItalicFlag(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxItalic.CheckedChanged
         If CheckBoxItalic.Checked = True Then
-            _borderStyle = 1
+            _italicFlag = 1
         Else
-            _borderStyle = 0
+            _italicFlag = 0
         End If
     End Sub
 
     Private Sub UpdateSelectedPoints(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownPoints.ValueChanged
         ' The Decimal value from the spinner is narrowed to Single.
-        _floatSettingOne = NumericUpDownPoints.Value
+        _fontPoints = NumericUpDownPoints.Value
     End Sub
 
     Private Sub SaveGraphicFilesPath(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxGraphicFiles.TextChanged
@@ -145,11 +144,11 @@ Partial Public Class frmOptionsScreen
     End Sub
 
     Private Sub SelectPrinter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPrinterBTN.Click
-        Dim blah As DialogResult = PrintDialog1.ShowDialog
+        Dim result As DialogResult = PrintDialog1.ShowDialog
 
         'determine outcome 
 
-        Select Case blah
+        Select Case result
             ' Cancel leaves the printer name and the loaded fonts as they were.
             Case DialogResult.Cancel
                 'Cancel button was clicked.
@@ -163,6 +162,6 @@ Partial Public Class frmOptionsScreen
     End Sub
 
     Private Sub UpdateVarCount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
-        _intSettingFive = CInt(NumericUpDown1.Value)
+        _varCount = CInt(NumericUpDown1.Value)
     End Sub
 End Class

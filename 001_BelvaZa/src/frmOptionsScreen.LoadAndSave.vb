@@ -32,10 +32,10 @@ Partial Public Class frmOptionsScreen
         ' End Using disposes the key object even when a call inside throws.
         Using GaiaObject As New clsSentinelKey
             Dim lObject As New clsSentinelKeysLicense
-            _stringSettingOne = ReportGridHelper.LabelsFormsPath
-            _stringSettingTwo = ReportGridHelper.GraphicFilesPath
+            _originalLabelsFolder = ReportGridHelper.LabelsFormsPath
+            _originalGraphicsFolder = ReportGridHelper.GraphicFilesPath
             LoadOptions()
-            LabelFont.Text = _lookupTextThree
+            LabelFont.Text = _fontName
             _dataTabPage = TabControl1.TabPages(4)
             ' A reference to the fifth tab is kept in _dataTabPage before it is removed. Any tabs
             ' after it then move down one index.
@@ -54,24 +54,24 @@ Partial Public Class frmOptionsScreen
         End Using
         ' The database controls are filled only when the stored flag is exactly 1. Otherwise they
         ' keep their designer values.
-        If _intSettingSeven = 1 Then
+        If _intfEnabled = 1 Then
             EnableDataCKB.Checked = True
-            If _intSettingEight = 0 Then
+            If _intfAuth = 0 Then
                 WindowsAuthRB.Checked = True
             Else
                 SQLAuthRB.Checked = True
             End If
-            UserTB.Text = _rowHint
-            PassTB.Text = _rowNote
-            ServerTB.Text = _rowCaption
-            DatabaseTB.Text = _rowFooter
+            UserTB.Text = _intfUid
+            PassTB.Text = _intfPass
+            ServerTB.Text = _intfServer
+            DatabaseTB.Text = _intfDB
 
-            If _intSettingNine = 0 Then
+            If _intfExtra = 0 Then
                 ExtraPercentCKB.Checked = True
             Else
                 ExtraQtyCKB.Checked = True
             End If
-            ByteAmountMTB.Text = Format(_intSettingTen, "")
+            ByteAmountMTB.Text = Format(_intfQty, "")
 
             If _cutFlag = 0 Then
                 ByBundleRB.Checked = True
@@ -83,33 +83,33 @@ Partial Public Class frmOptionsScreen
 
         ' Only an out-of-range size is caught, and it falls back to 8 points.
         Try
-            NumericUpDownPoints.Value = _floatSettingOne
+            NumericUpDownPoints.Value = _fontPoints
         Catch ex As ArgumentOutOfRangeException
             NumericUpDownPoints.Value = 8
         End Try
         CheckBoxBold.Checked = (_boldFlag = 1)
-        CheckBoxItalic.Checked = (_borderStyle = 1)
-        CheckBoxUnderline.Checked = (_alignmentMode = 1)
+        CheckBoxItalic.Checked = (_italicFlag = 1)
+        CheckBoxUnderline.Checked = (_underlineFlag = 1)
         ' Any value other than Center or Right shows as left justified.
-        Select Case _shortSettingSeven
-            Case CInt(enumTextAlign.Center)
+        Select Case _justification
+            Case enumTextAlign.Center
                 RadioJustC.Checked = True
-            Case CInt(enumTextAlign.Right)
+            Case enumTextAlign.Right
                 RadioJustR.Checked = True
             Case Else
                 RadioJustL.Checked = True
         End Select
         ' Any value other than centimeters or millimeters shows as inches.
-        Select Case _fontStyleIndex
-            Case CInt(enumUnits.Centimeters)
+        Select Case _units
+            Case enumUnits.Centimeters
                 RadioButtonCM.Checked = True
-            Case CInt(enumUnits.Millimeters)
+            Case enumUnits.Millimeters
                 RadioButtonMM.Checked = True
             Case Else
                 RadioButtonInch.Checked = True
         End Select
         ' A value outside 0 to 2 leaves these radio buttons as the designer set them.
-        Select Case _intSettingFour
+        Select Case _varAction
             Case 0
                 RadioButtonDoNothing.Checked = True
             Case 1
@@ -117,7 +117,7 @@ Partial Public Class frmOptionsScreen
             Case 2
                 RadioButtonNewPage.Checked = True
         End Select
-        Select Case _intSettingSix
+        Select Case _formChange
             Case 0
                 RadioButton1.Checked = True
             Case 1
@@ -125,74 +125,74 @@ Partial Public Class frmOptionsScreen
             Case 2
                 RadioButton3.Checked = True
         End Select
-        MaskedTextCareSmall.Text = Format(_intSettingOne, MaskedTextCareSmall.Mask)
-        MaskedTextCareMed.Text = Format(_intSettingTwo, MaskedTextCareMed.Mask)
-        MaskedTextCareLg.Text = Format(_intSettingThree, MaskedTextCareLg.Mask)
-        NumericUpDown1.Value = _intSettingFive
+        MaskedTextCareSmall.Text = Format(_careSmall, MaskedTextCareSmall.Mask)
+        MaskedTextCareMed.Text = Format(_careMed, MaskedTextCareMed.Mask)
+        MaskedTextCareLg.Text = Format(_careLg, MaskedTextCareLg.Mask)
+        NumericUpDown1.Value = _varCount
         ' With no labels and forms folder, PanelPath is brought to the front instead of filling the
         ' form combo.
         If ReportGridHelper.LabelsFormsPath = "" Or ReportGridHelper.LabelsFormsPath Is Nothing Then
             PanelPath.BringToFront()
         Else
-            PopulateFormFontCombo()
+            PopulateFormOrLabelCombo()
         End If
 
-        DMPrinterTB.Text = _pageTitle
-        If Not (_pageTitle = String.Empty) Then
+        DMPrinterTB.Text = _dotMatrixPrinter
+        If Not (_dotMatrixPrinter = String.Empty) Then
             LoadPrinterFonts()
         End If
 
         ' Up to three saved printer fonts move from ListBox1 to ListBox2 in slot order. This keeps
         ' the same order when they are saved back.
-        If _pageNote <> String.Empty Then
-            ListBox2.Items.Add(_pageNote)
-            ListBox1.Items.Remove(_pageNote)
+        If _printerFont1 <> String.Empty Then
+            ListBox2.Items.Add(_printerFont1)
+            ListBox1.Items.Remove(_printerFont1)
         End If
-        If _stringSettingEleven <> String.Empty Then
-            ListBox2.Items.Add(_stringSettingEleven)
-            ListBox1.Items.Remove(_stringSettingEleven)
+        If _printerFont2 <> String.Empty Then
+            ListBox2.Items.Add(_printerFont2)
+            ListBox1.Items.Remove(_printerFont2)
         End If
-        If _itemHint <> String.Empty Then
-            Dim i As Integer = ListBox2.Items.Add(_itemHint)
-            ListBox1.Items.Remove(_itemHint)
+        If _printerFont3 <> String.Empty Then
+            ListBox2.Items.Add(_printerFont3)
+            ListBox1.Items.Remove(_printerFont3)
         End If
         ComboBoxScreenFont.Text = ReportGridHelper.ScreenFontName
         ' The substitution fields are cleared once the controls hold them. Saving rebuilds them
         ' from ListBox2.
-        ResetOptionValues()
+        ClearFontSubstitutions()
     End Sub
 
     ''' <summary>
     ''' Each group of four fields is one substitution slot: three strings go empty and one number
     ''' goes to 0.
     ''' </summary>
-    Private Sub ResetOptionValues()
-        _pageNote = String.Empty
-        _pageFooter = String.Empty
-        _floatSettingTwo = 0
-        _headerText = String.Empty
+    Private Sub ClearFontSubstitutions()
+        _printerFont1 = String.Empty
+        _fontReplacement1 = String.Empty
+        _screenPoints1 = 0
+        _screenFont1 = String.Empty
 
-        _stringSettingEleven = String.Empty
-        _captionText = String.Empty
-        _floatSettingThree = 0
-        _itemLabel = String.Empty
+        _printerFont2 = String.Empty
+        _fontReplacement2 = String.Empty
+        _screenPoints2 = 0
+        _screenFont2 = String.Empty
 
-        _itemHint = String.Empty
-        _itemTooltip = String.Empty
-        _floatSettingFour = 0
-        _rowLabel = String.Empty
+        _printerFont3 = String.Empty
+        _fontReplacement3 = String.Empty
+        _screenPoints3 = 0
+        _screenFont3 = String.Empty
     End Sub
 
-    Private Sub PopulateFormFontCombo()
+    Private Sub PopulateFormOrLabelCombo()
         If Not String.IsNullOrEmpty(ReportGridHelper.LabelsFormsPath) Then
             If ReportGridHelper.LabelsFormsPath <> "" Then
                 ComboBoxForm.Items.Clear()
                 ' Forms use mode 0 with the default form, and labels use mode 1 with the default
                 ' label.
                 If RadioButtonForm.Checked Then
-                    ReportGridHelper.FillComboBox(ComboBoxForm, 0, _lookupTextOne)
+                    ReportGridHelper.FillComboBox(ComboBoxForm, 0, _defaultForm)
                 Else
-                    ReportGridHelper.FillComboBox(ComboBoxForm, 1, _lookupTextTwo)
+                    ReportGridHelper.FillComboBox(ComboBoxForm, 1, _defaultLabel)
                 End If
             End If
         End If
@@ -212,19 +212,19 @@ Partial Public Class frmOptionsScreen
 
         If result = MsgBoxResult.Ok Then
 
-            ResetOptionValues()
+            ClearFontSubstitutions()
 
             Dim nostr As String = String.Empty
             Dim updateoptions As clsUserOptionsFile
             ' Substitutions are rebuilt only when the dot-matrix printer box has non-blank text.
             ' Otherwise the reset above leaves them empty.
             If Not Trim(DMPrinterTB.Text) = nostr Then
-                _pageNote = nostr
-                _pageFooter = nostr
-                _stringSettingEleven = nostr
-                _captionText = nostr
-                _itemHint = nostr
-                _itemTooltip = nostr
+                _printerFont1 = nostr
+                _fontReplacement1 = nostr
+                _printerFont2 = nostr
+                _fontReplacement2 = nostr
+                _printerFont3 = nostr
+                _fontReplacement3 = nostr
                 ' With an empty ListBox2, n is -1 and the loop does not run. Item 0 fills slot 1
                 ' and item 1 fills slot 2. Every later item overwrites slot 3, so only the last
                 ' one is kept.
@@ -232,28 +232,28 @@ Partial Public Class frmOptionsScreen
                 For i = 0 To n
                     Select Case i
                         Case 0
-                            _pageNote = ListBox2.Items.Item(i).ToString
+                            _printerFont1 = ListBox2.Items.Item(i).ToString
                             ' Each name is wrapped in tildes, for example Arial becomes ~Arial~.
                             sb.Append("~")
-                            sb.Append(_pageNote)
+                            sb.Append(_printerFont1)
                             sb.Append("~")
-                            _pageFooter = sb.ToString
+                            _fontReplacement1 = sb.ToString
                             ' The builder is emptied so the next slot does not carry over this
                             ' text.
                             sb.Remove(0, sb.Length)
                         Case 1
-                            _stringSettingEleven = ListBox2.Items.Item(i).ToString
+                            _printerFont2 = ListBox2.Items.Item(i).ToString
                             sb.Append("~")
-                            sb.Append(_stringSettingEleven)
+                            sb.Append(_printerFont2)
                             sb.Append("~")
-                            _captionText = sb.ToString
+                            _fontReplacement2 = sb.ToString
                             sb.Remove(0, sb.Length)
                         Case Else
-                            _itemHint = ListBox2.Items.Item(i).ToString
+                            _printerFont3 = ListBox2.Items.Item(i).ToString
                             sb.Append("~")
-                            sb.Append(_itemHint)
+                            sb.Append(_printerFont3)
                             sb.Append("~")
-                            _itemTooltip = sb.ToString
+                            _fontReplacement3 = sb.ToString
                             sb.Remove(0, sb.Length)
                     End Select
 
@@ -262,20 +262,20 @@ Partial Public Class frmOptionsScreen
 
             ReportGridHelper.ScreenFontName = ComboBoxScreenFont.Text
 
-            ' Units and justification are saved from _shortSettingOne and _shortSettingTwo, not
-            ' from the values loaded earlier.
-            _fontStyleIndex = _shortSettingOne
-            _shortSettingSeven = _shortSettingTwo
+            ' Units and justification are saved from _selectedUnits and _selectedJustification,
+            ' not from the values loaded earlier.
+            _units = _selectedUnits
+            _justification = _selectedJustification
             updateoptions = New clsUserOptionsFile With _
-            {.FontName = _lookupTextThree, _
-             .FontPoints = _floatSettingOne, _
+            {.FontName = _fontName, _
+             .FontPoints = _fontPoints, _
              .FontBold = _boldFlag, _
-             .FontItalic = _borderStyle, _
-             .FontUnderline = _alignmentMode, _
-             .Just = _shortSettingSeven, _
-             .Units = _fontStyleIndex, _
-             .DefaultForm = _lookupTextOne, _
-             .DefaultLabel = _lookupTextTwo, _
+             .FontItalic = _italicFlag, _
+             .FontUnderline = _underlineFlag, _
+             .Just = _justification, _
+             .Units = _units, _
+             .DefaultForm = _defaultForm, _
+             .DefaultLabel = _defaultLabel, _
              .CalVal = UserFile.CalVal, .BarcodeFont = UserFile.BarcodeFont, .BarcodePoints = UserFile.BarcodePoints, _
              .RecentLabel1 = UserFile.RecentLabel1, .RecentLabel2 = UserFile.RecentLabel2, .RecentLabel3 = UserFile.RecentLabel3 _
             }
@@ -284,24 +284,24 @@ Partial Public Class frmOptionsScreen
             Else
                 updateoptions.FormOrLabel = 1
             End If
-            updateoptions.CareSmall = _intSettingOne
-            updateoptions.CareMed = _intSettingTwo
-            updateoptions.CareLg = _intSettingThree
-            updateoptions.VarAction = _intSettingFour
-            updateoptions.VarCount = _intSettingFive
-            updateoptions.FormChange = _intSettingSix
-            updateoptions.PrinterName = _lookupTextFour
+            updateoptions.CareSmall = _careSmall
+            updateoptions.CareMed = _careMed
+            updateoptions.CareLg = _careLg
+            updateoptions.VarAction = _varAction
+            updateoptions.VarCount = _varCount
+            updateoptions.FormChange = _formChange
+            updateoptions.PrinterName = _printerName
             updateoptions.DotMatrix = DMPrinterTB.Text
-            updateoptions.PrinterFont1 = _pageNote
-            updateoptions.FontReplacement1 = _pageFooter
-            updateoptions.ScreenPoints1 = CSng(ExtractNumber(_pageNote))
+            updateoptions.PrinterFont1 = _printerFont1
+            updateoptions.FontReplacement1 = _fontReplacement1
+            updateoptions.ScreenPoints1 = CSng(ExtractNumber(_printerFont1))
             updateoptions.ScreenFont1 = ReportGridHelper.ScreenFontName
-            updateoptions.PrinterFont2 = _stringSettingEleven
-            updateoptions.FontReplacement2 = _captionText
-            updateoptions.ScreenPoints2 = CSng(ExtractNumber(_stringSettingEleven))
-            updateoptions.PrinterFont3 = _itemHint
-            updateoptions.FontReplacement3 = _itemTooltip
-            updateoptions.ScreenPoints3 = CSng(ExtractNumber(_itemHint))
+            updateoptions.PrinterFont2 = _printerFont2
+            updateoptions.FontReplacement2 = _fontReplacement2
+            updateoptions.ScreenPoints2 = CSng(ExtractNumber(_printerFont2))
+            updateoptions.PrinterFont3 = _printerFont3
+            updateoptions.FontReplacement3 = _fontReplacement3
+            updateoptions.ScreenPoints3 = CSng(ExtractNumber(_printerFont3))
 
 
             If EnableDataCKB.Checked Then updateoptions.IntfEnabled = 1 Else updateoptions.IntfEnabled = 0

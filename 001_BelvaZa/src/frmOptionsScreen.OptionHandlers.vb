@@ -35,11 +35,11 @@ Partial Public Class frmOptionsScreen
         Return NumberFloat
     End Function
     ''' <summary>
-    ''' Returns the largest point size, in steps of 0.025 below 40, at which WantWidth * 2
-    ''' characters of the sample fit the pixel target. WantWidth must be between 0 and 25 so the
+    ''' Returns the largest point size, in steps of 0.025 below 40, at which charsPerInch * 2
+    ''' characters of the sample fit the pixel target. charsPerInch must be between 0 and 25 so the
     ''' Substring stays inside the 50-character sample.
     ''' </summary>
-    Private Function FitFontSize(ByVal WantWidth As Single) As Single
+    Private Function FitFontSize(ByVal charsPerInch As Single) As Single
 
         ' I didn't know how else to solve this problem. In Microsoft Access all I have
         ' to do is get the # of Inches. This might have all been solved with measure
@@ -54,29 +54,29 @@ Partial Public Class frmOptionsScreen
         ' length for a field.
 
         Dim MeasureText As String = "00000000002222222222333333333344444444445555555555"
-        Dim Text As SizeF
+        Dim textSize As SizeF
         Dim NewFont As Font
         Dim TestFont As Font
         Dim FontVal As Single = 40
-        Dim MyBmp As Drawing.Graphics = Graphics.FromHwnd(Me.CalcSizeLabel.Handle)
-        Dim Loop1 As Boolean = True
+        Dim measureGraphics As Drawing.Graphics = Graphics.FromHwnd(Me.CalcSizeLabel.Handle)
+        Dim tooWide As Boolean = True
         Dim TextLength As Integer
         Dim Measure1 As PointF
         Measure1.X = 0
         Measure1.Y = 0
-        ' Two sample characters per unit of width, e.g. a WantWidth of 10 measures the first 20
+        ' Two sample characters per unit of width, e.g. a charsPerInch of 10 measures the first 20
         ' characters.
-        TextLength = CInt(WantWidth * 2)
+        TextLength = CInt(charsPerInch * 2)
         ' Anti-aliasing and pixel units make MeasureString report pixels, the same unit as the
         ' DPI-based target below.
-        MyBmp.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
-        MyBmp.PageUnit = GraphicsUnit.Pixel
+        measureGraphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+        measureGraphics.PageUnit = GraphicsUnit.Pixel
         TestFont = CalcSizeLabel.Font
         ' Store the string to measure outside of while-loop. This should 
         ' greatly decrease the time it takes to complete this routine, reducing the 
         ' number of time a string is created.
         Dim StrMeasure As String = MeasureText.Substring(0, TextLength)
-        While Loop1
+        While tooWide
             ' The size is lowered before the first measurement, so the largest size returned is
             ' 39.975.
             FontVal = CSng(FontVal - 0.025)
@@ -86,14 +86,14 @@ Partial Public Class frmOptionsScreen
             CalcSizeLabel.Font = NewFont
 
             'Use Generic Typographic instead of the MEasureStringValue
-            Text = MyBmp.MeasureString(StrMeasure, NewFont, Measure1, StringFormat.GenericTypographic)
+            textSize = measureGraphics.MeasureString(StrMeasure, NewFont, Measure1, StringFormat.GenericTypographic)
             CalcSizeLabel.Font = TestFont
             NewFont.Dispose()
             ' The target is (DpiX - 14) * 2 pixels, e.g. 164 pixels at 96 DPI. The loop ends only
             ' once the text is narrower than this.
-            If Text.Width < ((MyBmp.DpiX - 14) * 2) Then Loop1 = False
+            If textSize.Width < ((measureGraphics.DpiX - 14) * 2) Then tooWide = False
         End While
-        MyBmp.Dispose()
+        measureGraphics.Dispose()
         Return FontVal
     End Function
 
@@ -102,22 +102,22 @@ Partial Public Class frmOptionsScreen
     Private Sub LoadOptions()
         Try
             If File.Exists(ReportGridHelper.OptionsFilePath) Then
-                Dim FileRead As Boolean = UserFile.ReadOptionsFile()
+                UserFile.ReadOptionsFile()
                 TextBoxLabelsForms.Text = ReportGridHelper.LabelsFormsPath
                 TextBoxGraphicFiles.Text = ReportGridHelper.GraphicFilesPath
-                _lookupTextThree = UserFile.FontName
-                LabelFont.Text = _lookupTextThree
-                _floatSettingOne = UserFile.FontPoints
+                _fontName = UserFile.FontName
+                LabelFont.Text = _fontName
+                _fontPoints = UserFile.FontPoints
                 ' Minimum and Maximum are set before Value, so the stored size is checked against
                 ' 4..78.
                 NumericUpDownPoints.Minimum = 4
                 NumericUpDownPoints.Maximum = 78
 
                 ' A stored size below 4 falls back to 8 instead of the minimum.
-                If _floatSettingOne < 4 Then
-                    _floatSettingOne = 8
+                If _fontPoints < 4 Then
+                    _fontPoints = 8
                 End If
-                NumericUpDownPoints.Value = CDec(_floatSettingOne)
+                NumericUpDownPoints.Value = CDec(_fontPoints)
 
                 _boldFlag = UserFile.FontBold
                 ' Bold, italic and underline are stored as 1 for on; any other value leaves the
@@ -128,43 +128,43 @@ Partial Public Class frmOptionsScreen
                     CheckBoxBold.Checked = False
                 End If
 
-                _borderStyle = UserFile.FontItalic
-                If _borderStyle = 1 Then
+                _italicFlag = UserFile.FontItalic
+                If _italicFlag = 1 Then
                     CheckBoxItalic.Checked = True
                 Else
                     CheckBoxItalic.Checked = False
                 End If
 
-                _alignmentMode = UserFile.FontUnderline
-                If _alignmentMode = 1 Then
+                _underlineFlag = UserFile.FontUnderline
+                If _underlineFlag = 1 Then
                     CheckBoxUnderline.Checked = True
                 Else
                     CheckBoxUnderline.Checked = False
                 End If
 
-                _fontStyleIndex = UserFile.Units
+                _units = UserFile.Units
                 ' Codes other than 0, 1 and 2 leave the radio buttons as they are.
-                Select Case _fontStyleIndex
-                    Case 0
+                Select Case _units
+                    Case enumUnits.Inches
                         RadioButtonInch.Checked = True
-                    Case 1
+                    Case enumUnits.Centimeters
                         RadioButtonCM.Checked = True
-                    Case 2
+                    Case enumUnits.Millimeters
                         RadioButtonMM.Checked = True
                 End Select
 
-                _shortSettingSeven = UserFile.Just
-                Select Case _shortSettingSeven
-                    Case 0
+                _justification = UserFile.Just
+                Select Case _justification
+                    Case enumTextAlign.Left
                         RadioJustL.Checked = True
-                    Case 1
+                    Case enumTextAlign.Center
                         RadioJustC.Checked = True
-                    Case 2
+                    Case enumTextAlign.Right
                         RadioJustR.Checked = True
                 End Select
 
-                _lookupTextOne = UserFile.DefaultForm
-                _lookupTextTwo = UserFile.DefaultLabel
+                _defaultForm = UserFile.DefaultForm
+                _defaultLabel = UserFile.DefaultLabel
 
 
                 If UserFile.FormOrLabel = 0 Then
@@ -174,17 +174,17 @@ Partial Public Class frmOptionsScreen
 
                 End If
 
-                _intSettingOne = UserFile.CareSmall
-                MaskedTextCareSmall.Text = Format(_intSettingOne, MaskedTextCareSmall.Mask)
+                _careSmall = UserFile.CareSmall
+                MaskedTextCareSmall.Text = Format(_careSmall, MaskedTextCareSmall.Mask)
 
-                _intSettingTwo = UserFile.CareMed
-                MaskedTextCareMed.Text = Format(_intSettingTwo, MaskedTextCareMed.Mask)
+                _careMed = UserFile.CareMed
+                MaskedTextCareMed.Text = Format(_careMed, MaskedTextCareMed.Mask)
 
-                _intSettingThree = UserFile.CareLg
-                MaskedTextCareLg.Text = Format(_intSettingThree, MaskedTextCareLg.Mask)
+                _careLg = UserFile.CareLg
+                MaskedTextCareLg.Text = Format(_careLg, MaskedTextCareLg.Mask)
 
-                _intSettingFour = UserFile.VarAction
-                Select Case _intSettingFour
+                _varAction = UserFile.VarAction
+                Select Case _varAction
                     Case 0
                         RadioButtonDoNothing.Checked = True
                     Case 1
@@ -194,9 +194,9 @@ Partial Public Class frmOptionsScreen
 
                 End Select
 
-                _intSettingSix = UserFile.FormChange
+                _formChange = UserFile.FormChange
 
-                Select Case _intSettingSix
+                Select Case _formChange
                     Case 0
                         RadioButton1.Checked = True
                     Case 1
@@ -205,27 +205,27 @@ Partial Public Class frmOptionsScreen
                         RadioButton3.Checked = True
                 End Select
 
-                _intSettingFive = UserFile.VarCount
-                _lookupTextFour = UserFile.PrinterName
-                _pageTitle = UserFile.DotMatrix
-                _pageNote = UserFile.PrinterFont1
-                _pageFooter = UserFile.FontReplacement1
-                _floatSettingTwo = UserFile.ScreenPoints1
-                _headerText = UserFile.ScreenFont1
-                _stringSettingEleven = UserFile.PrinterFont2
-                _captionText = UserFile.FontReplacement2
-                _floatSettingThree = UserFile.ScreenPoints2
-                _itemHint = UserFile.PrinterFont3
-                _itemTooltip = UserFile.FontReplacement3
-                _floatSettingFour = UserFile.ScreenPoints3
-                _intSettingSeven = UserFile.IntfEnabled
-                _intSettingEight = UserFile.IntfAuth
-                _rowHint = UserFile.IntfUid
-                _rowNote = UserFile.IntfPass
-                _rowCaption = UserFile.IntfServer
-                _rowFooter = UserFile.IntfDB
-                _intSettingNine = UserFile.IntfExtra
-                _intSettingTen = UserFile.IntfQty
+                _varCount = UserFile.VarCount
+                _printerName = UserFile.PrinterName
+                _dotMatrixPrinter = UserFile.DotMatrix
+                _printerFont1 = UserFile.PrinterFont1
+                _fontReplacement1 = UserFile.FontReplacement1
+                _screenPoints1 = UserFile.ScreenPoints1
+                _screenFont1 = UserFile.ScreenFont1
+                _printerFont2 = UserFile.PrinterFont2
+                _fontReplacement2 = UserFile.FontReplacement2
+                _screenPoints2 = UserFile.ScreenPoints2
+                _printerFont3 = UserFile.PrinterFont3
+                _fontReplacement3 = UserFile.FontReplacement3
+                _screenPoints3 = UserFile.ScreenPoints3
+                _intfEnabled = UserFile.IntfEnabled
+                _intfAuth = UserFile.IntfAuth
+                _intfUid = UserFile.IntfUid
+                _intfPass = UserFile.IntfPass
+                _intfServer = UserFile.IntfServer
+                _intfDB = UserFile.IntfDB
+                _intfExtra = UserFile.IntfExtra
+                _intfQty = UserFile.IntfQty
                 _cutFlag = UserFile.PrintBy
                 ' PrintBy 0 means by cut; any other value selects by bundle.
                 If _cutFlag = 0 Then
@@ -237,8 +237,8 @@ Partial Public Class frmOptionsScreen
             Else
                 ' With no options file, the folder boxes fall back to the values already held in
                 ' the form.
-                TextBoxLabelsForms.Text = _stringSettingOne
-                TextBoxGraphicFiles.Text = _stringSettingTwo
+                TextBoxLabelsForms.Text = _originalLabelsFolder
+                TextBoxGraphicFiles.Text = _originalGraphicsFolder
 
             End If
         Catch ex As System.InvalidCastException
@@ -271,7 +271,7 @@ Partial Public Class frmOptionsScreen
     Private Sub OnCareLgChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub OnTagValidate(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxLabelsForms.Leave
+    Private Sub OnLabelsFolderLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxLabelsForms.Leave
         ' The folder is checked only while Tag is empty. After OK sets Tag, later Leave events
         ' skip the check.
         If Me.Tag = "" Then
@@ -281,33 +281,33 @@ Partial Public Class frmOptionsScreen
 
     Private Sub OnCareMaskLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextCareLg.Leave, MaskedTextCareMed.Leave, MaskedTextCareSmall.Leave
         If sender Is MaskedTextCareSmall Then
-            _intSettingOne = CInt(Val(MaskedTextCareSmall.Text))
+            _careSmall = CInt(Val(MaskedTextCareSmall.Text))
         ElseIf sender Is MaskedTextCareMed Then
-            _intSettingTwo = CInt(Val(MaskedTextCareMed.Text))
+            _careMed = CInt(Val(MaskedTextCareMed.Text))
         ElseIf sender Is MaskedTextCareLg Then
-            _intSettingThree = CInt(Val(MaskedTextCareLg.Text))
+            _careLg = CInt(Val(MaskedTextCareLg.Text))
         End If
     End Sub
 
     Private Sub OnSaveDefaultForms(ByVal sender As Object, ByVal e As System.EventArgs)
-        PopulateFormFontCombo()
+        PopulateFormOrLabelCombo()
     End Sub
 
     Private Sub OnJustifyChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioJustR.CheckedChanged, RadioJustC.CheckedChanged, RadioJustL.CheckedChanged
         ' Each radio change fires CheckedChanged for both the button that cleared and the one that
         ' set. Reading all three leaves the code of the checked one.
-        If RadioJustL.Checked Then _shortSettingTwo = 0
-        If RadioJustC.Checked Then _shortSettingTwo = 1
-        If RadioJustR.Checked Then _shortSettingTwo = 2
+        If RadioJustL.Checked Then _selectedJustification = enumTextAlign.Left
+        If RadioJustC.Checked Then _selectedJustification = enumTextAlign.Center
+        If RadioJustR.Checked Then _selectedJustification = enumTextAlign.Right
 
     End Sub
 
     Private Sub OnUnitsChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonMM.CheckedChanged, RadioButtonCM.CheckedChanged, RadioButtonInch.CheckedChanged
         ' The units code must be set before RefreshLabelPreview, which converts the form's sizes
         ' into these units.
-        If RadioButtonInch.Checked Then _shortSettingOne = 0
-        If RadioButtonCM.Checked Then _shortSettingOne = 1
-        If RadioButtonMM.Checked Then _shortSettingOne = 2
+        If RadioButtonInch.Checked Then _selectedUnits = enumUnits.Inches
+        If RadioButtonCM.Checked Then _selectedUnits = enumUnits.Centimeters
+        If RadioButtonMM.Checked Then _selectedUnits = enumUnits.Millimeters
         RefreshLabelPreview()
     End Sub
 
@@ -315,10 +315,10 @@ Partial Public Class frmOptionsScreen
 
         ' The combo text is kept as the default form or default label, depending on the mode.
         If (ComboBoxForm.Text <> String.Empty) And RadioButtonForm.Checked Then
-            _lookupTextOne = ComboBoxForm.Text
+            _defaultForm = ComboBoxForm.Text
         Else
             If (ComboBoxForm.Text <> String.Empty) And RadioButtonLabel.Checked Then
-                _lookupTextTwo = ComboBoxForm.Text
+                _defaultLabel = ComboBoxForm.Text
             End If
         End If
         Dim LabelForm As String
@@ -329,16 +329,16 @@ Partial Public Class frmOptionsScreen
             CareLabel.ReadLabel(ComboBoxForm.Text)
             LabelForm = CareLabel.LabelForm
         Else
-            LabelForm = _lookupTextOne
+            LabelForm = _defaultForm
         End If
 
 
         If Not LabelForm Is Nothing Then
 
             If LabelForm <> String.Empty Then
-                Dim MyUnitFont As Int16
-                Dim MyUnit As Int16
-                Dim DimPInch As Single
+                Dim targetUnits As Int16
+                Dim formUnits As Int16
+                Dim convertedSize As Single
                 Dim MyForm As New clsCareForm
                 MyForm.ReadForm(LabelForm)
 
@@ -349,16 +349,16 @@ Partial Public Class frmOptionsScreen
 
                 LabelRPP.Text = CStr(MyForm.RowsPerPage)
 
-                MyUnit = CShort(MyForm.Units)
-                MyUnitFont = _shortSettingOne
+                formUnits = CShort(MyForm.Units)
+                targetUnits = _selectedUnits
 
                 ' Sizes are converted from the form's own units to the units picked on this
                 ' screen, then shown to two decimals.
-                DimPInch = ReportGridHelper.ConvertUnits(MyUnit, MyUnitFont, MyForm.LabelWidth)
-                LabelWidth.Text = Format(DimPInch, "0.00")
+                convertedSize = ReportGridHelper.ConvertUnits(formUnits, targetUnits, MyForm.LabelWidth)
+                LabelWidth.Text = Format(convertedSize, "0.00")
 
-                DimPInch = ReportGridHelper.ConvertUnits(MyUnit, MyUnitFont, MyForm.LabelHeight)
-                LabelHeight.Text = Format(DimPInch, "0.00")
+                convertedSize = ReportGridHelper.ConvertUnits(formUnits, targetUnits, MyForm.LabelHeight)
+                LabelHeight.Text = Format(convertedSize, "0.00")
                 MyForm = Nothing
             End If
         End If
@@ -391,24 +391,24 @@ Partial Public Class frmOptionsScreen
         End If
 
         If CheckBoxItalic.Checked Then
-            _borderStyle = 1
+            _italicFlag = 1
         Else
-            _borderStyle = 0
+            _italicFlag = 0
         End If
 
         If CheckBoxUnderline.Checked Then
-            _alignmentMode = 1
+            _underlineFlag = 1
         Else
-            _alignmentMode = 0
+            _underlineFlag = 0
         End If
     End Sub
 
 
-    Private Sub OnOkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, ExitToolStripMenuItem.Click
-        ' Tag is set before Close so the folder check in OnTagValidate no longer runs.
+    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, ExitToolStripMenuItem.Click
+        ' Tag is set before Close so the folder check in OnLabelsFolderLeave no longer runs.
         Me.Tag = Button2.Tag
-        ReportGridHelper.LabelsFormsPath = _stringSettingOne
-        ReportGridHelper.GraphicFilesPath = _stringSettingTwo
+        ReportGridHelper.LabelsFormsPath = _originalLabelsFolder
+        ReportGridHelper.GraphicFilesPath = _originalGraphicsFolder
         Me.Close()
 
     End Sub
@@ -416,12 +416,12 @@ Partial Public Class frmOptionsScreen
     Private Sub OnVarActionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonNewPage.CheckedChanged, RadioButtonNewRow.CheckedChanged, RadioButtonDoNothing.CheckedChanged
 
         If RadioButtonDoNothing.Checked Then
-            _intSettingFour = 0
+            _varAction = 0
         Else
             If RadioButtonNewRow.Checked Then
-                _intSettingFour = 1
+                _varAction = 1
             Else
-                _intSettingFour = 2
+                _varAction = 2
             End If
         End If
 
@@ -430,12 +430,12 @@ Partial Public Class frmOptionsScreen
     Private Sub OnFormChangeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged, RadioButton2.CheckedChanged, RadioButton1.CheckedChanged
 
         If RadioButton1.Checked Then
-            _intSettingSix = 0
+            _formChange = 0
         Else
             If RadioButton2.Checked Then
-                _intSettingSix = 1
+                _formChange = 1
             Else
-                _intSettingSix = 2
+                _formChange = 2
             End If
         End If
 
@@ -450,8 +450,8 @@ Partial Public Class frmOptionsScreen
             CheckBoxItalic.Checked = fnt.Italic
             CheckBoxUnderline.Checked = fnt.Underline
             NumericUpDownPoints.Value = CDec(fnt.SizeInPoints)
-            _lookupTextThree = fnt.Name
-            _floatSettingOne = fnt.SizeInPoints
+            _fontName = fnt.Name
+            _fontPoints = fnt.SizeInPoints
         End If
 
     End Sub
@@ -459,9 +459,9 @@ Partial Public Class frmOptionsScreen
     Private Sub LoadPrinterFonts()
         Dim dmFonts(100) As String
         ' here we get the font names
-        _pageTitle = Trim(DMPrinterTB.Text)
+        _dotMatrixPrinter = Trim(DMPrinterTB.Text)
         ' The printer name is trimmed before the enumerator is asked for its fonts.
-        StansSoftwareServices.PrinterEnumerator.Fetch(_pageTitle)
+        StansSoftwareServices.PrinterEnumerator.Fetch(_dotMatrixPrinter)
         ' here we put the font names in the dmFonts(number) array
         dmFonts = StansSoftwareServices.PrinterEnumerator.GetdmFonts()
         ' if there are any items in the listboxes, lets get rid of them
@@ -473,7 +473,7 @@ Partial Public Class frmOptionsScreen
             ' but be careful we has 100 blank slots in there
             If dmFonts(IntquadInfo) <> String.Empty Then
                 ' Only add if there is a font name, ignore the blank slots
-                Dim TheQuadinfoAdd As Integer = ListBox1.Items.Add(dmFonts(IntquadInfo))
+                ListBox1.Items.Add(dmFonts(IntquadInfo))
             End If
         Next
     End Sub
@@ -484,11 +484,10 @@ Partial Public Class frmOptionsScreen
         ' is a maximum of 3 fonts allowed, so the box won't sent more than three
         ' fonts... if you change the listbox in the designer then change the code 
         ' accordingly
-        Dim TheQuadinfoAdd As Integer
         ' At most three printer fonts can be chosen. The font is moved rather than copied, so it
         ' cannot be chosen twice.
         If ListBox2.Items.Count < 3 And ListBox1.SelectedIndex > -1 Then
-            TheQuadinfoAdd = ListBox2.Items.Add(ListBox1.SelectedItem.ToString)
+            ListBox2.Items.Add(ListBox1.SelectedItem.ToString)
             ListBox1.Items.Remove(ListBox1.SelectedItem)
         End If
 
@@ -497,7 +496,7 @@ Partial Public Class frmOptionsScreen
     Private Sub OnRemoveFontClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If ListBox2.SelectedIndex > -1 Then
             ' A removed font goes to the end of the first list, not back to its earlier place.
-            Dim TheQuadinfoAdd As Integer = ListBox1.Items.Add(ListBox2.SelectedItem.ToString)
+            ListBox1.Items.Add(ListBox2.SelectedItem.ToString)
             ListBox2.Items.Remove(ListBox2.SelectedItem)
         End If
     End Sub
@@ -522,12 +521,12 @@ Partial Public Class frmOptionsScreen
     Private Sub RefreshComboForms(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonLabel.CheckedChanged
         ComboBoxForm.Items.Clear()
         If RadioButtonForm.Checked Then
-            ReportGridHelper.FillComboBox(ComboBoxForm, 0, _lookupTextOne)
+            ReportGridHelper.FillComboBox(ComboBoxForm, 0, _defaultForm)
             ' Only the selection of the active mode is kept; the other one is cleared.
-            _lookupTextTwo = String.Empty
+            _defaultLabel = String.Empty
         Else
-            ReportGridHelper.FillComboBox(ComboBoxForm, 1, _lookupTextTwo)
-            _lookupTextOne = String.Empty
+            ReportGridHelper.FillComboBox(ComboBoxForm, 1, _defaultLabel)
+            _defaultForm = String.Empty
 
         End If
 
@@ -561,8 +560,8 @@ Partial Public Class frmOptionsScreen
                 ' CreateDirectory does nothing if the folder already exists. It returns the full
                 ' path, which replaces the typed one.
                 ReportGridHelper.LabelsFormsPath = Directory.CreateDirectory(ReportGridHelper.LabelsFormsPath).FullName
-                Dim CreateResult As Object = DefaultForms.CreateDefaultForms()
-                PopulateFormFontCombo()
+                DefaultForms.CreateDefaultForms()
+                PopulateFormOrLabelCombo()
             Catch ex As IOException
                 ' On an IO failure the path is cleared and Cancel is returned, so the caller sees
                 ' that nothing was created.

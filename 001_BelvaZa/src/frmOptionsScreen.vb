@@ -38,17 +38,17 @@ Partial Public Class frmOptionsScreen
     ''' as Nothing, not as an empty string, so code that reads a String field before assigning it
     ''' must allow for Nothing.
     ''' </summary>
-    Private _shortSettingOne As Short
-    Private _shortSettingTwo As Short
-    Private _stringSettingOne As String
-    Private _stringSettingTwo As String
-    Private _intSettingFour As Integer
-    Private _intSettingFive As Integer
-    Private _intSettingSix As Integer
-    Private _intSettingSeven As Integer
-    Private _intSettingEight As Integer
-    Private _intSettingNine As Integer
-    Private _intSettingTen As Integer
+    Private _selectedUnits As Short
+    Private _selectedJustification As Short
+    Private _originalLabelsFolder As String
+    Private _originalGraphicsFolder As String
+    Private _varAction As Integer
+    Private _varCount As Integer
+    Private _formChange As Integer
+    Private _intfEnabled As Integer
+    Private _intfAuth As Integer
+    Private _intfExtra As Integer
+    Private _intfQty As Integer
     Private _cutFlag As Integer
     ''' <summary>
     ''' This field is typed As Object, so member calls through it compile only with Option Strict
