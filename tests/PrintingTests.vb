@@ -24,7 +24,7 @@ Public Class PrintingTests
         label.SaveNewLabel("L1")
         SaveMerge({"3", "a"}, {"2", "b"}, {"4", "c"})
         Dim printing As New clsPrintingRoutines With {.CurrentLabel = "L1", .MergeName = "M"}
-        Dim done As FieldInfo = GetType(clsPrintingRoutines).GetField("_MergeWork", Hidden)
+        Dim done As FieldInfo = GetType(clsPrintingRoutines).GetField("_LabelsPrinted", Hidden)
         Dim labelsBeforePage As New List(Of Integer)
         Dim preview As New PreviewPrintController
         Using doc As New PrintDocument With {.PrintController = preview}
@@ -90,7 +90,7 @@ Public Class PrintingTests
         NewDataFolder()
         SaveMerge({"1", "Cotton 100.5 $1 (dry)", "x.y"})
         Dim printing As New clsPrintingRoutines With {.MergeName = "M"}
-        Dim merge As MethodInfo = GetType(clsPrintingRoutines).GetMethod("ReplaceMergeCodesSub", Hidden)
+        Dim merge As MethodInfo = GetType(clsPrintingRoutines).GetMethod("ReplaceMergeCodes", Hidden)
         Dim rtf = merge.Invoke(printing, {New MergeFile, "{\rtf1\ansi 161945 161958\par}", 0})
         Assert.Equal("{\rtf1\ansi Cotton 100.5 $1 (dry) x.y\par}", rtf)
     End Sub

@@ -9,8 +9,8 @@ Public Class clsPrintingRoutines
     Private _AreaMargins(8) As Single
     Private _LabelsPerRow As Integer
     Private _RowsPerPage As Integer
-    Private _HorzLabelPitch As Single
-    Private _VertLabelPitch As Single
+    Private _HorzLabelGap As Single
+    Private _VertLabelGap As Single
     Private _PrintedText As String
     Private _RTBString As String
     Private _ImageProcess As String
@@ -18,12 +18,12 @@ Public Class clsPrintingRoutines
     Private _LabelLimit As Integer
     Private _TotalCount As Integer
     Private _LabelsWanted As Integer
-    Private _LabelIdx As Integer
+    Private _MergeRow As Integer
     Private _MergeRecs As Integer
     Private _LabelRows As Integer
-    Private _MergeWork As Integer
+    Private _LabelsPrinted As Integer
     Private _PageCount As Integer
-    Private _PrinterActions As Integer
+    Private _MergeRowAction As Integer
     Private _Background As String
     Private _PrintBackgroundImage As String
     Private _Rtb As New RichTextBoxEx
@@ -65,7 +65,7 @@ Public Class clsPrintingRoutines
         Dim UserOptions As New clsUserOptionsFile
         Dim worklen(2) As Integer
         Dim MaxRes As PrinterResolution
-        Dim pageHeight As Single
+        Dim labelHeight As Single
         Dim pageBottomMargin As Single
 
         _TotalCount = iCount
@@ -88,20 +88,18 @@ Public Class clsPrintingRoutines
 
         ' get the default value for merge row/col actions
 
-        Dim bped As Boolean
-
-        bped = UserOptions.ReadOptionsFile()
-        _PrinterActions = UserOptions.VarAction
+        UserOptions.ReadOptionsFile()
+        _MergeRowAction = UserOptions.VarAction
         _MergeFile.Name = _CurrentMerge
 
 
         ' set default merge line
-        _LabelIdx = 0
-        ' Total labels to print; printing stops when _MergeWork reaches it, so zero gives a
+        _MergeRow = 0
+        ' Total labels to print; printing stops when _LabelsPrinted reaches it, so zero gives a
         ' single blank page.
         _LabelsWanted = _MergeFile.CountLabels(_CurrentMerge, ReportGridHelper.DataRootPath)
         _LabelRows = _MergeFile.LabelRowCount
-        _MergeWork = 0
+        _LabelsPrinted = 0
 
         'ReadTempFile form file
         NewLabel.ReadLabel(_CurrentLabel)
@@ -112,7 +110,6 @@ Public Class clsPrintingRoutines
 
         _PrintedText = NewLabel.RTF_Text
 
-        Dim DotMatrixMode As Integer = NewLabel.DotMatrix
         If NewLabel.DotMatrix = 1 Then
             _PrintedText = FixDotMatrixCodes(NewLabel.RTF_Text, NewLabel.FCode1, NewLabel.FCode2, NewLabel.FCode3, NewLabel.FTable1, NewLabel.FTable2, NewLabel.FTable3, NewLabel.FFLineSpacing)
         End If
@@ -141,14 +138,12 @@ Public Class clsPrintingRoutines
 
         _RTBString = String.Empty
 
-        Dim j3 As Boolean
-
-        j3 = NewForm.ReadForm(NewLabel.LabelForm)
+        NewForm.ReadForm(NewLabel.LabelForm)
         _LabelsPerRow = NewForm.LabelsPerRow
         _RowsPerPage = NewForm.RowsPerPage
 
         ' grab non printable area of page
-        ' created for Avery 5160 pageHeight is > 11 inches 
+        ' created for Avery 5160 page height is > 11 inches 
         'get first entry of papersize array
         worklen(0) = printDoc.DefaultPageSettings.PaperSize.Width
         Dim m_rowsPerPage As Integer = NewForm.RowsPerPage
@@ -168,31 +163,31 @@ Public Class clsPrintingRoutines
         _AreaMargins(5) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelWidth) * 100
         _AreaMargins(6) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageLeftMargin) * 100
         _AreaMargins(7) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageTopMargin) * 100
-        _HorzLabelPitch = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageGapHorz) * 100
-        _VertLabelPitch = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageGapVert) * 100
+        _HorzLabelGap = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageGapHorz) * 100
+        _VertLabelGap = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageGapVert) * 100
 
-        pageHeight = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelHeight)
+        labelHeight = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelHeight)
         pageBottomMargin = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageBottomMargin)
 
         ' Adds rows while the rounding remainder of the total sheet height, in tenths, exceeds
         ' one label height plus 0.05; m_workRows never drops below the form's row count.
-        While (Math.Abs((_AreaMargins(7) / 100 + pageBottomMargin + pageHeight * (m_workRows) + _VertLabelPitch / 100 * (m_workRows - 1)) * 10 - CInt((_AreaMargins(7) / 100 + pageBottomMargin + pageHeight * (m_workRows) + _VertLabelPitch / 100 * (m_workRows - 1)) * 10)) > (pageHeight + 0.05))
+        While (Math.Abs((_AreaMargins(7) / 100 + pageBottomMargin + labelHeight * (m_workRows) + _VertLabelGap / 100 * (m_workRows - 1)) * 10 - CInt((_AreaMargins(7) / 100 + pageBottomMargin + labelHeight * (m_workRows) + _VertLabelGap / 100 * (m_workRows - 1)) * 10)) > (labelHeight + 0.05))
             m_workRows += 1
         End While
 
         'convert inches to hundredths for the current page height 
-        worklen(1) = CInt(((pageHeight * m_workRows) + (_VertLabelPitch / 100 * (m_workRows - 1))) * 100 + ((_AreaMargins(7) / 100 + pageBottomMargin) * 100))
+        worklen(1) = CInt(((labelHeight * m_workRows) + (_VertLabelGap / 100 * (m_workRows - 1))) * 100 + ((_AreaMargins(7) / 100 + pageBottomMargin) * 100))
 
         ' Stops when the computed rows exceed four times the form's rows.
         If (m_workRows / m_rowsPerPage) > 4 Then
-            Dim result As MsgBoxResult = MsgBox(StringTable.GetString(161275), MsgBoxStyle.Critical, StringTable.GetString(161539))
+            MsgBox(StringTable.GetString(161275), MsgBoxStyle.Critical, StringTable.GetString(161539))
             Exit Sub
         End If
 
         ' The page is given the larger row count and the user is told.
         If _RowsPerPage < m_workRows Then
             _RowsPerPage = m_workRows
-            Dim result As MsgBoxResult = MsgBox(StringTable.GetString(161560), MsgBoxStyle.Information, StringTable.GetString(161700))
+            MsgBox(StringTable.GetString(161560), MsgBoxStyle.Information, StringTable.GetString(161700))
         End If
         ' reset label pointer to first record
         _PageCount = 0
@@ -227,7 +222,7 @@ Public Class clsPrintingRoutines
                     ' dialog is display modally to stop multiple previews from being displayed 
                     ' by accident.'
 
-                    Dim previewResult As DialogResult = .ShowDialog()
+                    .ShowDialog()
                     .Dispose()
 
                 End With
@@ -262,23 +257,23 @@ Public Class clsPrintingRoutines
         End If
 
         ' Copies wanted for the current merge row; _LabelCount counts up to it.
-        _MergeRecs = _MergeFile.CountLabels(_CurrentMerge, _LabelIdx, ReportGridHelper.DataRootPath)
+        _MergeRecs = _MergeFile.CountLabels(_CurrentMerge, _MergeRow, ReportGridHelper.DataRootPath)
 
         _RTBString = _PrintedText
         ' replace merge codes with actual data values
         If ReportGridHelper.IsPrinting Then
             _Rtb.Rtf = ReplaceMergeCodesFooPrinter(_PrintedText)
-            _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _Rtb.Rtf, _LabelIdx)
+            _Rtb.Rtf = ReplaceMergeCodes(_MergeFile, _Rtb.Rtf, _MergeRow)
         Else
-            _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _PrintedText, _LabelIdx)
+            _Rtb.Rtf = ReplaceMergeCodes(_MergeFile, _PrintedText, _MergeRow)
         End If
 
-        Dim areamergin(4) As Integer
+        Dim printableArea(4) As Integer
 
-        areamergin(0) = ToHundredthInch(CInt(RectPrintableArea.Top))
-        areamergin(1) = ToHundredthInch(CInt(RectPrintableArea.Bottom))
-        areamergin(2) = ToHundredthInch(CInt(RectPrintableArea.Left))
-        areamergin(3) = ToHundredthInch(CInt(RectPrintableArea.Right))
+        printableArea(0) = HundredthsToTwips(CInt(RectPrintableArea.Top))
+        printableArea(1) = HundredthsToTwips(CInt(RectPrintableArea.Bottom))
+        printableArea(2) = HundredthsToTwips(CInt(RectPrintableArea.Left))
+        printableArea(3) = HundredthsToTwips(CInt(RectPrintableArea.Right))
 
         'Create Marginx array Value in inches*1440/600 = Pixels
         'Create Matgin array Value in inches*1440/600 = Pixels
@@ -312,21 +307,21 @@ Public Class clsPrintingRoutines
         End If
 
         For intCount = 0 To _LabelsPerRow - 1
-            plusx = (_AreaMargins(5) + _HorzLabelPitch) * (intCount)
+            plusx = (_AreaMargins(5) + _HorzLabelGap) * (intCount)
             ' Column n starts n pitches right of the first. Example: width 262.5, gap 12.5, n
             ' = 1 gives 25 + 275 = 300, then 4320 twips.
-            marginx(intCount) = ToHundredthInch(CInt(checkmarginxpos + plusx))
+            marginx(intCount) = HundredthsToTwips(CInt(checkmarginxpos + plusx))
         Next
         For intCount = 0 To _RowsPerPage - 1
-            plusy = (_AreaMargins(4) + _VertLabelPitch) * (intCount)
-            marginy(intCount) = ToHundredthInch(CInt(checkmarginypos + plusy))
+            plusy = (_AreaMargins(4) + _VertLabelGap) * (intCount)
+            marginy(intCount) = HundredthsToTwips(CInt(checkmarginypos + plusy))
         Next
         ' The text box width excludes both label side margins; the height below excludes only
         ' the bottom margin, since the top margin is already in checkmarginypos.
-        marginColumnx = ToHundredthInch(CInt(_AreaMargins(5) - _AreaMargins(1) - _AreaMargins(0)))
-        marginRowx = ToHundredthInch(CInt(_AreaMargins(4) - _AreaMargins(3)))
+        marginColumnx = HundredthsToTwips(CInt(_AreaMargins(5) - _AreaMargins(1) - _AreaMargins(0)))
+        marginRowx = HundredthsToTwips(CInt(_AreaMargins(4) - _AreaMargins(3)))
 
-        Dim areapage(4) As Integer
+        Dim labelArea(4) As Integer
         If _PrintBackgroundImage = StringTable.GetString(149791) Then
             Try
                 Select Case _ImageProcess
@@ -348,16 +343,16 @@ Public Class clsPrintingRoutines
             End Try
         End If
 
-        ' _MergeWork and _LabelIdx are fields, so each page resumes where the previous one
+        ' _LabelsPrinted and _MergeRow are fields, so each page resumes where the previous one
         ' stopped.
-        While LabelsOnPage < _LabelLimit And _MergeWork < _LabelsWanted And RtbRowIdx < _RowsPerPage
+        While LabelsOnPage < _LabelLimit And _LabelsPrinted < _LabelsWanted And RtbRowIdx < _RowsPerPage
 
-            areapage(0) = marginy(RtbRowIdx)
-            areapage(1) = areapage(0) + marginRowx
-            areapage(2) = marginx(RtbLabelIdx)
-            areapage(3) = areapage(2) + marginColumnx
+            labelArea(0) = marginy(RtbRowIdx)
+            labelArea(1) = labelArea(0) + marginRowx
+            labelArea(2) = marginx(RtbLabelIdx)
+            labelArea(3) = labelArea(2) + marginColumnx
             ' Divides by 14.4 to go back to hundredths of an inch for Graphics drawing.
-            Dim spointPicture As New Point(CInt(areapage(2) / 14.4), CInt(areapage(0) / 14.4))
+            Dim spointPicture As New Point(CInt(labelArea(2) / 14.4), CInt(labelArea(0) / 14.4))
 
             If _Background <> String.Empty And _PrintBackgroundImage = 1 Then
                 ' Process print image mode; the image is read once a page and disposed at its end.
@@ -381,33 +376,33 @@ Public Class clsPrintingRoutines
 
             _PageCount = 0
             ' Each label formats the whole text from position 0.
-            _PageCount = _Rtb.FormatRange(False, ev, _PageCount, _Rtb.TextLength, areamergin, areapage)
+            _PageCount = _Rtb.FormatRange(False, ev, _PageCount, _Rtb.TextLength, printableArea, labelArea)
             LabelsOnPage += 1
             _LabelCount += 1
-            _MergeWork += 1
+            _LabelsPrinted += 1
 
             RtbLabelIdx += 1
             ' All copies of the current merge row are printed; move to the next row and
             ' re-merge its values into the text.
-            If _LabelCount = _MergeRecs AndAlso _LabelIdx < _LabelRows Then
-                _LabelIdx += 1
+            If _LabelCount = _MergeRecs AndAlso _MergeRow < _LabelRows Then
+                _MergeRow += 1
                 If ReportGridHelper.IsPrinting Then
                     _Rtb.Rtf = ReplaceMergeCodesFooPrinter(_PrintedText)
-                    _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _Rtb.Rtf, _LabelIdx)
+                    _Rtb.Rtf = ReplaceMergeCodes(_MergeFile, _Rtb.Rtf, _MergeRow)
                 Else
-                    _Rtb.Rtf = ReplaceMergeCodesSub(_MergeFile, _PrintedText, _LabelIdx)
+                    _Rtb.Rtf = ReplaceMergeCodes(_MergeFile, _PrintedText, _MergeRow)
                 End If
 
-                _MergeRecs = _MergeFile.CountLabels(_MergeFile.Name, _LabelIdx, ReportGridHelper.DataRootPath)
+                _MergeRecs = _MergeFile.CountLabels(_MergeFile.Name, _MergeRow, ReportGridHelper.DataRootPath)
                 _LabelCount = 0
 
                 ' Action 1 starts the next merge row at the start of the next line of labels.
-                If _PrinterActions = 1 Then
+                If _MergeRowAction = 1 Then
                     RtbLabelIdx = 0
                     RtbRowIdx += 1
                 End If
                 ' Action 2 ends the page, so the next merge row starts on a new sheet.
-                If _PrinterActions = 2 Then
+                If _MergeRowAction = 2 Then
                     RtbLabelIdx = _LabelsPerRow
                     RtbRowIdx = _RowsPerPage
                     LabelsOnPage = _LabelLimit
@@ -417,8 +412,8 @@ Public Class clsPrintingRoutines
             If RtbLabelIdx = _LabelsPerRow Then
                 RtbLabelIdx = 0
                 RtbRowIdx += 1
-                areapage(0) = marginy(RtbRowIdx)
-                areapage(1) = areapage(0) + marginRowx
+                labelArea(0) = marginy(RtbRowIdx)
+                labelArea(1) = labelArea(0) + marginRowx
             End If
         End While
 
@@ -428,7 +423,7 @@ Public Class clsPrintingRoutines
         End If
 
         ' Dont print more than we have labels for 
-        ev.HasMorePages = _MergeWork < _LabelsWanted
+        ev.HasMorePages = _LabelsPrinted < _LabelsWanted
 
         wlicense.Dispose()
         If BackgroundImage.BackgroundImage IsNot Nothing Then BackgroundImage.BackgroundImage.Dispose()
@@ -526,8 +521,8 @@ Public Class clsPrintingRoutines
     ''' Multiplies by 14.4 (1440 / 100), so hundredths of an inch become twips. Example: 100
     ''' (one inch) gives 1440.
     ''' </summary>
-    Private Shared Function ToHundredthInch(ByVal checkpos2 As Integer) As Integer
-        Return Convert.ToInt32(checkpos2 * 14.4)
+    Private Shared Function HundredthsToTwips(ByVal hundredths As Integer) As Integer
+        Return Convert.ToInt32(hundredths * 14.4)
     End Function
 
     Private Sub PrintDoc_EndPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
@@ -537,14 +532,11 @@ Public Class clsPrintingRoutines
     ''' <summary>
     ''' Any failure while merging returns an empty string, so the label prints blank.
     ''' </summary>
-    Private Function ReplaceMergeCodesSub(ByVal mfile As MergeFile, ByVal rtftext As String, ByVal tok As Integer) As String
+    Private Function ReplaceMergeCodes(ByVal mfile As MergeFile, ByVal rtftext As String, ByVal mergeRow As Integer) As String
         Dim result As String
 
-        If tok = 46 Then
-            result = String.Empty
-        End If
-        ' Loads merge row tok; Var(0) to Var(9) fill the ten placeholders in order.
-        mfile.ReadMergeFileLine(_CurrentMerge, tok, ReportGridHelper.DataRootPath)
+        ' Loads merge row mergeRow; Var(0) to Var(9) fill the ten placeholders in order.
+        mfile.ReadMergeFileLine(_CurrentMerge, mergeRow, ReportGridHelper.DataRootPath)
         result = rtftext
 
         Try
@@ -609,7 +601,7 @@ Public Class clsPrintingRoutines
             dlg = ReportGridHelper.PrinterDialog
             ' The dialog result is not checked, so its printer settings are used even on
             ' cancel.
-            Dim result = dlg.ShowDialog()
+            dlg.ShowDialog()
             docNew.PrinterSettings = dlg.PrinterSettings
             Dim pArea As RectangleF = docNew.DefaultPageSettings.PrintableArea
             value(0) = pArea.Left
