@@ -56,7 +56,7 @@ Public Class clsGraphicsManipulation
     Private _rtffooterstring As String = "}}"
     Private Const _rtfheaderstring As String = "{\rtf1\ansi\ansicpg1252\deff0\deflang1033"
     Private ReadOnly _rtfstring As String
-    Private Const _rtfimageheader As Integer = &H8
+    Private Const MM_ANISOTROPIC As Integer = &H8
     Private Const _rtflinkstring As String = "UNKNOWN"
     Private Const HMM_PER_INCH As Integer = 2540
     Private Const TWIPS_PER_INCH As Integer = 1440
@@ -138,12 +138,11 @@ Public Class clsGraphicsManipulation
     ''' </summary>
     Public Function InsertImage(ByVal _image As Image) As String
         Dim _mystringbuilder As StringBuilder = New StringBuilder()
-        Dim _myhdr As StringBuilder = _mystringbuilder.Append(_rtfheaderstring)
-        Dim _myimagehdr As StringBuilder = _mystringbuilder.Append(PictString(_image))
-        Dim _mymetafileheader As StringBuilder = _mystringbuilder.Append(MetaHexString(_image))
+        _mystringbuilder.Append(_rtfheaderstring)
+        _mystringbuilder.Append(PictString(_image))
+        _mystringbuilder.Append(MetaHexString(_image))
         _mystringbuilder.Append(_rtffooterstring)
-        Dim _myreturnstring As String = _mystringbuilder.ToString()
-        Return _myreturnstring
+        Return _mystringbuilder.ToString()
     End Function
 
     Private Function PictString(ByVal _image As Image) As String
@@ -157,20 +156,20 @@ Public Class clsGraphicsManipulation
         ' The goal size is in twips: 1440 * pixels / ImageDpi, so 200 pixels at 96 gives
         ' 3000. ResizeImage sets ImageDpi to the image's horizontal resolution. If
         ' ImageDpi is zero, the quotient is infinite and the conversion to Integer throws.
-        Dim _imageWidthInHMM As Integer = TWIPS_PER_INCH * _imageWidth / ReportGridHelper.ImageDpi
-        Dim _imageHeightInHMM As Integer = TWIPS_PER_INCH * _imageHeight / ReportGridHelper.ImageDpi
+        Dim _imageWidthInTwips As Integer = TWIPS_PER_INCH * _imageWidth / ReportGridHelper.ImageDpi
+        Dim _imageHeightInTwips As Integer = TWIPS_PER_INCH * _imageHeight / ReportGridHelper.ImageDpi
 
-        Dim _mypict As StringBuilder = _myrtfimageheader.Append("{\pict\wmetafile8")
+        _myrtfimageheader.Append("{\pict\wmetafile8")
         _myrtfimageheader.Append("\picw")
-        Dim _mywidth As StringBuilder = _myrtfimageheader.Append(_imageWidth)
-        Dim _mypich As StringBuilder = _myrtfimageheader.Append("\pich")
-        Dim _myheight As StringBuilder = _myrtfimageheader.Append(_imageHeight)
-        Dim _mypicwgoal As StringBuilder = _myrtfimageheader.Append("\picwgoal")
-        Dim _mywidthgoal As StringBuilder = _myrtfimageheader.Append(_imageWidthInHMM)
-        Dim _mypichgoal As StringBuilder = _myrtfimageheader.Append("\pichgoal")
-        _myrtfimageheader.Append(_imageHeightInHMM)
+        _myrtfimageheader.Append(_imageWidth)
+        _myrtfimageheader.Append("\pich")
+        _myrtfimageheader.Append(_imageHeight)
+        _myrtfimageheader.Append("\picwgoal")
+        _myrtfimageheader.Append(_imageWidthInTwips)
+        _myrtfimageheader.Append("\pichgoal")
+        _myrtfimageheader.Append(_imageHeightInTwips)
         ' The trailing space ends the control word and is not printed.
-        Dim _myspacing As StringBuilder = _myrtfimageheader.Append("\sl6 ")
+        _myrtfimageheader.Append("\sl6 ")
 
         _linespacing = 0
 
@@ -211,14 +210,14 @@ Public Class clsGraphicsManipulation
 
             ' The first call passes no buffer and a size of zero and only returns the number
             ' of bytes needed; the second call fills the buffer.
-            Dim bufferSize As UInt32 = GdipEmfToWmfBits(hEnhMetaFile, 0, Nothing, &H8, EmfToWmfFlags.Default)
+            Dim bufferSize As UInt32 = GdipEmfToWmfBits(hEnhMetaFile, 0, Nothing, MM_ANISOTROPIC, EmfToWmfFlags.Default)
             Dim buffer() As Byte = New Byte(bufferSize - 1) {}
-            Dim convertedSize As UInt32 = GdipEmfToWmfBits(hEnhMetaFile, bufferSize, buffer, _rtfimageheader, EmfToWmfFlags.Default)
+            Dim convertedSize As UInt32 = GdipEmfToWmfBits(hEnhMetaFile, bufferSize, buffer, MM_ANISOTROPIC, EmfToWmfFlags.Default)
 
             Dim i As UInt32
             ' Each byte becomes two lowercase hex digits, so 10 is written as "0a".
             For i = 0 To buffer.Length - 1
-                Dim _myhex As StringBuilder = hexstring.Append(String.Format("{0:x2}", buffer(i)))
+                hexstring.Append(String.Format("{0:x2}", buffer(i)))
             Next
 
             Return hexstring.ToString()
@@ -246,34 +245,33 @@ Public Class clsGraphicsManipulation
     Public Function MergeImages(ByVal imageOne As Image, ByVal Imagetwo As Image, ByVal Orientation As Short) As Image
         ' With no second image there is nothing to merge, and Nothing is returned.
         If Imagetwo Is Nothing Then
-            Dim imagethreeExamples As Bitmap = Nothing
-            MergeImages = imagethreeExamples
+            MergeImages = Nothing
         Else
 
-            Dim i2width As Integer
-            Dim imageonewidth As Integer
+            Dim canvasWidth As Integer
+            Dim canvasHeight As Integer
 
             ' The canvas width is the sum of the widths and its height the taller of the two.
             ' For 100x50 and 80x70 that gives 180x70. If imageOne is Nothing, the canvas takes
             ' imageTwo's size alone.
             Try
-                i2width = imageOne.Width + Imagetwo.Width
+                canvasWidth = imageOne.Width + Imagetwo.Width
             Catch npe As NullReferenceException
-                i2width = Imagetwo.Width
+                canvasWidth = Imagetwo.Width
             End Try
 
             Try
                 If imageOne.Height >= Imagetwo.Height Then
-                    imageonewidth = imageOne.Height
+                    canvasHeight = imageOne.Height
                 Else
-                    imageonewidth = Imagetwo.Height
+                    canvasHeight = Imagetwo.Height
                 End If
 
             Catch npe As NullReferenceException
-                imageonewidth = Imagetwo.Height
+                canvasHeight = Imagetwo.Height
             End Try
 
-            Dim imagethree As Bitmap = New Bitmap(i2width, imageonewidth)
+            Dim imagethree As Bitmap = New Bitmap(canvasWidth, canvasHeight)
             Dim finalimage As Graphics = Graphics.FromImage(imagethree)
 
             finalimage.CompositingQuality = CompositingQuality.HighQuality
@@ -337,7 +335,7 @@ Public Class clsGraphicsManipulation
             MsgBox("There was an issue encountered while resizing the images", MsgBoxStyle.Critical, "Image Error")
             Return Nothing
         Catch npe As NullReferenceException
-            Dim _myyes As MsgBoxResult = MsgBox("There was an memory error encountered while resizing the images," & vbNewLine _
+            MsgBox("There was an memory error encountered while resizing the images," & vbNewLine _
                                           & "Please close other versions of  Calrelin Pro or other applications and try again", _
                                           MsgBoxStyle.Critical, "Memory Error")
             Return Nothing
