@@ -28,7 +28,7 @@ Public Class clsCareForm
     ''' Full path of the layout file. It is empty until SetDataPath runs, and most methods call
     ''' SetDataPath first when it is empty.
     ''' </summary>
-    Private mXmlDoc As String
+    Private mXmlPath As String
 #Region "Propeties"
     Public Property FlName() As String
         Get
@@ -173,17 +173,17 @@ Public Class clsCareForm
 #End Region
 
     ''' <summary>
-    ''' Sets mXmlDoc to Form_Template.xml inside ReportGridHelper.LabelsFormsPath. If CombinePath
+    ''' Sets mXmlPath to Form_Template.xml inside ReportGridHelper.LabelsFormsPath. If CombinePath
     ''' throws ArgumentNullException, the bare file name is used instead, which resolves against the
     ''' current working directory.
     ''' </summary>
     Public Sub SetDataPath()
         Try
-            mXmlDoc = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, "Form_Template.xml")
+            mXmlPath = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, "Form_Template.xml")
         Catch exNull As ArgumentNullException
             ' The fallback path is relative, so which file is used depends on the directory the
             ' program was started from.
-            mXmlDoc = "Form_Template.xml"
+            mXmlPath = "Form_Template.xml"
         End Try
 
     End Sub
@@ -193,9 +193,9 @@ Public Class clsCareForm
         Try
             SetDataPath()
             ' When the file does not exist nothing is written and the message below is shown.
-            If File.Exists(Me.mXmlDoc) Then
+            If File.Exists(Me.mXmlPath) Then
 
-                Dim xmlDataDoc As XDocument = XDocument.Load(Me.mXmlDoc)
+                Dim xmlDataDoc As XDocument = XDocument.Load(Me.mXmlPath)
                 ' Appends to the last "template" element. If there is none, Last throws
                 ' InvalidOperationException, which is not caught here. No check is made for an
                 ' existing flname, so saving a name already in the file adds a second entry under
@@ -219,13 +219,13 @@ Public Class clsCareForm
                                                                                  New XElement("flabelrightmargin", Me.LabelRightMargin), _
                                                                                  New XElement("flabelbottommargin", Me.LabelBottomMargin)}))
                 ' Rewrites the whole file with the loaded document plus the new entry.
-                xmlDataDoc.Save(Me.mXmlDoc)
+                xmlDataDoc.Save(Me.mXmlPath)
                 xmlDataDoc = Nothing
             Else
                 Throw New FileNotFoundException
             End If
         Catch ex As FileNotFoundException
-            Dim resultMsg As MsgBoxResult = MsgBox("There is no Template file on this machine." & _
+            MsgBox("There is no Template file on this machine." & _
                                                     vbCrLf & "Hence no data changes will be saved", MsgBoxStyle.Critical, "Save error")
         End Try
     End Sub
@@ -424,10 +424,10 @@ Public Class clsCareForm
 
         Try
             ' The path is computed once per instance and reused by later calls.
-            If String.IsNullOrEmpty(mXmlDoc) Then
+            If String.IsNullOrEmpty(mXmlPath) Then
                 SetDataPath()
             End If
-            Dim xmlDataDoc As XDocument = XDocument.Load(Me.mXmlDoc)
+            Dim xmlDataDoc As XDocument = XDocument.Load(Me.mXmlPath)
 
 
             Dim updateEntry = From fctrl In xmlDataDoc.Elements("template").Elements("new") _
@@ -460,12 +460,12 @@ Public Class clsCareForm
                 updateEntry.Elements("flabelbottommargin").Value = Xml.XmlConvert.ToString(Me.LabelBottomMargin)
 
                 ' The save rewrites the whole file from the loaded document.
-                xmlDataDoc.Save(Me.mXmlDoc)
+                xmlDataDoc.Save(Me.mXmlPath)
                 Return True
             End If
 
         Catch exPR As InvalidCastException
-            Dim resultMsg As MsgBoxResult = MsgBox("Please check output values, cannot enter a decimal into an integer field ", MsgBoxStyle.Exclamation, "Numeric type error")
+            MsgBox("Please check output values, cannot enter a decimal into an integer field ", MsgBoxStyle.Exclamation, "Numeric type error")
             Return False
         Catch ex As FileNotFoundException
             Return False
@@ -477,13 +477,13 @@ Public Class clsCareForm
     ''' <summary>
     ''' The page rectangle is stored as X to top, Y to left, Width to right and Height to bottom,
     ''' not as a position and size. For example, a pageRect of (0.7, 0.2, 0.2, 0) stores top 0.7,
-    ''' left 0.2, right 0.2 and bottom 0. mXmlDoc must already be set by an earlier call, because
+    ''' left 0.2, right 0.2 and bottom 0. mXmlPath must already be set by an earlier call, because
     ''' the file is loaded before SetDataPath runs.
     ''' </summary>
     Public Function UpdateFormMargins(ByVal targetForm As String, ByVal pageRect As RectangleF, ByVal labelRect As RectangleF, ByVal leftSameRight As Boolean) As Boolean
 
         Try
-            Dim xmlDataDoc As XDocument = XDocument.Load(Me.mXmlDoc)
+            Dim xmlDataDoc As XDocument = XDocument.Load(Me.mXmlPath)
             Dim updateEntry = From fctrl In xmlDataDoc.Elements("template").Elements("new") _
                            Where (fctrl.Elements("flname").Value = targetForm)
 
@@ -507,11 +507,11 @@ Public Class clsCareForm
                 End If
                 updateEntry.Elements("flabelbottommargin").Value = Xml.XmlConvert.ToString(labelRect.Height)
                 ' Saves the whole document back to the file, not just the changed entry.
-                xmlDataDoc.Save(Me.mXmlDoc)
+                xmlDataDoc.Save(Me.mXmlPath)
                 Return True
             End If
         Catch exPR As InvalidCastException
-            Dim resultMsg As MsgBoxResult = MsgBox("Please check output values, cannot enter a decimal into an integer field ", MsgBoxStyle.Exclamation, "Numeric type error")
+            MsgBox("Please check output values, cannot enter a decimal into an integer field ", MsgBoxStyle.Exclamation, "Numeric type error")
             Return False
         Catch ex As FileNotFoundException
             Return False
@@ -533,7 +533,7 @@ Public Class clsCareForm
         Dim xmlDataDoc As XDocument
         Try
 
-            xmlDataDoc = XDocument.Load(Me.mXmlDoc)
+            xmlDataDoc = XDocument.Load(Me.mXmlPath)
             Dim deleteEntry = From fctrl In xmlDataDoc.Elements("template").Elements("new") _
                               Where fctrl.Elements("flname").Value = targetForm _
                               Select fctrl
@@ -544,7 +544,7 @@ Public Class clsCareForm
                 For Each fctrl As XElement In deleteEntry.ToList()
                     fctrl.Remove()
                 Next
-                xmlDataDoc.Save(Me.mXmlDoc)
+                xmlDataDoc.Save(Me.mXmlPath)
                 retVal = True
             End If
         Catch ex As FileNotFoundException
@@ -563,14 +563,14 @@ Public Class clsCareForm
     ''' </summary>
     Public Function ReadForm(ByVal targetForm As String) As Boolean
 
-        If String.IsNullOrEmpty(mXmlDoc) Then
+        If String.IsNullOrEmpty(mXmlPath) Then
             SetDataPath()
         End If
 
         ' The file is loaded again on every call, so a layout changed by another method is seen on
         ' the next read.
         Try
-            Dim ql = From fctrl In XDocument.Load(Me.mXmlDoc).Elements("template").Elements("new") _
+            Dim ql = From fctrl In XDocument.Load(Me.mXmlPath).Elements("template").Elements("new") _
                                        Where fctrl.Elements("flname").Value = targetForm
             Dim result = From fctrl In ql Select fctrl
             If Not ql.Any() Then Return False
@@ -604,12 +604,12 @@ Public Class clsCareForm
     'Display Form for printing
     Public Function ReadDisplayForm(ByVal targetForm As String) As Boolean
 
-        If String.IsNullOrEmpty(mXmlDoc) Then
+        If String.IsNullOrEmpty(mXmlPath) Then
             SetDataPath()
         End If
 
         Try
-            Dim ql = From fctrl In XDocument.Load(Me.mXmlDoc).Elements("template").Elements("new") _
+            Dim ql = From fctrl In XDocument.Load(Me.mXmlPath).Elements("template").Elements("new") _
                                        Where fctrl.Elements("flname").Value = targetForm
             Dim result = From fctrl In ql Select fctrl
             If Not ql.Any() Then Return False
@@ -650,11 +650,11 @@ Public Class clsCareForm
     ''' </summary>
     Public Function GetFormsList() As String()
         Dim tmpStore(2) As String
-        If String.IsNullOrEmpty(mXmlDoc) Then
+        If String.IsNullOrEmpty(mXmlPath) Then
             SetDataPath()
         End If
         Try
-            Dim qf = From cntr In XDocument.Load(Me.mXmlDoc).Elements("template").Elements("new")
+            Dim qf = From cntr In XDocument.Load(Me.mXmlPath).Elements("template").Elements("new")
             ' Sized to the entry count plus one slot, because ReDim takes the upper bound, not the
             ' length.
             ReDim tmpStore(qf.Count())
@@ -665,7 +665,6 @@ Public Class clsCareForm
                     tmpStore(tally) = fctrl.Elements("flname").Value
                     tally = tally + 1
                 Catch ex As Exception
-                    tally = tally
                 End Try
 
 
@@ -691,7 +690,7 @@ Public Class clsCareForm
 
         SetDataPath()
         Try
-            My.Computer.FileSystem.WriteAllText(Me.mXmlDoc, xmlDoc.ToString, False)
+            My.Computer.FileSystem.WriteAllText(Me.mXmlPath, xmlDoc.ToString, False)
             Return True
         Catch ex As Exception
             Return False

@@ -5,9 +5,8 @@
 Public Module clsCareGlobalsAndFunctions
     ''' <summary>The label database file that clsCareLabel reads and writes.</summary>
     Public Const LabelFileName As String = "Labels.xml"
-    Public Const THUMBDB As String = LabelFileName
     ''' <summary>The label sheets file that CreateDefaultForms writes.</summary>
-    Public Const FONT_DB As String = "Form_Template.xml"
+    Public Const FORM_TEMPLATE_FILE As String = "Form_Template.xml"
     ''' <summary>The marker for no current form or label.</summary>
     Public Const cNoForm As String = "An_Empty_label"
     ''' <summary>An empty slot of the recent labels.</summary>

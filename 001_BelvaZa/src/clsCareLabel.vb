@@ -341,10 +341,6 @@ Public Class clsCareLabel
     Public Function UpdateLabelRTF(fname As String) As Boolean
         Dim xmlscrDoc As XDocument
         Try
-            Dim bkg As XElement = New XElement("Background", "")
-            Dim pbkg As XElement = New XElement("PrintBackground")
-            Dim imgproc As XElement = New XElement("ImageProcess")
-
             xmlscrDoc = XDocument.Load(m_SrcLabelFilePath)
 
             ' Same matching as in UpdateLabel: an empty match saves the file unchanged.
@@ -444,7 +440,6 @@ Public Class clsCareLabel
                     ls(iterCount) = Lbl.Elements("Name").Value
                     iterCount += 1
                 Catch ex As Exception
-                    iterCount = iterCount
                 End Try
 
 

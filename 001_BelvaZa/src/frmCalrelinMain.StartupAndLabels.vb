@@ -54,15 +54,15 @@ Partial Public Class frmCalrelinMain
                 End
         End Select
 
-        ' Without FONT_DB, OK recreates the folder and default forms and continues, while Cancel
-        ' ends the program.
-        If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, (FONT_DB))) Then
+        ' Without FORM_TEMPLATE_FILE, OK recreates the folder and default forms and continues, while
+        ' Cancel ends the program.
+        If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, (FORM_TEMPLATE_FILE))) Then
             If (My.Application.SplashScreen IsNot Nothing) Then My.Application.SplashScreen.Invoke(New DisposeAction(AddressOf My.Application.SplashScreen.Dispose))
             Dim sb As StringBuilder = New StringBuilder
-            sb.Append("Could not find " & FONT_DB & "in the Directory ")
+            sb.Append("Could not find " & FORM_TEMPLATE_FILE & "in the Directory ")
             sb.Append(ReportGridHelper.LabelsFormsPath)
             sb.Append(vbCrLf & vbCrLf)
-            sb.Append("Copy " & FONT_DB & " into the Directory and Re-Start CareForm. Otherwise, this program will terminate")
+            sb.Append("Copy " & FORM_TEMPLATE_FILE & " into the Directory and Re-Start CareForm. Otherwise, this program will terminate")
             Select Case MsgBox(sb.ToString, MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "CaerForm Cannot Find Data File")
                 Case MsgBoxResult.Ok
                     EnsureDefaultForms()
@@ -123,15 +123,15 @@ Partial Public Class frmCalrelinMain
 
         Dim lOptionsPath As String
         If lUserOptions.ReadOptionsFile Then
-            lOptionsPath = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, FONT_DB)
+            lOptionsPath = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, FORM_TEMPLATE_FILE)
         Else
             lOptionsPath = String.Empty
         End If
 
         ' When the options file cannot be read the path is empty and File.Exists returns False for
-        ' it. The inner check then still creates the default forms if FONT_DB is missing.
+        ' it. The inner check then still creates the default forms if FORM_TEMPLATE_FILE is missing.
         If Not File.Exists(lOptionsPath) Then
-            If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, FONT_DB)) Then
+            If Not File.Exists(My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, FORM_TEMPLATE_FILE)) Then
                 Dim lCareFormForms As clsCareForm = New clsCareForm
                 lCareFormForms.CreateDefaultForms()
             End If
@@ -405,7 +405,7 @@ Partial Public Class frmCalrelinMain
         Dim lLabelShown As Boolean = LabelFormPanel.Visible
         Dim lFileName As String = _currentLabel
         Dim lFilePath As String = _currentForm
-        Dim lSystemPath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, THUMBDB)
+        Dim lSystemPath As String = My.Computer.FileSystem.CombinePath(ReportGridHelper.LabelsFormsPath, LabelFileName)
         Dim lFileExists As Boolean
 
         _showRulers = False
@@ -428,7 +428,7 @@ Partial Public Class frmCalrelinMain
         lFileExists = My.Computer.FileSystem.FileExists(lSystemPath)
         Me.Cursor = Cursors.Default
 
-        ' Without the THUMBDB file the new-label dialog runs instead, and lAbort becomes False so
+        ' Without the LabelFileName file the new-label dialog runs instead, and lAbort becomes False so
         ' the selector is skipped.
         If Not lFileExists Then
             lChosen = NewLabel()

@@ -539,7 +539,7 @@ Partial Public Class frmOptionsScreen
         Dim CreateFolder As Boolean
         Dim DefaultFile As String
         Dim LabelsFolder As String = TextBoxLabelsForms.Text
-        DefaultFile = My.Computer.FileSystem.CombinePath(LabelsFolder, FONT_DB)
+        DefaultFile = My.Computer.FileSystem.CombinePath(LabelsFolder, FORM_TEMPLATE_FILE)
         ' A missing folder and a missing default file both prompt, and both lead to creating the
         ' folder and the default forms.
         If Not Directory.Exists(LabelsFolder) Then
