@@ -44,7 +44,7 @@ Public Class EditorWindowTests
         Assert.Equal({"3", "2"}, saved.Elements("Line").Select(Function(l) l.Element("Qty").Value))
         Assert.Equal("Wool", saved.Elements("Line")(1).Element("Var2").Value)
 
-        Using ed As New frmMergeFileEditor With {.MName = "Shirts"}
+        Using ed As New frmMergeFileEditor With {.MergeName = "Shirts"}
             ed.Show()
             Assert.Equal("Spring run", ed.TextBoxDescr.Text)
             Assert.Equal("Cotton", ed.MergeGrid.Rows(0).Cells(1).Value)
@@ -62,7 +62,7 @@ Public Class EditorWindowTests
 
             ClickAndAnswer(ed.DeleteBTN, DialogResult.Yes)
             Assert.Null(MergeSet(root, "Shirts"))
-            Assert.Equal("", ed.MName)
+            Assert.Equal("", ed.MergeName)
         End Using
     End Sub
 

@@ -45,7 +45,7 @@ Public Class frmGridInputField
         If IsNumeric(MaskedTextBoxQuantity.Text) And QuantityRB.Checked Then
             clngQTY = CLng(MaskedTextBoxQuantity.Text)
             If clngQTY < 1 Then
-                Dim msgResult As MsgBoxResult = MsgBox("You need to print at least 1 copy!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Print ouput")
+                MsgBox("You need to print at least 1 copy!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Print ouput")
                 Exit Sub
             End If
         Else
@@ -53,7 +53,7 @@ Public Class frmGridInputField
         End If
 
         If MergeRB.Checked And Trim(MergeFileCB.Text) = vbNullString Then
-            Dim msgResult As MsgBoxResult = MsgBox("You need to select a merge document!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Print ouput")
+            MsgBox("You need to select a merge document!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Print ouput")
             Exit Sub
         End If
 
@@ -133,13 +133,13 @@ Public Class frmGridInputField
         If MergeRB.Checked Then
             Dim objMergeFileEditor As New frmMergeFileEditor
             If MergeFileCB.Text <> NULLREP And Trim(MergeFileCB.Text) <> vbNullString Then
-                objMergeFileEditor.MName = MergeFileCB.Text
+                objMergeFileEditor.MergeName = MergeFileCB.Text
             End If
-            Dim msgResult As DialogResult = objMergeFileEditor.ShowDialog()
-            ' The list is rebuilt whatever the editor returned, passing the editor's MName to the
+            objMergeFileEditor.ShowDialog()
+            ' The list is rebuilt whatever the editor returned, passing the editor's MergeName to the
             ' refill.
             MergeFileCB.Items.Clear()
-            ReportGridHelper.FillComboBox(MergeFileCB, 2, objMergeFileEditor.MName)
+            ReportGridHelper.FillComboBox(MergeFileCB, 2, objMergeFileEditor.MergeName)
             objMergeFileEditor.Dispose()
         End If
 
@@ -154,17 +154,17 @@ Public Class frmGridInputField
 
     Private Sub ButtonViewLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonViewLabel.Click
 
-        Dim objframmLabelSelector As New frmLabelSelector
-        objframmLabelSelector.CallingRoutine = "GridInputField"
+        Dim labelSelector As New frmLabelSelector
+        labelSelector.CallingRoutine = "GridInputField"
 
         If ComboBoxLabel.Text <> NULLREP And Trim(ComboBoxLabel.Text) <> vbNullString Then
-            objframmLabelSelector.CurrentLabel = ComboBoxLabel.Text
+            labelSelector.CurrentLabel = ComboBoxLabel.Text
         End If
-        Dim msgResult As DialogResult = objframmLabelSelector.ShowDialog()
+        labelSelector.ShowDialog()
 
         ComboBoxLabel.Items.Clear()
-        ReportGridHelper.FillComboBox(ComboBoxLabel, 1, objframmLabelSelector.CurrentLabel)
-        objframmLabelSelector.Dispose()
+        ReportGridHelper.FillComboBox(ComboBoxLabel, 1, labelSelector.CurrentLabel)
+        labelSelector.Dispose()
 
     End Sub
 

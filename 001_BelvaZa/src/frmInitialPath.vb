@@ -27,17 +27,16 @@ Public Class frmInitialPath
     End Sub
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         _filePath = TextBox1.Text
-        Dim d As System.IO.DirectoryInfo = Nothing
         Try
             ' CreateDirectory succeeds without change when the folder already exists.
-            d = System.IO.Directory.CreateDirectory(_filePath)
+            System.IO.Directory.CreateDirectory(_filePath)
         Catch ex As Exception
         End Try
 
         ' Any CreateDirectory error is ignored above, so this check is what rejects a bad path;
         ' the dialog then stays open because DialogResult is not set.
         If Not (System.IO.Directory.Exists(_filePath)) = True Then
-            Dim msgresult = MsgBox("Invalid file save path name.", MsgBoxStyle.Exclamation, "Error Creating File Path")
+            MsgBox("Invalid file save path name.", MsgBoxStyle.Exclamation, "Error Creating File Path")
             Exit Sub
         End If
 
@@ -60,11 +59,11 @@ Public Class frmInitialPath
 
     Private Sub frmInitialPath_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim test As New System.IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.Personal))
+            Dim documentsFolder As New System.IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.Personal))
             ' A trailing backslash is added, so "C:\Docs" becomes "C:\Docs\".
-            TextBox1.Text = test.FullName & "\"
-            Dim test2 As New System.IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.MyPictures))
-            ReportGridHelper.GraphicFilesPath = test2.FullName & "\"
+            TextBox1.Text = documentsFolder.FullName & "\"
+            Dim picturesFolder As New System.IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.MyPictures))
+            ReportGridHelper.GraphicFilesPath = picturesFolder.FullName & "\"
             Me.TopLevel = True
 
         Catch ex As Exception

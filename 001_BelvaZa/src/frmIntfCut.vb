@@ -41,7 +41,7 @@ Public Class frmIntfCut
 
         HelpProvider1.HelpNamespace = ReportGridHelper.HelpFilePath
 
-        Dim OK As Boolean = opts.ReadOptionsFile
+        opts.ReadOptionsFile()
 
         FromRoutingTB.Text = opts.FromRout
         ToRoutingTB.Text = opts.ToRout
@@ -91,7 +91,7 @@ Public Class frmIntfCut
 
         ' This only sets the red and green marks from the loaded values. The list stays empty and
         ' OK stays disabled until Load Cuts is pressed.
-        buildcuts()
+        UpdateRangeMarks()
 
     End Sub
     '############################################################################################
@@ -110,7 +110,7 @@ Public Class frmIntfCut
         For ctr = 0 To 99
 
             If Trim(CutText(ctr)) <> String.Empty Then
-                Dim Index As Integer = SelectCutsLB.Items.Add(CutText(ctr))
+                SelectCutsLB.Items.Add(CutText(ctr))
             End If
 
         Next
@@ -163,12 +163,12 @@ Public Class frmIntfCut
             ' A filled slot after the 100 copied means there were more cuts than one report takes.
             If Trim(CutText(idx + 1)) <> String.Empty Then
 
-                Dim valnum As MsgBoxResult = MsgBox("To much data for one station report " & vbCrLf & _
+                Dim answer As MsgBoxResult = MsgBox("To much data for one station report " & vbCrLf & _
                               "TOO MUCH DATA?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Care Production Interface")
 
                 ' Answering No leaves the dialog open without saving the options. SelectedCuts keeps
                 ' the list just built.
-                If valnum = MsgBoxResult.No Then
+                If answer = MsgBoxResult.No Then
                     Exit Sub
 
                 End If
@@ -184,7 +184,7 @@ Public Class frmIntfCut
 
         ' The file is read before the screen values are assigned, so the screen values replace the
         ' stored ones for every field set below.
-        Dim OK As Boolean = Opts.ReadOptionsFile
+        Opts.ReadOptionsFile()
 
         ' Assign the constraints from screen data
         Opts.FromRout = FromRoutingTB.Text
@@ -232,7 +232,7 @@ Public Class frmIntfCut
         End If
 
 
-        Dim results As Boolean = Opts.UpdateSelections()
+        Opts.UpdateSelections()
 
         Opts = Nothing
 
@@ -272,7 +272,7 @@ Public Class frmIntfCut
                                Opts.IntfExtra, Opts.IntfQty)
         ' A failed connection only shows a message. The constraints and GetCuts below still run.
         If OK = False Then
-            Dim PromptUser As MsgBoxResult = MsgBox(LocalizedResources.NoSql, MsgBoxStyle.Exclamation, "Only standard cuts can be selected without the NoSql Option")
+            MsgBox(LocalizedResources.NoSql, MsgBoxStyle.Exclamation, "Only standard cuts can be selected without the NoSql Option")
         End If
 
         ' DateTypeIndex uses the same 0, 1, 2 codes that are saved to the options file.
@@ -345,7 +345,7 @@ Public Class frmIntfCut
     '###########################################################################################
     ' Initialize the icons
     '###########################################################################################
-    Private Sub buildcuts()
+    Private Sub UpdateRangeMarks()
         ' Load calls this so the marks match the values read from the options file before any box
         ' is left.
         DateRedPB.Visible = Not ((IsDate(Me.FromDateTB.Text) And IsDate(Me.ToDateTB.Text)))

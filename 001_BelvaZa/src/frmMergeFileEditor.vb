@@ -1,11 +1,11 @@
 Imports App.Reporting
 
 ''' <summary>
-''' Edits the named merge sets of mergefiles.xml in the labels folder through MergeFile. MName is
+''' Edits the named merge sets of mergefiles.xml in the labels folder through MergeFile. MergeName is
 ''' the set shown when the window opens, and the set open or last saved when it closes.
 ''' </summary>
 Public Class frmMergeFileEditor
-    Public MName As String
+    Public MergeName As String
 
     Public Sub New()
         InitializeComponent()
@@ -23,7 +23,7 @@ Public Class frmMergeFileEditor
 
     Private Sub frmMergeFileEditor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ' Setting the text to a listed set selects it, which opens it.
-        ReportGridHelper.FillComboBox(MergeFileCB, 2, MName)
+        ReportGridHelper.FillComboBox(MergeFileCB, 2, MergeName)
     End Sub
 
     Private Sub MergeFileCB_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MergeFileCB.SelectedIndexChanged
@@ -43,11 +43,11 @@ Public Class frmMergeFileEditor
                 MergeGrid.Rows(j).Cells(k + 1).Value = thisMerge.Var(k)
             Next
         Next
-        MName = setName
+        MergeName = setName
     End Sub
 
     Private Sub NewBTN_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NewBTN.Click
-        MName = ""
+        MergeName = ""
         MergeFileCB.SelectedIndex = -1
         MergeFileCB.Text = ""
         TextBoxDescr.Text = ""
@@ -66,7 +66,7 @@ Public Class frmMergeFileEditor
             MsgBox("Enter a name for the merge set.", MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End If
-        If setName <> MName And MergeFileCB.Items.Contains(setName) Then
+        If setName <> MergeName And MergeFileCB.Items.Contains(setName) Then
             MsgBox(setName & " already exists.", MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End If
@@ -93,7 +93,7 @@ Public Class frmMergeFileEditor
                 thisMerge.SaveNewMergefileLine(strVars, j, ReportGridHelper.LabelsFormsPath)
             Next
         End If
-        MName = setName
+        MergeName = setName
         ReportGridHelper.FillComboBox(MergeFileCB, 2, setName)
     End Sub
 

@@ -6,8 +6,8 @@ Public Class frmPrintNormal
     Private variPrintPreview As Boolean
     Private variNewRtf As String
     Private variCurrentLabel As String
-    Private iRowsMoveCur As Integer
-    Private iColumnsMoveCur As Integer
+    Private _copyFirstRow As Integer
+    Private _copyLastRow As Integer
 
     Public Sub New()
         InitializeComponent()
@@ -64,9 +64,8 @@ Public Class frmPrintNormal
     End Property
     Private Sub frmPrintNormal_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim myOptions As New clsUserOptionsFile
-        Dim blnOptionExists As Boolean
         Dim iVarCount As Integer
-        blnOptionExists = myOptions.ReadOptionsFile()
+        myOptions.ReadOptionsFile()
         ' NumericUpDown throws if VarCount is outside 0 to 10. Setting Value also raises
         ' ValueChanged, which applies the same column visibility.
         NumericUpDownVar.Value = myOptions.VarCount
@@ -92,7 +91,7 @@ Public Class frmPrintNormal
         ' read merge file and fill datagrid
         Dim thisMerge As New MergeFile
         Dim l_count As Integer
-        Dim iVal As Integer
+        Dim highestFilledVar As Integer
         Dim selectedMerge As String
         Dim blnReadMerge As Boolean
         Dim j As Integer = 0
@@ -105,17 +104,17 @@ Public Class frmPrintNormal
             selectedMerge = ComboBoxPrintMerge.Text
         End Try
         ' Clear first so rows left from a longer previous merge do not remain under the new one.
-        Call klearDataGridViewPrintNormal()
+        Call ClearDataGridViewPrintNormal()
         If selectedMerge <> "LastPrintJob" Then
             ' load new merge file for printing label
-            Dim bResetVarlog As Boolean = thisMerge.ReadMergeFileBase(selectedMerge, ReportGridHelper.LabelsFormsPath) 'read new base file
-            Dim iCount As Integer = thisMerge.CountLabels(selectedMerge, ReportGridHelper.LabelsFormsPath) 'check data base
+            thisMerge.ReadMergeFileBase(selectedMerge, ReportGridHelper.LabelsFormsPath) 'read new base file
+            thisMerge.CountLabels(selectedMerge, ReportGridHelper.LabelsFormsPath) 'check data base
             l_count = thisMerge.LabelRowCount
         Else
             ' The last job is read from the DataRootPath folder, the same place PrintMI_Click
             ' saves it, while named merges come from LabelsFormsPath.
-            Dim bResetVarlog As Boolean = thisMerge.ReadMergeFileBase(selectedMerge, CStr(ReportGridHelper.DataRootPath)) 'read new base file
-            Dim iCount As Integer = thisMerge.CountLabels(selectedMerge, CStr(ReportGridHelper.DataRootPath)) 'check data base
+            thisMerge.ReadMergeFileBase(selectedMerge, CStr(ReportGridHelper.DataRootPath)) 'read new base file
+            thisMerge.CountLabels(selectedMerge, CStr(ReportGridHelper.DataRootPath)) 'check data base
             l_count = thisMerge.LabelRowCount
         End If
 
@@ -133,66 +132,66 @@ Public Class frmPrintNormal
             DataGridViewPrintNormal.Rows(j).Cells(0).Value = thisMerge.Qty
             DataGridViewPrintNormal.Rows(j).Cells(1).Value = thisMerge.Var(0)
             If thisMerge.Var(0) <> String.Empty Then
-                iVal = 1
+                highestFilledVar = 1
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(2).Value = thisMerge.Var(1)
             If thisMerge.Var(1) <> String.Empty Then
-                iVal = 2
+                highestFilledVar = 2
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(3).Value = thisMerge.Var(2)
             If thisMerge.Var(2) <> String.Empty Then
-                iVal = 3
+                highestFilledVar = 3
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(4).Value = thisMerge.Var(3)
             If thisMerge.Var(3) <> String.Empty Then
-                iVal = 4
+                highestFilledVar = 4
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(5).Value = thisMerge.Var(4)
             If thisMerge.Var(4) <> String.Empty Then
-                iVal = 5
+                highestFilledVar = 5
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(6).Value = thisMerge.Var(5)
             If thisMerge.Var(5) <> String.Empty Then
-                iVal = 6
+                highestFilledVar = 6
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(7).Value = thisMerge.Var(6)
             If thisMerge.Var(6) <> String.Empty Then
-                iVal = 7
+                highestFilledVar = 7
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(8).Value = thisMerge.Var(7)
             If thisMerge.Var(7) <> String.Empty Then
-                iVal = 8
+                highestFilledVar = 8
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(9).Value = thisMerge.Var(8)
             If thisMerge.Var(8) <> String.Empty Then
-                iVal = 9
+                highestFilledVar = 9
                 blnReadMerge = True
             End If
             DataGridViewPrintNormal.Rows(j).Cells(10).Value = thisMerge.Var(9)
             If thisMerge.Var(9) <> String.Empty Then
-                iVal = 10
+                highestFilledVar = 10
                 blnReadMerge = True
             End If
             j += 1
         End While
-        ' iVal is not reset per row, so it ends as the highest filled field of the last row that
-        ' had data, or 0 if none had any. Setting Value fires ValueChanged, which shows columns 0
-        ' to iVal.
-        NumericUpDownVar.Value = iVal
+        ' highestFilledVar is not reset per row, so it ends as the highest filled field of the last
+        ' row that had data, or 0 if none had any. Setting Value fires ValueChanged, which shows
+        ' columns 0 to highestFilledVar.
+        NumericUpDownVar.Value = highestFilledVar
         ReportGridHelper.CellBuffer = Nothing 'reset copy buffer so know that no data is stored
-        iRowsMoveCur = 0 'cell pointer back 0,0
-        iColumnsMoveCur = 0 'cell pointer back 0,0
+        _copyFirstRow = 0 'copied row range back to 0
+        _copyLastRow = 0 'copied row range back to 0
         DataGridViewPrintNormal.CurrentCell = DataGridViewPrintNormal.Item(0, 0)
     End Sub
-    Private Sub klearDataGridViewPrintNormal()
+    Private Sub ClearDataGridViewPrintNormal()
         ' clear datagrid routine
         For i As Integer = 0 To DataGridViewPrintNormal.Rows.Count - 1
             For j As Integer = 0 To DataGridViewPrintNormal.Columns.Count - 1
@@ -206,7 +205,7 @@ Public Class frmPrintNormal
         DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 
-    Private Sub DataGridViewNormalDataQuantity_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles DataGridViewPrintNormal.KeyPress
+    Private Sub DataGridViewPrintNormal_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles DataGridViewPrintNormal.KeyPress
         ' done in datagrid event based on col index
         If e.KeyChar = Chr(9) Then 'tab key pressed, now jump to unpopulated field
             Dim curCell As Point = DataGridViewPrintNormal.CurrentCellAddress
@@ -232,7 +231,7 @@ Public Class frmPrintNormal
     ' contextMenuStrip
     Private Sub InsertToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripMenuItem.Click
         ' insert row
-        ReportGridHelper.InsertSelectedRows(DataGridViewPrintNormal, iRowsMoveCur, iColumnsMoveCur)
+        ReportGridHelper.InsertSelectedRows(DataGridViewPrintNormal, _copyFirstRow, _copyLastRow)
     End Sub
 
     Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
@@ -242,18 +241,18 @@ Public Class frmPrintNormal
 
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click, DelToolStripMenuItem.Click
         'delete row
-        ReportGridHelper.RemoveSelectedRows(DataGridViewPrintNormal, iRowsMoveCur, iColumnsMoveCur)
+        ReportGridHelper.RemoveSelectedRows(DataGridViewPrintNormal, _copyFirstRow, _copyLastRow)
     End Sub
 
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
         ' CellBuffer is Nothing until something is copied, and it is reset on every merge load.
         If ReportGridHelper.CellBuffer IsNot Nothing Then 'test that something has been copied otherwise will fall over
-            ReportGridHelper.PasteCells(DataGridViewPrintNormal, iRowsMoveCur, iColumnsMoveCur)
+            ReportGridHelper.PasteCells(DataGridViewPrintNormal, _copyFirstRow, _copyLastRow)
         End If
     End Sub
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         ' copy row in buffer
-        ReportGridHelper.CopySelectedCells(DataGridViewPrintNormal, iRowsMoveCur, iColumnsMoveCur)
+        ReportGridHelper.CopySelectedCells(DataGridViewPrintNormal, _copyFirstRow, _copyLastRow)
     End Sub
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Keys are swallowed so TextBox1 cannot be edited.
@@ -301,7 +300,7 @@ Public Class frmPrintNormal
         thisMerge.Name = "LastPrintJob"
         ' The previous last job is deleted and rebuilt, so LastPrintJob always matches the grid as
         ' it was last printed or previewed.
-        Dim bDeleted As Boolean = MergeFile.DeleteMergeFile("LastPrintJob", CStr(ReportGridHelper.DataRootPath))
+        MergeFile.DeleteMergeFile("LastPrintJob", CStr(ReportGridHelper.DataRootPath))
         bSaved = thisMerge.SaveNewMergeFileBase(CStr(ReportGridHelper.DataRootPath))
         ' Moving the current cell commits a pending edit, so the loop below reads the typed value
         ' rather than the old one.
@@ -339,7 +338,7 @@ Public Class frmPrintNormal
                 strVars(8) = CStr(.Cells(9).Value)
                 strVars(9) = CStr(.Cells(10).Value)
             End With
-            Dim bLineSaved As Boolean = thisMerge.SaveNewMergefileLine(strVars, iRow, CStr(ReportGridHelper.DataRootPath))
+            thisMerge.SaveNewMergefileLine(strVars, iRow, CStr(ReportGridHelper.DataRootPath))
             iRow += 1
             bSaved = True
         End While
@@ -381,10 +380,10 @@ Public Class frmPrintNormal
     End Sub
 
     'datagridview  rowleave
-    Private Sub DataGridViewNormalDataQuantity_RowLeave(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridViewPrintNormal.RowLeave
+    Private Sub DataGridViewPrintNormal_RowLeave(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridViewPrintNormal.RowLeave
     End Sub
 
-    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTSB.Click
+    Private Sub HelpTSB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTSB.Click
         Help.ShowHelp(Me, ReportGridHelper.HelpFilePath, HelpNavigator.Topic, "frmPrintNormal.htm")
     End Sub
 
@@ -408,7 +407,7 @@ Public Class frmPrintNormal
     Private Sub AboutMI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMI.Click
         Dim about As New frmSplashScreen1
         about.StartPosition = FormStartPosition.CenterParent
-        Dim dr As System.Windows.Forms.DialogResult = about.ShowDialog()
+        about.ShowDialog()
         about.Dispose()
     End Sub
 

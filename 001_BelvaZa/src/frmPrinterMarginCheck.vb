@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 
 Public Class frmPrinterMarginCheck
-    Dim LeftOffset As Double
+    Dim UnitFactor As Double
     Dim mRetVal As Single()
     Dim nUnits As Integer
 
@@ -30,20 +30,20 @@ Public Class frmPrinterMarginCheck
         Me.Font = System.Drawing.SystemFonts.IconTitleFont
         Me.HelpProvider1.HelpNamespace = Global.App.Reporting.ReportGridHelper.HelpFilePath
         'Add any initialization after the InitializeComponent() call.
-        Dim fileUnits As clsUserOptionsFile
-        fileUnits = New clsUserOptionsFile
-        fileUnits.ReadOptionsFile()
-        Me.nUnits = fileUnits.Units
-        fileUnits = Nothing
-        ' LeftOffset is the inches-to-unit factor used for both left and top. Any other unit value
+        Dim userOptions As clsUserOptionsFile
+        userOptions = New clsUserOptionsFile
+        userOptions.ReadOptionsFile()
+        Me.nUnits = userOptions.Units
+        userOptions = Nothing
+        ' UnitFactor is the inches-to-unit factor used for both left and top. Any other unit value
         ' leaves it at 0, and Load then shows inches.
         Select Case nUnits
-            Case 0 'inches
-                Me.LeftOffset = 1
-            Case 1 'cm
-                Me.LeftOffset = 2.54
-            Case 2 'mm
-                Me.LeftOffset = 25.4
+            Case enumUnits.Inches
+                Me.UnitFactor = 1
+            Case enumUnits.Centimeters
+                Me.UnitFactor = 2.54
+            Case enumUnits.Millimeters
+                Me.UnitFactor = 25.4
         End Select
 
     End Sub
@@ -74,14 +74,14 @@ Public Class frmPrinterMarginCheck
         vTop = Me.mRetVal(2) / 100
         unit = "inches"
         Select Case nUnits
-            Case 1
-                vLeft = LeftOffset * vLeft
-                vTop = LeftOffset * vTop
+            Case enumUnits.Centimeters
+                vLeft = UnitFactor * vLeft
+                vTop = UnitFactor * vTop
                 unit = "cm"
 
-            Case 2
-                vLeft = LeftOffset * vLeft
-                vTop = LeftOffset * vTop
+            Case enumUnits.Millimeters
+                vLeft = UnitFactor * vLeft
+                vTop = UnitFactor * vTop
                 unit = "mm"
         End Select
         Me.LeftLimit.Text = String.Format("{0} {1} {2}", Me.LeftLimit.Text, Format(vLeft, "0.000"), unit)
@@ -90,8 +90,8 @@ Public Class frmPrinterMarginCheck
 
     Private Sub CheckMargins()
         Dim fls(), fl As String
-        Dim pageLeftMargin, vLeft As Single
-        Dim pageTopMargin, vTop As Single
+        Dim labelLeftMargin, vLeft As Single
+        Dim labelTopMargin, vTop As Single
 
         ' Here vLeft and vTop stay in inches, and no unit factor is applied.
         vLeft = Me.mRetVal(0) / 100
@@ -119,14 +119,14 @@ Public Class frmPrinterMarginCheck
                     End If
                     If RadioButtonPML3.Checked = True Then
                         If IsNumeric(MaskedTextBox1.Text) Then
-                            pageLeftMargin = MaskedTextBox1.Text
-                            .LabelLeftMargin = pageLeftMargin
-                            .LabelRightMargin = pageLeftMargin
+                            labelLeftMargin = MaskedTextBox1.Text
+                            .LabelLeftMargin = labelLeftMargin
+                            .LabelRightMargin = labelLeftMargin
                             ' The page margin takes whatever the label margin leaves of the
                             ' printer limit, floored at 0. With a 0.25 limit, entering 0.1 gives
                             ' 0.15 and entering 0.3 gives 0. Text that is not numeric leaves this
                             ' form's left margins unchanged.
-                            .PageLeftMargin = IIf(vLeft - pageLeftMargin > 0, vLeft - pageLeftMargin, 0)
+                            .PageLeftMargin = IIf(vLeft - labelLeftMargin > 0, vLeft - labelLeftMargin, 0)
                         End If
                     End If
                     If RadioButtonPMT1.Checked = True Then
@@ -139,9 +139,9 @@ Public Class frmPrinterMarginCheck
                     End If
                     If RadioButtonPMT3.Checked = True Then
                         If IsNumeric(MaskedTextBox2.Text) Then
-                            pageTopMargin = MaskedTextBox2.Text
-                            .LabelTopMargin = pageTopMargin
-                            .PageTopMargin = IIf(vTop - pageTopMargin > 0, vTop - pageTopMargin, 0)
+                            labelTopMargin = MaskedTextBox2.Text
+                            .LabelTopMargin = labelTopMargin
+                            .PageTopMargin = IIf(vTop - labelTopMargin > 0, vTop - labelTopMargin, 0)
                         End If
                     End If
                     ' The margins are packed as top, left, right, bottom into X, Y, Width, Height.

@@ -50,7 +50,7 @@ Public Class frmRulerCalibrationForm
             _CalVal = Convert.ToInt16(CalibrationUpDown.Value)
             oProps.ReadOptionsFile()
             oProps.CalVal = Convert.ToInt16(CalibrationUpDown.Value)
-            Dim bolChanged As Boolean = oProps.UpdateOptionsFile()
+            oProps.UpdateOptionsFile()
         Catch ex As InvalidCastException
             MsgBox("Must type in valid number, which is this object. You may customize the string above", MsgBoxStyle.Information, "invalid cast exception")
             Return
@@ -63,7 +63,7 @@ Public Class frmRulerCalibrationForm
 
     Private Sub frmRulerCalibrationForm_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim sngInc As Single
-        Dim sngY As Single
+        Dim rulerLength As Single
         Dim sngX As Single
         Dim j As Integer = 1
         Dim i As Integer
@@ -74,45 +74,45 @@ Public Class frmRulerCalibrationForm
         'Do this to get the graphics dimensions to match up with the actual
         'printed ruler. This also means that the displayed ruler is not what
         'is printed. Leave the prints and without calibration function for those purposes
-        Dim dblX_Res, dblY_Res As Single
+        Dim pixelsPerInch, pixelsPerMillimetre As Single
         ' Pixels per inch is the screen DPI rounded to a whole number plus the calibration offset,
         ' so 96 DPI with CalVal 4 gives 100. The centimetre scale is also built from this.
-        dblX_Res = CSng(CInt(g.DpiX)) + _CalVal
+        pixelsPerInch = CSng(CInt(g.DpiX)) + _CalVal
         TextBox1.Text = "Zmierz dlugosc linijki i wpisz tutaj."
-        If _Units = 0 Then
+        If _Units = enumUnits.Inches Then
 
             'clear screen
             g.DrawRectangle(Pens.Black, Me.ClientRectangle)
 
             g.FillRectangle(Brushes.Yellow, 0, 0, Me.Width, 26)
 
-            sngX = dblX_Res * Me.Width
+            sngX = pixelsPerInch * Me.Width
 
             sngInc = 0
             While sngInc <= sngX
                 ' A tick is drawn only where the position is an exact multiple of the fraction. At
                 ' 100 per inch, inch ticks fall at 0 and 100, half at 50, quarter at 25, eighth at
                 ' 12.5 and sixteenth at 6.25.
-                If sngInc Mod dblX_Res = 0 Then
+                If sngInc Mod pixelsPerInch = 0 Then
 
                     'inches
                     g.DrawLine(Pens.Black, sngInc, 0, sngInc, 25)
                     g.DrawString((j - 1).ToString, Me.Font, Brushes.Black, sngInc, 0, New StringFormat)
                     j = j + 1
 
-                ElseIf (sngInc * 2) Mod dblX_Res = 0 Then
+                ElseIf (sngInc * 2) Mod pixelsPerInch = 0 Then
                     'half-inches
                     g.DrawLine(Pens.Black, sngInc, 5, sngInc, 25)
 
-                ElseIf (sngInc * 4) Mod dblX_Res = 0 Then
+                ElseIf (sngInc * 4) Mod pixelsPerInch = 0 Then
                     'quarter-inches
                     g.DrawLine(Pens.Black, sngInc, 10, sngInc, 25)
 
-                ElseIf (sngInc * 8) Mod dblX_Res = 0 Then
+                ElseIf (sngInc * 8) Mod pixelsPerInch = 0 Then
                     'eighth-inches
                     g.DrawLine(Pens.Black, sngInc, 15, sngInc, 25)
 
-                ElseIf (sngInc * 16) Mod dblX_Res = 0 Then
+                ElseIf (sngInc * 16) Mod pixelsPerInch = 0 Then
                     'sixteenth-inches
                     g.DrawLine(Pens.Black, sngInc, 20, sngInc, 25)
                 End If
@@ -128,7 +128,7 @@ Public Class frmRulerCalibrationForm
 
             'Centimetres
 
-            dblY_Res = (CSng(CInt(g.DpiY)) + _CalVal) / 25.399986284007 'in cm
+            pixelsPerMillimetre = (CSng(CInt(g.DpiY)) + _CalVal) / 25.399986284007 'in mm
 
             'Centimetres
             i = 0
@@ -138,14 +138,14 @@ Public Class frmRulerCalibrationForm
 
             g.FillRectangle(Brushes.Yellow, 0, 0, Me.Width, 26)
 
-            sngY = dblY_Res * Me.Width
+            rulerLength = pixelsPerMillimetre * Me.Width
 
             ' Millimetre spacing in pixels, for example 100 / 25.4 ≈ 3.94.
-            sngInc = dblX_Res / 25.3999862840007 '1mm
+            sngInc = pixelsPerInch / 25.3999862840007 '1mm
             ' An offset of minus the screen DPI leaves no millimetre step, and a zero step never ends.
             If sngInc = 0 Then Exit Sub
 
-            For sngX = 0 To sngY Step sngInc
+            For sngX = 0 To rulerLength Step sngInc
 
                 ' Every tenth step, starting at zero, is a full centimetre tick labelled from 0;
                 ' the rest are short millimetre ticks.
