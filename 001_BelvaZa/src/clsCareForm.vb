@@ -619,25 +619,25 @@ Public Class clsCareForm
             Me.FlName = result.Elements("flname").Value
             Me.FDescription = result.Elements("fdescription").Value
             Me.Units = Xml.XmlConvert.ToSingle(result.Elements("funits").Value)
-            ' Lengths are passed through ReportGridHelper.ScaleToUnit using Units as the source
+            ' Lengths are passed through ReportGridHelper.ToInches using Units as the source
             ' unit. CShort rounds Units to a whole number before the call. LabelsPerRow and
             ' RowsPerPage are counts and are not scaled.
-            Me.LabelWidth = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flwidth").Value))
-            Me.LabelHeight = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flheight").Value))
+            Me.LabelWidth = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flwidth").Value))
+            Me.LabelHeight = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flheight").Value))
             Me.LabelsPerRow = CShort(result.Elements("fcolperrow").Value)
             Me.RowsPerPage = CShort(result.Elements("frowsperpage").Value)
-            Me.PageTopMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagetopmargin").Value))
-            Me.PageLeftMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpageleftmargin").Value))
-            Me.PageRightMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagerightmargin").Value))
-            Me.PageBottomMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagebottommargin").Value))
-            Me.PageGapHorz = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagegaphorz").Value))
+            Me.PageTopMargin = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagetopmargin").Value))
+            Me.PageLeftMargin = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpageleftmargin").Value))
+            Me.PageRightMargin = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagerightmargin").Value))
+            Me.PageBottomMargin = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagebottommargin").Value))
+            Me.PageGapHorz = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("fpagegaphorz").Value))
             ' The vertical gap goes through ConvertUnits to ReportGridHelper.PrintUnits, unlike
-            ' the other lengths, which use ScaleToUnit.
+            ' the other lengths, which use ToInches.
             Me.PageGapVert = ReportGridHelper.ConvertUnits(CShort(Me.Units), ReportGridHelper.PrintUnits, Xml.XmlConvert.ToSingle(result.Elements("fpagegapvert").Value))
-            Me.LabelTopMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabeltopmargin").Value))
-            Me.LabelLeftMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelleftmargin").Value))
-            Me.LabelRightMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelrightmargin").Value))
-            Me.LabelBottomMargin = ReportGridHelper.ScaleToUnit(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelbottommargin").Value))
+            Me.LabelTopMargin = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabeltopmargin").Value))
+            Me.LabelLeftMargin = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelleftmargin").Value))
+            Me.LabelRightMargin = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelrightmargin").Value))
+            Me.LabelBottomMargin = ReportGridHelper.ToInches(CShort(Me.Units), Xml.XmlConvert.ToSingle(result.Elements("flabelbottommargin").Value))
             Return True
         Catch ex As Exception
             Return False

@@ -155,19 +155,19 @@ Public Class clsPrintingRoutines
         _LabelLimit = _LabelsPerRow * _RowsPerPage
 
         'dim to inches for label pitch array for printing 
-        _AreaMargins(0) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelLeftMargin) * 100
-        _AreaMargins(1) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelRightMargin) * 100
-        _AreaMargins(2) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelTopMargin) * 100
-        _AreaMargins(3) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelBottomMargin) * 100
-        _AreaMargins(4) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelHeight) * 100
-        _AreaMargins(5) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelWidth) * 100
-        _AreaMargins(6) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageLeftMargin) * 100
-        _AreaMargins(7) = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageTopMargin) * 100
-        _HorzLabelGap = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageGapHorz) * 100
-        _VertLabelGap = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageGapVert) * 100
+        _AreaMargins(0) = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.LabelLeftMargin) * 100
+        _AreaMargins(1) = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.LabelRightMargin) * 100
+        _AreaMargins(2) = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.LabelTopMargin) * 100
+        _AreaMargins(3) = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.LabelBottomMargin) * 100
+        _AreaMargins(4) = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.LabelHeight) * 100
+        _AreaMargins(5) = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.LabelWidth) * 100
+        _AreaMargins(6) = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.PageLeftMargin) * 100
+        _AreaMargins(7) = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.PageTopMargin) * 100
+        _HorzLabelGap = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.PageGapHorz) * 100
+        _VertLabelGap = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.PageGapVert) * 100
 
-        labelHeight = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.LabelHeight)
-        pageBottomMargin = ReportGridHelper.ScaleToUnit(CShort(NewForm.Units), NewForm.PageBottomMargin)
+        labelHeight = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.LabelHeight)
+        pageBottomMargin = ReportGridHelper.ToInches(CShort(NewForm.Units), NewForm.PageBottomMargin)
 
         ' Adds rows while the rounding remainder of the total sheet height, in tenths, exceeds
         ' one label height plus 0.05; m_workRows never drops below the form's row count.

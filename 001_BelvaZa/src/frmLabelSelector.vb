@@ -534,11 +534,11 @@ Public Class frmLabelSelector
                         PreviewRTB.Visible = True
                         Call ReportGridHelper.LayoutPanels(Bounds, PanelPreview, PreviewRTB, PreviewPB)
                         PreviewRTB.Rtf = LabelDefn.RTF_Text
-                        ' The margin from ScaleToUnit is multiplied by the screen DPI to get
+                        ' The margin from ToInches is multiplied by the screen DPI to get
                         ' pixels. For example, 0.25 at 96 DPI gives a 24 pixel offset.
-                        PreviewPB.Left = ReportGridHelper.ScaleToUnit(NewFP.Units, NewFP.LabelLeftMargin) * g.DpiX
+                        PreviewPB.Left = ReportGridHelper.ToInches(NewFP.Units, NewFP.LabelLeftMargin) * g.DpiX
                         PreviewRTB.Left = 0
-                        PreviewPB.Top = ReportGridHelper.ScaleToUnit(NewFP.Units, NewFP.LabelTopMargin) * g.DpiY
+                        PreviewPB.Top = ReportGridHelper.ToInches(NewFP.Units, NewFP.LabelTopMargin) * g.DpiY
                         PreviewRTB.Top = 0
                         ' Centres the panel in GroupBox2. For example, a 288 wide panel in the 413
                         ' wide group box gives 62.5, which is stored as 62.

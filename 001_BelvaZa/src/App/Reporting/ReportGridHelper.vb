@@ -32,8 +32,7 @@ Module ReportGridHelper
 
     Public Function CombineFilePath(ByVal folder As String, ByVal fileName As String) As String
         Try
-            Dim combinedPath As String = Global.BelvaZa.My.Computer.FileSystem.CombinePath(folder, fileName)
-            Return combinedPath
+            Return Global.BelvaZa.My.Computer.FileSystem.CombinePath(folder, fileName)
         Catch e As ArgumentNullException
 
         End Try
@@ -65,7 +64,7 @@ Module ReportGridHelper
     End Sub
     'rects(0) - outer rect , rects(1) is the inner rect
 
-    Public Function ComputePrintAreas(ByVal canvas As System.Drawing.Graphics, ByVal careForm As clsCareForm, ByVal spacing As Integer) As Rectangle()
+    Public Function ComputePrintAreas(ByVal canvas As System.Drawing.Graphics, ByVal careForm As clsCareForm, ByVal calibration As Integer) As Rectangle()
         'Measure in inches
         'Graphics.DPI
         Dim labelWidth, labelHeight As Integer
@@ -79,13 +78,13 @@ Module ReportGridHelper
 
         'different units?
         Try
-            'The ..+ spacing replaces the /2 shit
-            labelWidth = CInt(ScaleToUnit(careForm.Units, careForm.LabelWidth) * (dpiX + spacing))
-            labelHeight = CInt(ScaleToUnit(careForm.Units, careForm.LabelHeight) * (dpiY + spacing))
-            topMargin = CInt(ScaleToUnit(careForm.Units, careForm.LabelTopMargin) * (dpiY + spacing))
-            leftMargin = CInt(ScaleToUnit(careForm.Units, careForm.LabelLeftMargin) * (dpiX + spacing))
-            rightMargin = CInt(ScaleToUnit(careForm.Units, careForm.LabelRightMargin) * (dpiX + spacing))
-            bottomMargin = CInt(ScaleToUnit(careForm.Units, careForm.LabelBottomMargin) * (dpiY + spacing))
+            'The ..+ calibration replaces the /2 shit
+            labelWidth = CInt(ToInches(careForm.Units, careForm.LabelWidth) * (dpiX + calibration))
+            labelHeight = CInt(ToInches(careForm.Units, careForm.LabelHeight) * (dpiY + calibration))
+            topMargin = CInt(ToInches(careForm.Units, careForm.LabelTopMargin) * (dpiY + calibration))
+            leftMargin = CInt(ToInches(careForm.Units, careForm.LabelLeftMargin) * (dpiX + calibration))
+            rightMargin = CInt(ToInches(careForm.Units, careForm.LabelRightMargin) * (dpiX + calibration))
+            bottomMargin = CInt(ToInches(careForm.Units, careForm.LabelBottomMargin) * (dpiY + calibration))
 
             outerRect.X = 0
             outerRect.Y = 0
@@ -131,7 +130,7 @@ Module ReportGridHelper
 
         Try
             For Each item As String In items
-                Dim itemIndex As Integer = combo.Items.Add(item)
+                combo.Items.Add(item)
             Next
         Catch e As ArgumentException
 
@@ -151,22 +150,22 @@ Module ReportGridHelper
             ' Units are 0 inches, 1 cm, 2 mm. An unknown fromUnit returns 0, and any other toUnit
             ' falls to the last branch. Example: 1 inch to mm gives 25.4.
             Select Case fromUnit
-                Case 0 'inches to ...
-                    If toUnit = 1 Then
+                Case enumUnits.Inches 'inches to ...
+                    If toUnit = enumUnits.Centimeters Then
                         Return value * 2.54
                     Else '2
                         Return value * 25.4
                     End If
 
-                Case 1 'cm. to...
-                    If toUnit = 0 Then
+                Case enumUnits.Centimeters 'cm. to...
+                    If toUnit = enumUnits.Inches Then
                         Return value / 2.54
                     Else '2
                         Return (value * 10)
                     End If
 
-                Case 2 'mm. to ...
-                    If toUnit = 0 Then
+                Case enumUnits.Millimeters 'mm. to ...
+                    If toUnit = enumUnits.Inches Then
                         Return value / 25.4
                     Else '1
                         Return value / 10
@@ -182,16 +181,16 @@ Module ReportGridHelper
     ''' This returns inches. Units other than 1 and 2 pass through unchanged. Example: unit 2, 50.8
     ''' gives 2.
     ''' </summary>
-    Public Function ScaleToUnit(ByVal unit As Short, ByVal value As Single) As Single
+    Public Function ToInches(ByVal unit As Short, ByVal value As Single) As Single
         'Again - a bit silly the ConvertUnits() but safer to have this dumb pup
-        If unit = 0 Then
+        If unit = enumUnits.Inches Then
             Return value
         Else
             Select Case unit
-                Case 1 'cm. to...
+                Case enumUnits.Centimeters 'cm. to...
                     Return value / 2.54
 
-                Case 2 'mm. to ...
+                Case enumUnits.Millimeters 'mm. to ...
                     Return value / 25.4
 
                 Case Else
@@ -361,8 +360,7 @@ Module ReportGridHelper
         ' Insert works on one row only. With two or more selected rows a message is shown and
         ' nothing moves.
         If selectedRowCount > 1 Then
-            Dim answer As MsgBoxResult = _
-                MsgBox(StringTable.GetString(175157), _
+            MsgBox(StringTable.GetString(175157), _
                          MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxHelp, _
                          StringTable.GetString(175262))
         Else
