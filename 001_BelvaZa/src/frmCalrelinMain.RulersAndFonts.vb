@@ -372,13 +372,12 @@ Partial Public Class frmCalrelinMain
 #Region "Invoke the options dialog"
     Private Sub OnOptionsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsMI.Click
         Dim optionform As New frmOptionsScreen
-        Dim dlgresult As DialogResult
 
 
-        dlgresult = optionform.ShowDialog()
+        optionform.ShowDialog()
         ' Options are reloaded only when the dialog's Tag is not "OPTIONS_TAG".
         If optionform.Tag <> "OPTIONS_TAG" Then
-            dlgresult = LoadUserOptions()
+            LoadUserOptions()
         End If
 
         Dim userfile As New clsUserOptionsFile

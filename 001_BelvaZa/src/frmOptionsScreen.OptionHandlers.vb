@@ -251,7 +251,7 @@ Partial Public Class frmOptionsScreen
     Private Sub ValidateGraphicFolder(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxGraphicFiles.Leave
         ' Directory.Exists returns False for an empty path, so an empty box also clears GraphicFilesPath.
         If Not Directory.Exists(TextBoxGraphicFiles.Text) Then
-            Dim result As MsgBoxResult = MsgBox("Form & Label Directory needs to be included in Preference Options", MsgBoxStyle.Exclamation, "Directory Missing")
+            MsgBox("Form & Label Directory needs to be included in Preference Options", MsgBoxStyle.Exclamation, "Directory Missing")
             ReportGridHelper.GraphicFilesPath = ""
             TextBoxGraphicFiles.Text = ""
 

@@ -78,9 +78,9 @@ Public Class frmPicturePanel
                 ImageNewWidth.Enabled = True
                 ButtonOK.Enabled = True
             Catch ioex As InvalidOperationException
-                Dim res As DialogResult = MessageBox.Show("File type must be .gif, .jpg, .emf. .png, .wmf, or .bmp", "Calrelinv Advanced Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("File type must be .gif, .jpg, .emf. .png, .wmf, or .bmp", "Calrelinv Advanced Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Catch argex As ArgumentException
-                Dim res As DialogResult = MessageBox.Show("The file you attempted to import is not an accepted file format." _
+                MessageBox.Show("The file you attempted to import is not an accepted file format." _
                                                                & vbCrLf & vbCrLf _
                                                                & "Sorry for the inconvenience.", _
                                                                "Calrelinv Advanced Error", _
@@ -204,7 +204,7 @@ Public Class frmPicturePanel
                         ScaledWidth = CSng(CDbl(ImageNewWidth.Text) / UnitsPerInch) / CSng(CDbl(ImageWidth.Text) / UnitsPerInch)
                         ScaledHeight = CSng(CDbl(ImageNewHeight.Text) / UnitsPerInch) / CSng(CDbl(ImageHeight.Text) / UnitsPerInch)
                     Catch castex As InvalidCastException
-                        Dim res As DialogResult = MessageBox.Show("The new image must be a number" _
+                        MessageBox.Show("The new image must be a number" _
                                                               & vbCrLf & vbCrLf & "Sorry for the inconvenience.", _
                                                                    "Calrelinv Advanced Error", _
                                                                    MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -230,7 +230,7 @@ Public Class frmPicturePanel
             End Try
 
         Catch excp As Exception
-            Dim res As DialogResult = MessageBox.Show("The selected file is not supported.  Try another format." _
+            MessageBox.Show("The selected file is not supported.  Try another format." _
                                                               & vbCrLf & vbCrLf & "Sorry for the inconvenience.", _
                                                               "Calrelinv Advanced Error", _
                                                               MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
