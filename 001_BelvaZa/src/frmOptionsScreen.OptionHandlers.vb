@@ -509,7 +509,7 @@ Partial Public Class frmOptionsScreen
 
     End Sub
 
-    Private Sub OnPrinterChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelLPR.Click
+    Private Sub OnLabelsPerRowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelLPR.Click
 
     End Sub
 
