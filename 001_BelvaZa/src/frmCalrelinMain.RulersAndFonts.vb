@@ -118,7 +118,7 @@ Partial Public Class frmCalrelinMain
         Dim k As Integer = 1
         Dim origin As Short
 
-        If _units = 0 Then
+        If _units = enumUnits.Inches Then
             Dim j As Single
             origin = 22
             ResizeRulers()
@@ -189,7 +189,7 @@ Partial Public Class frmCalrelinMain
         Dim k As Integer = 1
         Dim origin As Short
 
-        If _units = 0 Then
+        If _units = enumUnits.Inches Then
             Dim j As Single
             origin = 23
             ResizeRulers()
